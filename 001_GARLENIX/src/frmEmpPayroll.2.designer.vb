@@ -1,0 +1,4 @@
+Partial Class frmEmpPayroll
+    Inherits System.Windows.Forms.Form
+
+End Class

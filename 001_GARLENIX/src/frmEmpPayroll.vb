@@ -1,0 +1,5 @@
+Partial Public Class frmEmpPayroll
+    Inherits System.Windows.Forms.Form
+
+
+End Class

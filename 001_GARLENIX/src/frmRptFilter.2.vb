@@ -1,0 +1,4 @@
+Partial Public Class frmRptFilter
+    Inherits System.Windows.Forms.Form
+
+End Class
