@@ -91,9 +91,9 @@ Public Class clsCalcBenifitsAccrued
                     Case 2  'weeks
                         dtEnd(i) = DateAdd("ww", CDbl(myRow(0)("Period" & i)), datStart)
                         If dtEnd(i) > datEnd Then
-                            dDatDiff = DateDiff("d", datStart, datEnd) / NORVALIXBenefitAccruedConstants.Week
+                            dDatDiff = DateDiff("d", datStart, datEnd) / BQHRBenefitAccruedConstants.Week
                         Else
-                            dDatDiff = DateDiff("d", datStart, pDateAsof) / NORVALIXBenefitAccruedConstants.Week
+                            dDatDiff = DateDiff("d", datStart, pDateAsof) / BQHRBenefitAccruedConstants.Week
                         End If
                     Case 3 ' Months
                         dtEnd(i) = DateAdd("m", CDbl(myRow(0)("Period" & i)), datStart)
@@ -232,9 +232,9 @@ Public Class clsCalcBenifitsAccrued
                     Case 2  'weeks
                         dtEnd(i) = DateAdd("ww", CDbl(myRow(0)("Period" & i)), datStart)
                         If dtEnd(i) > datEnd Then
-                            dDatDiff = DateDiff("d", datStart, datEnd) / NORVALIXBenefitAccruedConstants.Week
+                            dDatDiff = DateDiff("d", datStart, datEnd) / BQHRBenefitAccruedConstants.Week
                         Else
-                            dDatDiff = DateDiff("d", datStart, pDateAsOf) / NORVALIXBenefitAccruedConstants.Week
+                            dDatDiff = DateDiff("d", datStart, pDateAsOf) / BQHRBenefitAccruedConstants.Week
                         End If
                     Case 3 ' Months
                         dtEnd(i) = DateAdd("m", CDbl(myRow(0)("Period" & i)), datStart)
@@ -270,23 +270,23 @@ Public Class clsCalcBenifitsAccrued
             Next
             ' Day holds this employee's standard hours only for the conversion below. It is set
             ' back to 8 afterwards, so other readers of the shared value see 8 again.
-            NORVALIXBenefitAccruedConstants.Day = GetStndrdHrsPerDay(pEmployeeID)
+            BQHRBenefitAccruedConstants.Day = GetStndrdHrsPerDay(pEmployeeID)
             ' Converts the accrued amount in EarnUnits into hours through the shared constants.
             ' FormatNumber then CType rounds the stored value to 2 decimals. An EarnUnits value
             ' outside 0 to 4 leaves the result at 0.
             Select Case CType(myRow(0)("EarnUnits"), Integer)
                 Case 0 'hours
-                    sResults = CType(FormatNumber(dBenefitAccrued * NORVALIXBenefitAccruedConstants.Hours, 2), Double)
+                    sResults = CType(FormatNumber(dBenefitAccrued * BQHRBenefitAccruedConstants.Hours, 2), Double)
                 Case 1 'Days
-                    sResults = CType(FormatNumber(dBenefitAccrued * NORVALIXBenefitAccruedConstants.Hours * NORVALIXBenefitAccruedConstants.Day, 2), Double)
+                    sResults = CType(FormatNumber(dBenefitAccrued * BQHRBenefitAccruedConstants.Hours * BQHRBenefitAccruedConstants.Day, 2), Double)
                 Case 2 'weeks
-                    sResults = CType(FormatNumber(dBenefitAccrued * NORVALIXBenefitAccruedConstants.Hours * NORVALIXBenefitAccruedConstants.Day * NORVALIXBenefitAccruedConstants.Week, 2), Double)
+                    sResults = CType(FormatNumber(dBenefitAccrued * BQHRBenefitAccruedConstants.Hours * BQHRBenefitAccruedConstants.Day * BQHRBenefitAccruedConstants.Week, 2), Double)
                 Case 3 'months
-                    sResults = CType(FormatNumber(dBenefitAccrued * NORVALIXBenefitAccruedConstants.Hours * NORVALIXBenefitAccruedConstants.Day * NORVALIXBenefitAccruedConstants.Month, 2), Double)
+                    sResults = CType(FormatNumber(dBenefitAccrued * BQHRBenefitAccruedConstants.Hours * BQHRBenefitAccruedConstants.Day * BQHRBenefitAccruedConstants.Month, 2), Double)
                 Case 4 'years
-                    sResults = CType(FormatNumber(dBenefitAccrued * NORVALIXBenefitAccruedConstants.Hours * NORVALIXBenefitAccruedConstants.Day * NORVALIXBenefitAccruedConstants.Year, 2), Double)
+                    sResults = CType(FormatNumber(dBenefitAccrued * BQHRBenefitAccruedConstants.Hours * BQHRBenefitAccruedConstants.Day * BQHRBenefitAccruedConstants.Year, 2), Double)
             End Select
-            NORVALIXBenefitAccruedConstants.Day = 8
+            BQHRBenefitAccruedConstants.Day = 8
         Else
             Return 0
         End If
@@ -372,10 +372,10 @@ Public Class clsCalcBenifitsAccrued
         "AND BenefitTypeID=" & pBenefitTypeID.ToString & " AND "
         ' Access takes #date# literals and SQL Server takes quoted strings, so the date form
         ' depends on the provider.
-        If NORVALIXConnectionObject.sNORVALIXProvider.ToUpper = "JET" Then
+        If BQHRConnectionObject.sBQHRProvider.ToUpper = "JET" Then
             ' For Access
             sSQLStr = sSQLStr & " StartDate <= #" & MakeUSDATE(pDateAsOf) & "#;"
-        ElseIf NORVALIXConnectionObject.sNORVALIXProvider.ToUpper = "SQL" Then
+        ElseIf BQHRConnectionObject.sBQHRProvider.ToUpper = "SQL" Then
             ' SQL Server
             sSQLStr = sSQLStr & " StartDate <= '" & MakeUSDATE(pDateAsOf) & "';"
         End If

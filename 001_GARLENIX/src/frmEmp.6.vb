@@ -7,7 +7,6 @@ Imports Infragistics.Win.UltraWinToolbars
 Partial Public Class frmEmp
 	Inherits System.Windows.Forms.Form
 
-    Public Shared WithEvents DefInstance As frmEmp
 
 #Region " Form Level Variables "
 

@@ -124,15 +124,15 @@ Partial Public Class frmEmpBenefitUsage
             End If
             cmbBenefitName.DataSource = Nothing
             da_BenefitUsage.Fill(ds_BenefitUsage, "BenefitUsage")
-            ' A missing employee is checked first. A partial failure exits before the usage grid
-            ' is reset. Only a found employee recalculates totals.
-            If myGetSickVacfromBQ.DoesEmpExist = BQToBQHRIntegration.clsGetSickVacfromBQ.EmployeeIDExist.NOT_EXIST_INBQ Then
+            ' A missing employee is checked first. Closing the picker without a choice exits
+            ' before the usage grid is reset. Only a found employee recalculates totals.
+            If myGetSickVacfromBQ.DoesEmpExist = BQToBQHRIntegration.clsGetSickVacfromBQ.EmployeeIDExist.NO Then
                 MessageBox.Show("EmployeeID does not exist in VelroVio", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 setFirstSelectedRow()
 
-            ElseIf myGetSickVacfromBQ.Status = BQToBQHRIntegration.clsGetSickVacfromBQ.FRMSTATUS.FRM_NOTALL_DONEOK Then
+            ElseIf myGetSickVacfromBQ.Status = BQToBQHRIntegration.clsGetSickVacfromBQ.FRMSTATUS.CLOSED_WITHOUTSELCTION Then
                 Exit Sub
-            ElseIf myGetSickVacfromBQ.DoesEmpExist = BQToBQHRIntegration.clsGetSickVacfromBQ.EmployeeIDExist.EXIST_INBQ Then
+            ElseIf myGetSickVacfromBQ.DoesEmpExist = BQToBQHRIntegration.clsGetSickVacfromBQ.EmployeeIDExist.YES Then
                 fp_EnableDisableToolBar("E")
                 fp_ReCalcValues()
             End If

@@ -381,7 +381,7 @@ Partial Public Class frmEmpPayroll
     End Sub
 
 
-    Private Shadows WithEvents TB As System.Windows.Forms.ContextMenu
+    Friend WithEvents TB As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
 #Region " Designer Generated Code "
 
     Protected myEmail As clsEmailClass

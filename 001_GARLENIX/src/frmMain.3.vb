@@ -287,7 +287,7 @@ Partial Public Class frmMain
     Private Sub SetDefaultValues()
 
         [Global].DecimalPlaces = 2
-        With BQHRBenefitAccruedConstants
+        With New BQHRBenefitAccruedConstants
             .Hours = 1
             .Day = 8
             .Month = 30

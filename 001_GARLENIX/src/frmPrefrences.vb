@@ -58,7 +58,7 @@ Public Class frmPrefrences
     ''' </summary>
     Private sParamName As String, Value As Object
     Private myConn As System.Data.OleDb.OleDbConnection
-    Private myReg As clsNORVALIXRegistry
+    Private myReg As clsBQHRRegistry
     Private bSaveChanges As Boolean = False
     Private OPTnSkipWarning, OPTnLoadHelp, OPTnNavigator, OPTnAutoUpdate, OPTnHideSideBar, OPTnNonMdi, OPTnMdi As Integer
     Private OPTsLocReportsDesigner As String
@@ -68,7 +68,7 @@ Public Class frmPrefrences
     Public WriteOnly Property setConnection() As OleDb.OleDbConnection
         Set(ByVal Value As OleDb.OleDbConnection)
             ' A closed connection is opened before it is stored. fp_dataset and fp_GetValues
-            ' assign myConn from NORVALIXConnectionObject.NORVALIXConnection, replacing this value.
+            ' assign myConn from BQHRConnectionObject.BQHRConnection, replacing this value.
             If Value.State = ConnectionState.Closed Then
                 Value.Open()
             End If
@@ -127,7 +127,7 @@ Public Class frmPrefrences
         ' Any failure here is swallowed. That leaves dt_pref empty or partly filled and
         ' da_prefrences possibly unset, and fp_save then fails silently as well.
         Try
-            myConn = NORVALIXConnectionObject.NORVALIXConnection
+            myConn = BQHRConnectionObject.BQHRConnection
             da_prefrences = New OleDb.OleDbDataAdapter("SELECT * FROM Prefrences", myConn)
             ' The builder attaches itself to da_prefrences and supplies the insert and update
             ' commands that fp_save uses. The local variable is otherwise unread, but creating it
@@ -149,7 +149,7 @@ Public Class frmPrefrences
         TreeUP.Nodes(0).Nodes(0).Selected = True
     End Sub
     Private Sub fp_GetReg()
-        myReg = New clsNORVALIXRegistry(Me)
+        myReg = New clsBQHRRegistry(Me)
         myReg.GetReg()
         myReg.GetTBPosition(TB)
     End Sub
@@ -515,7 +515,7 @@ Public Class frmPrefrences
                 bSaveChanges = False
 
             Case "kHelp"
-                Call NORVALIXHelp(Me)
+                Call BQHRHelp(Me)
 
         End Select
     End Sub
@@ -968,7 +968,7 @@ Public Class frmPrefrences
     End Sub
     Private Sub fp_GetValues()
         Try
-            myConn = NORVALIXConnectionObject.NORVALIXConnection
+            myConn = BQHRConnectionObject.BQHRConnection
             Dim sSQL As String = "SELECT Count(ParamName) from Prefrences"
             Dim objcmd As OleDb.OleDbCommand
             Dim rscount As Object
@@ -1280,7 +1280,7 @@ Public Class frmPrefrences
         Try
 
             Dim myConn As OleDb.OleDbConnection
-            myConn = NORVALIXConnectionObject.NORVALIXConnection
+            myConn = BQHRConnectionObject.BQHRConnection
             Dim sSQL As String = "SELECT COUNT(ParamName) FROM Prefrences"
             If myConn.State = ConnectionState.Closed Then
                 myConn.Open()
@@ -1378,7 +1378,7 @@ Public Class frmPrefrences
         Try
 
             Dim myConn As OleDb.OleDbConnection
-            myConn = NORVALIXConnectionObject.NORVALIXConnection
+            myConn = BQHRConnectionObject.BQHRConnection
             Dim sSQL As String = "SELECT COUNT(ParamName) FROM Prefrences"
             If myConn.State = ConnectionState.Closed Then
                 myConn.Open()
@@ -1424,7 +1424,7 @@ Public Class frmPrefrences
 
             Dim sSQL As String = "SELECT COUNT(ParamName) from Prefrences WHERE ParamName=?"
 
-            myConn = NORVALIXConnectionObject.NORVALIXConnection
+            myConn = BQHRConnectionObject.BQHRConnection
             If myConn.State = ConnectionState.Closed Then
                 myConn.Open()
             End If
@@ -1610,11 +1610,11 @@ Public Class frmPrefrences
     Private Sub cmbTheme_SelectedIndexChanged1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTheme.SelectedIndexChanged
         Select Case cmbTheme.Text
             Case "Blue"
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXBlue.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlue.isl")
             Case "Black"
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXBlack.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlack.isl")
             Case "Silver"
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXSilver.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXSilver.isl")
 
         End Select
     End Sub
@@ -1626,22 +1626,22 @@ Public Class frmPrefrences
             ' and the current style stays.
             Dim OPTstheme As Object = gp_GlobalprefOptionsTab("OPTstheme")
             If OPTstheme = "Blue" Then
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXBlue.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlue.isl")
                 strBgImagePath = "\Top_Pnl1.jpg"
 
             ElseIf OPTstheme = "Black" Then
 
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXBlack.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlack.isl")
                 strBgImagePath = "\Top_Pnl1_Black.jpg"
             ElseIf OPTstheme = "Silver" Then
 
-                Infragistics.Win.AppStyling.StyleManager.Load(AppPath() & "\GARLENIXSilver.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXSilver.isl")
                 strBgImagePath = "\Top_Pnl1_Silver.jpg"
             End If
 
             ' If frmNavigator is not open, the cast yields Nothing and the call throws; the Catch
             ' absorbs it.
-            CType(Application.OpenForms("frmNavigator"), frmNavigator).NORVALIXRefresh()
+            CType(Application.OpenForms("frmNavigator"), frmNavigator).BQHRRefresh()
         Catch ex As Exception
         End Try
     End Sub

@@ -118,7 +118,7 @@ Module mdlCrystal
 	Public Declare Function PEGetNSectionsInArea Lib "crpe32.dll" (ByVal printJob As Short, ByVal areaCode As Short) As Short
 	Public Declare Function PEGetSectionCode Lib "crpe32.dll" (ByVal printJob As Short, ByVal sectionN As Short) As Short
 	Public Declare Function PEGetHandleString Lib "crpe32.dll" (ByVal TextHandle As Integer, ByVal Buffer As String, ByVal BufferLength As Short) As Short
-	Public Declare Function crvbHandleToBStr Lib "crwrap32.dll" (ByRef BString As String, ByVal strHandle As Integer, ByVal strLength As Short) As Short
+	Public Declare Function crvbHandleToBStr Lib "crwrap32.dll" (<MarshalAs(UnmanagedType.BStr)> ByRef BString As String, ByVal strHandle As Integer, ByVal strLength As Short) As Short
 	Public Declare Function PEGetNthFormula Lib "crpe32.dll" (ByVal printJob As Short, ByVal FormulaN As Short, ByRef nameHandle As Integer, ByRef nameLength As Short, ByRef TextHandle As Integer, ByRef TextLength As Short) As Short
 	Public Declare Function PEGetFormula Lib "crpe32.dll" (ByVal printJob As Short, ByVal formulaName As String, ByRef TextHandle As Integer, ByRef TextLength As Short) As Short
 	Public Declare Function PECheckFormula Lib "crpe32.dll" (ByVal printJob As Short, ByVal formulaName As String) As Short
@@ -207,7 +207,7 @@ Module mdlCrystal
 
 	Public Declare Function PEGetNFormulas Lib "crpe32.dll" (ByVal printJob As Short) As Short
 	Public Declare Function crPESelectPrinter Lib "crwrap32.dll" (ByVal printJob As Short, ByVal driverName As String, ByVal PrinterName As String, ByVal PortName As String, ByRef crmode As crDEVMODE) As Short
-	Public Declare Function crPEGetSelectedPrinter Lib "crwrap32.dll" Alias "crvbPEGetSelectedPrinter" (ByVal printJob As Short, ByRef driverName As String, ByRef PrinterName As String, ByRef PortName As String, ByRef crmode As crDEVMODE) As Short
+	Public Declare Function crPEGetSelectedPrinter Lib "crwrap32.dll" Alias "crvbPEGetSelectedPrinter" (ByVal printJob As Short, <MarshalAs(UnmanagedType.BStr)> ByRef driverName As String, <MarshalAs(UnmanagedType.BStr)> ByRef PrinterName As String, <MarshalAs(UnmanagedType.BStr)> ByRef PortName As String, ByRef crmode As crDEVMODE) As Short
 
 	''' <summary>
 	''' dmFields tells the engine which of these members to read; the DM_ constants below are its

@@ -79,7 +79,7 @@ Module mdlMain
             ' This is the executable's folder with no trailing backslash; "C:\Programs\HR\app.exe"
             ' gives "C:\Programs\HR". HRUpdate.exe and the report paths are appended to it with a
             ' leading backslash.
-            AppPath = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\")) 'added for update checker
+            AppPath = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) 'added for update checker
 
             ' This runs before the splash is created, so a second copy exits without showing
             ' anything.

@@ -1,0 +1,144 @@
+Option Strict Off
+Option Explicit On
+Imports System.Data.OleDb
+''' <summary>
+''' Creates or opens the company datafile for a provider: "JET" works on an Access file through
+''' clsBQHRCreateNewAccessDB, "SQL" hands over to frmSSDB (and clsBQHRCreateNewSQLDB). Each way
+''' ends with the choice in the registry and BQHRConnectionObject reconnecting to it.
+''' </summary>
+Public Class clsBQHRCreateNewDB
+    Private _sProvider As String
+
+    Public Sub New(ByVal sProvider As String)
+        _sProvider = sProvider.Trim.ToUpper
+    End Sub
+
+    ''' <summary>
+    ''' Without a path the user names the new file; a path (the upgrade) is created as it is.
+    ''' </summary>
+    Public Function CreateBQHRDB(Optional ByVal sPath As String = "") As Integer
+        If _sProvider = "SQL" Then
+            Dim frmSQL As New frmSSDB
+            frmSQL.fromOpen = False
+            frmSQL.ShowDialog()
+            fp_Reconnect()
+            Return 0
+        End If
+
+        Dim bAsk As Boolean = (sPath = "")
+        If bAsk Then
+            Dim fd As New SaveFileDialog
+            fd.Title = "New VelroVio HR Datafile"
+            fd.Filter = "VelroVio HR Datafile (*.mdb)|*.mdb"
+            fd.DefaultExt = "mdb"
+            fd.OverwritePrompt = True
+            If fd.ShowDialog() <> DialogResult.OK Then
+                fp_BackToOptions()
+                Return -1
+            End If
+            sPath = fd.FileName
+            ' The user agreed to replace the file; a datafile can only be created where none is.
+            If IO.File.Exists(sPath) Then IO.File.Delete(sPath)
+        End If
+
+        Dim newDB As New clsBQHRCreateNewAccessDB(sPath)
+        newDB.CreateAccessDB()
+        fp_Reconnect()
+        ' The first-run interview follows a datafile the user has just made.
+        If bAsk Then fp_RunStartupWizard()
+        Return 0
+    End Function
+
+    Public Function OpenBQHRDB() As Integer
+        If _sProvider = "SQL" Then
+            Dim frmSQL As New frmSSDB
+            frmSQL.fromOpen = True
+            frmSQL.ShowDialog()
+            fp_Reconnect()
+            Return 0
+        End If
+
+        Dim fd As New OpenFileDialog
+        fd.Title = "Open VelroVio HR Datafile"
+        fd.Filter = "VelroVio HR Datafile (*.mdb)|*.mdb|All Files (*.*)|*.*"
+        fd.CheckFileExists = True
+        If fd.ShowDialog() <> DialogResult.OK Then
+            fp_BackToOptions()
+            Return -1
+        End If
+
+        ' Datafiles are made with the password "admin"; another one is asked for until it opens.
+        Dim sPwd As String = "admin"
+        Do
+            Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & fd.FileName & ";Jet OLEDB:Database Password=" & sPwd)
+            Try
+                cn.Open()
+                cn.Close()
+                Exit Do
+            Catch ex As OleDbException
+                If ex.ErrorCode <> &H80040E4D Then
+                    MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return -1
+                End If
+                sPwd = InputBox(ex.Message & vbCrLf & " Please enter the correct password", "VelroVio HR")
+                If sPwd = "" Then Return -1
+            End Try
+        Loop
+
+        Dim VoReg As New clsBQHRRegistry
+        VoReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "DataProvider", "JET")
+        VoReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "Database", fd.FileName)
+        VoReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "PWD", gf_doEncrypt(sPwd))
+        fp_Reconnect()
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Closing the shared connection makes its next use rebuild the string from the registry.
+    ''' </summary>
+    Private Sub fp_Reconnect()
+        BQHRConnectionObject.sBQHRProvider = _sProvider
+        BQHRConnectionObject.sBQHRConnectString = ""
+        Try
+            BQHRConnectionObject.BQHRConnection.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' At start a cancelled file choice goes back to the database options, whose Cancel ends the
+    ''' program; from the File menu it changes nothing.
+    ''' </summary>
+    Private Sub fp_BackToOptions()
+        If Not CalledFromFile Then BQHRConnectionObject.fp_DisplayDBOption()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the startup wizard on the new datafile, then runs the imports the user chose from
+    ''' the sister payroll datafile.
+    ''' </summary>
+    Private Sub fp_RunStartupWizard()
+        Dim myConn As OleDbConnection = BQHRConnectionObject.BQHRConnection
+        Dim wizard As New VelroVioHRStartupWizard.frmVelroVioHRStartupWizard(myConn, _sProvider, "BQHR08E")
+        wizard.ShowDialog()
+        If Not (wizard.GetEmployee Or wizard.GetSickAndVackHour) Then Exit Sub
+
+        gp_getBQDBParams()
+        If gs_BQConnectString Is Nothing OrElse gs_BQConnectString.Trim = "" Then
+            MessageBox.Show("No VelroVio Datafile found, please run the VelroVio application!", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            Exit Sub
+        End If
+        Dim connBQ As New OleDbConnection(gs_BQConnectString)
+        Try
+            connBQ.Open()
+            If wizard.GetEmployee Then
+                Dim getEmployees As New BQToBQHRIntegration.clsGetBQToBQHREmployees(myConn, connBQ)
+            End If
+            If wizard.GetSickAndVackHour Then
+                Dim getSickVac As New BQToBQHRIntegration.clsGetSickVacfromBQ(myConn, connBQ)
+            End If
+        Finally
+            connBQ.Close()
+        End Try
+    End Sub
+End Class
