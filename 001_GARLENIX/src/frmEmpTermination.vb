@@ -148,6 +148,15 @@ Public Class frmEmpTermination
             Next
         End If
         TermCrcyMgr.EndCurrentEdit()
+        ' Leaving a field writes its empty text over a Null (Mono validates every field on close),
+        ' so a row that reads as before is not counted as changed.
+        For Each drRow As DataRow In dsTerm.Tables("EmpTermination").Select(Nothing, Nothing, DataViewRowState.ModifiedCurrent)
+            Dim bSame As Boolean = True
+            For Each col As DataColumn In drRow.Table.Columns
+                bSame = bSame AndAlso drRow(col, DataRowVersion.Original).ToString = drRow(col).ToString
+            Next
+            If bSame Then drRow.RejectChanges()
+        Next
         If Not dsTerm.HasChanges Then Return 1
         If bPrompt Then
             Select Case MessageBox.Show("Do you want to save the changes", "VelroVio HR", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Information, MessageBoxDefaultButton.Button3)

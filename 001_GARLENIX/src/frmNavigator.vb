@@ -96,13 +96,13 @@ Public Class frmNavigator
             ' effect and the panel always opens at 619 x 286.
             Me.Width = 619
             Me.Height = 286
-            ImgEmployee.BackgroundImage = Image.FromFile(AppPath & "\Misc\employee.png")
-            ImgJournal.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeJournal.png")
-            ImgAssignBenefits.BackgroundImage = Image.FromFile(AppPath & "\Misc\Employee_Benefit_Assignment.png")
-            ImgBenefitUsage.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeBenefitUsage.png")
-            ImgIncidents.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeIncident.png")
-            ImgReview.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeReview.png")
-            ImgSalary.BackgroundImage = Image.FromFile(AppPath & "\Misc\SalaryHistory.png")
+            ImgEmployee.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "employee.png"))
+            ImgJournal.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeJournal.png"))
+            ImgAssignBenefits.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Employee_Benefit_Assignment.png"))
+            ImgBenefitUsage.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeBenefitUsage.png"))
+            ImgIncidents.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeIncident.png"))
+            ImgReview.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeReview.png"))
+            ImgSalary.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "SalaryHistory.png"))
             BQHRRefresh()
         Catch ex As Exception
         End Try
@@ -113,13 +113,13 @@ Public Class frmNavigator
         ' style as they were.
         Select Case My.Forms.frmPrefrences.gp_GlobalprefOptionsTab("OPTstheme")
             Case "Blue"
-                TopPanel.BackgroundImage = Image.FromFile(AppPath & "\Misc\Top_Pnl1.jpg")
+                TopPanel.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Top_Pnl1.jpg"))
                 Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlue.isl")
             Case "Black"
-                TopPanel.BackgroundImage = Image.FromFile(AppPath & "\Misc\Top_Pnl1_Black.jpg")
+                TopPanel.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Top_Pnl1_Black.jpg"))
                 Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXBlack.isl")
             Case "Silver"
-                TopPanel.BackgroundImage = Image.FromFile(AppPath & "\Misc\Top_Pnl1_Silver.jpg")
+                TopPanel.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Top_Pnl1_Silver.jpg"))
                 Infragistics.Win.AppStyling.StyleManager.Load(AppPath & "\GARLENIXSilver.isl")
         End Select
         ' Lets pending paint messages run so the new header image and style show before this
@@ -133,7 +133,7 @@ Public Class frmNavigator
         ' every pixel.
         If ImgEmployee.Tag = 0 Then
             ImgEmployee.Tag = "1"
-            ImgEmployee.BackgroundImage = Image.FromFile(AppPath & "\Misc\employee_glow.png")
+            ImgEmployee.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "employee_glow.png"))
             lblEmployee.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -145,7 +145,7 @@ Public Class frmNavigator
     Private Sub ImgJournal_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgJournal.MouseMove
         If ImgJournal.Tag = 0 Then
             ImgJournal.Tag = "1"
-            ImgJournal.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeJournal_Glow.png")
+            ImgJournal.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeJournal_Glow.png"))
             lblJournal.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -155,7 +155,7 @@ Public Class frmNavigator
     Private Sub ImgAssignBenefits_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgAssignBenefits.MouseMove
         If ImgAssignBenefits.Tag = 0 Then
             ImgAssignBenefits.Tag = "1"
-            ImgAssignBenefits.BackgroundImage = Image.FromFile(AppPath & "\Misc\Employee_Benefit_Assignment_Glow.png")
+            ImgAssignBenefits.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Employee_Benefit_Assignment_Glow.png"))
             lblAssignBenefits.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -165,7 +165,7 @@ Public Class frmNavigator
     Private Sub ImgBenefitUsage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgBenefitUsage.MouseMove
         If ImgBenefitUsage.Tag = 0 Then
             ImgBenefitUsage.Tag = "1"
-            ImgBenefitUsage.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeBenefitUsage_Glow.png")
+            ImgBenefitUsage.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeBenefitUsage_Glow.png"))
             lblBenefitUsage.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -175,7 +175,7 @@ Public Class frmNavigator
     Private Sub ImgIncidents_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgIncidents.MouseMove
         If ImgIncidents.Tag = 0 Then
             ImgIncidents.Tag = "1"
-            ImgIncidents.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeIncident_Glow.png")
+            ImgIncidents.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeIncident_Glow.png"))
             lblIncidents.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -185,7 +185,7 @@ Public Class frmNavigator
     Private Sub ImgReview_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgReview.MouseMove
         If ImgReview.Tag = 0 Then
             ImgReview.Tag = "1"
-            ImgReview.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeReview_Glow.png")
+            ImgReview.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeReview_Glow.png"))
             lblReview.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -195,7 +195,7 @@ Public Class frmNavigator
     Private Sub ImgSalary_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ImgSalary.MouseMove
         If ImgSalary.Tag = 0 Then
             ImgSalary.Tag = "1"
-            ImgSalary.BackgroundImage = Image.FromFile(AppPath & "\Misc\SalaryHistory_Glow.png")
+            ImgSalary.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "SalaryHistory_Glow.png"))
             lblSalary.ForeColor = Color.OliveDrab
             Application.DoEvents()
         End If
@@ -211,37 +211,37 @@ Public Class frmNavigator
             ' Only enabled icons with Tag 1 are reset. A disabled icon keeps whatever image it
             ' had.
             If ImgEmployee.Enabled And ImgEmployee.Tag = 1 Then
-                ImgEmployee.BackgroundImage = Image.FromFile(AppPath & "\Misc\employee.png")
+                ImgEmployee.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "employee.png"))
                 lblEmployee.ForeColor = Color.MediumSeaGreen
                 ImgEmployee.Tag = 0
             End If
             If ImgJournal.Enabled And ImgJournal.Tag = 1 Then
-                ImgJournal.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeJournal.png")
+                ImgJournal.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeJournal.png"))
                 lblJournal.ForeColor = Color.MediumSeaGreen
                 ImgJournal.Tag = 0
             End If
             If ImgAssignBenefits.Enabled And ImgAssignBenefits.Tag = 1 Then
-                ImgAssignBenefits.BackgroundImage = Image.FromFile(AppPath & "\Misc\Employee_Benefit_Assignment.png")
+                ImgAssignBenefits.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "Employee_Benefit_Assignment.png"))
                 lblAssignBenefits.ForeColor = Color.MediumSeaGreen
                 ImgAssignBenefits.Tag = 0
             End If
             If ImgBenefitUsage.Enabled And ImgBenefitUsage.Tag = 1 Then
-                ImgBenefitUsage.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeBenefitUsage.png")
+                ImgBenefitUsage.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeBenefitUsage.png"))
                 lblBenefitUsage.ForeColor = Color.MediumSeaGreen
                 ImgBenefitUsage.Tag = 0
             End If
             If ImgIncidents.Enabled And ImgIncidents.Tag = 1 Then
-                ImgIncidents.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeIncident.png")
+                ImgIncidents.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeIncident.png"))
                 lblIncidents.ForeColor = Color.MediumSeaGreen
                 ImgIncidents.Tag = 0
             End If
             If ImgReview.Enabled And ImgReview.Tag = 1 Then
-                ImgReview.BackgroundImage = Image.FromFile(AppPath & "\Misc\EmployeeReview.png")
+                ImgReview.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "EmployeeReview.png"))
                 lblReview.ForeColor = Color.MediumSeaGreen
                 ImgReview.Tag = 0
             End If
             If ImgSalary.Enabled And ImgSalary.Tag = 1 Then
-                ImgSalary.BackgroundImage = Image.FromFile(AppPath & "\Misc\SalaryHistory.png")
+                ImgSalary.BackgroundImage = Image.FromFile(IO.Path.Combine(AppPath, "Misc", "SalaryHistory.png"))
                 lblSalary.ForeColor = Color.MediumSeaGreen
                 ImgSalary.Tag = 0
             End If

@@ -27,8 +27,8 @@ Namespace Infragistics.Win
 
     ''' <summary>Holder of the appearances the designer sets on tools, items and groups.</summary>
     Public Class AppearanceHolder
-        Public Property Appearance As Appearance
-        Public Property HeaderAppearance As Appearance
+        Public Property Appearance As New Appearance
+        Public Property HeaderAppearance As New Appearance
     End Class
 
     Public Class FontData

@@ -30,7 +30,7 @@ Namespace Infragistics.Win.UltraWinDock
     End Enum
 
     Public Class DockablePaneSettings
-        Public Property Appearance As Appearance
+        Public Property Appearance As New Appearance
     End Class
 
     Public MustInherit Class DockablePaneBase
@@ -294,9 +294,9 @@ Namespace Infragistics.Win.UltraWinDock
         Public Property CaptionButtonStyle As UIElementButtonStyle
         Public Property CaptionStyle As CaptionStyle
         Public Property Cursor As Cursor
-        Public Property SplitterBarAppearance As Appearance
+        Public Property SplitterBarAppearance As New Appearance
         Public Property SplitterBarWidth As Integer
-        Public Property UnpinnedTabAreaAppearance As Appearance
+        Public Property UnpinnedTabAreaAppearance As New Appearance
         Public Property UnpinnedTabStyle As UltraWinTabs.TabStyle
         Public Property WindowStyle As WindowStyle
         Public Property Visible As Boolean

@@ -206,8 +206,8 @@ Namespace Infragistics.Win.UltraWinProgressBar
     Public Class UltraProgressBar
         Inherits ProgressBar
         Public Shadows Property Style As ProgressBarStyle
-        Public Property Appearance As Appearance
-        Public Property FillAppearance As Appearance
+        Public Property Appearance As New Appearance
+        Public Property FillAppearance As New Appearance
         Public Property UseFlatMode As DefaultableBoolean
         Public Property UseOsThemes As DefaultableBoolean
         ''' <summary>The progress, kept within Minimum..Maximum.</summary>

@@ -164,7 +164,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Public ReadOnly Property GroupSettings As New UltraExplorerBarGroupSettings
         Public ReadOnly Property ItemSettings As New UltraExplorerBarItemSettings
         Public Property AnimationSpeed As AnimationSpeed
-        Public Property Appearance As Appearance
+        Public Property Appearance As New Appearance
         Public Property ImageSizeLarge As Size
         Public Property ImageSizeSmall As Size
         Public Property NavigationAllowGroupReorder As Boolean

@@ -170,9 +170,9 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property UseHotTracking As DefaultableBoolean
         Public Property UseOsThemes As DefaultableBoolean
         Public Property DrawFilter As Object
-        Public Property ActiveTabAppearance As Appearance
-        Public Property HotTrackAppearance As Appearance
-        Public Property TabHeaderAreaAppearance As Appearance
+        Public Property ActiveTabAppearance As New Appearance
+        Public Property HotTrackAppearance As New Appearance
+        Public Property TabHeaderAreaAppearance As New Appearance
 
         Public Property Style As UltraTabControlStyle
             Get

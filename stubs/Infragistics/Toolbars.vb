@@ -229,7 +229,7 @@ Namespace Infragistics.Win.UltraWinToolbars
     Public Class PopupMenuSettings
         Public Property IsSideStripVisible As DefaultableBoolean
         Public Property PopupStyle As PopupStyle
-        Public Property SideStripAppearance As Appearance
+        Public Property SideStripAppearance As New Appearance
         Public Property SideStripText As String
     End Class
 
@@ -245,17 +245,17 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If _owner IsNot Nothing Then t.Manager = _owner
             Next
         End Sub
+        ' Keys are found without regard to case, as the forms write them both ways.
         Default Public Overloads ReadOnly Property Item(key As String) As ToolBase
             Get
-                For Each t In Me
-                    If t.Key = key Then Return t
-                Next
-                Throw New ArgumentException("Key not found: " & key, NameOf(key))
+                Dim t = Find(key)
+                If t Is Nothing Then Throw New ArgumentException("Key not found: " & key, NameOf(key))
+                Return t
             End Get
         End Property
         Friend Function Find(key As String) As ToolBase
             For Each t In Me
-                If t.Key = key Then Return t
+                If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return t
             Next
             Return Nothing
         End Function

@@ -12,9 +12,8 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Enum AllowAddNew
         [Default] = 0
         No = 1
-        Yes = 2
-        TemplateOnBottom = 3
-        FixedAddRowOnTop = 4
+        TemplateOnBottom = 2
+        FixedAddRowOnTop = 3
     End Enum
 
     Public Enum AllowColMoving
@@ -63,7 +62,6 @@ Namespace Infragistics.Win.UltraWinGrid
         [Default] = 0
         CheckBox = 1
         EditButton = 2
-        DropDownList = 3
     End Enum
 
     Public Enum ExcludeFromColumnChooser
@@ -174,8 +172,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum UltraComboAction
         Dropdown = 0
-        CloseDropdown = 1
-        FirstRowInTheList = 2
+        FirstRowInTheList = 1
     End Enum
 
     Public Enum UltraComboStyle
@@ -189,9 +186,7 @@ Namespace Infragistics.Win.UltraWinGrid
         EnterEditMode
         CommitRow
         AboveCell
-        BelowCell
         PrevCell
-        NextCell
         PrevCellByTab
         NextCellByTab
         SelectPrevRowInAll

@@ -25,7 +25,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Active As UltraGridRow, ActiveCol As UltraGridColumn
         Friend Initializing, DeferView As Boolean, Updating, Sync, InEvent As Integer
         Private ReadOnly _byKey As New Dictionary(Of Object, UltraGridRow)
-        Private _dirty, _viewDirty, _colsDirty, _curDirty, _posted, _cmSetting, _restore As Boolean
+        Private _dirty, _viewDirty, _colsDirty, _curDirty, _posted, _cmSetting, _restore, _binding As Boolean
         Private _list As IBindingList, _cm As CurrencyManager
 
         Friend Sub New(host As Control, view As DataGridView, isGrid As Boolean)
@@ -35,6 +35,7 @@ Namespace Infragistics.Win.UltraWinGrid
             view.AllowUserToAddRows = False : view.AllowUserToDeleteRows = False
             view.AllowUserToResizeRows = False
             AddHandler host.HandleCreated, Sub() Flush()
+            AddHandler host.Disposed, Sub() Unhook()
             AddHandler view.CurrentCellChanged, AddressOf OnViewCurrent
             AddHandler view.SelectionChanged, AddressOf OnViewSelection
             AddHandler view.ColumnHeaderMouseClick, AddressOf OnHeaderClick
@@ -66,12 +67,23 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Friend Sub Bind()
+            _binding = True : _colsDirty = True
+            Try
+                BindCore()
+            Finally
+                _binding = False
+            End Try
+            If Cm IsNot Nothing Then OnCmPosition(Nothing, Nothing)
+            RequestView()
+        End Sub
+
+        Private Sub BindCore()
             Unhook()
             Active = Nothing : ActiveCol = Nothing
             _byKey.Clear() : Order = New List(Of UltraGridRow) : Shown = New List(Of UltraGridRow)
             List = Nothing : Cm = Nothing
             If Source IsNot Nothing Then
-                If IsGrid AndAlso Host.BindingContext IsNot Nothing Then Cm = TryCast(Host.BindingContext(Source), CurrencyManager)
+                If IsGrid AndAlso Context() IsNot Nothing Then Cm = TryCast(Context()(Source), CurrencyManager)
                 List = If(Cm IsNot Nothing, Cm.List, TryCast(ListBindingHelper.GetList(Source), IList))
             End If
             Band.Columns.Sync(If(List Is Nothing, Nothing, ListBindingHelper.GetListItemProperties(List)))
@@ -79,8 +91,6 @@ Namespace Infragistics.Win.UltraWinGrid
             _dirty = True : EnsureBuilt()
             If List IsNot Nothing Then Fire(GridEventIds.InitializeLayout, New InitializeLayoutEventArgs(Layout))
             _colsDirty = True
-            If Cm IsNot Nothing Then OnCmPosition(Nothing, Nothing)
-            RequestView()
         End Sub
 
         Private Sub Hook()
@@ -95,10 +105,17 @@ Namespace Infragistics.Win.UltraWinGrid
             _list = Nothing : _cm = Nothing
         End Sub
 
+        ' The form's binding context, which the form's code uses too (a container between them may
+        ' have its own).
+        Private Function Context() As BindingContext
+            Dim f = Host.FindForm()
+            Return If(f IsNot Nothing, f.BindingContext, Host.BindingContext)
+        End Function
+
         ' A grid bound before it had a parent binds again to the form's CurrencyManager.
         Private Sub OnBindingContext(sender As Object, e As EventArgs)
-            If Source Is Nothing OrElse Host.BindingContext Is Nothing OrElse Initializing Then Return
-            Dim m = TryCast(Host.BindingContext(Source), CurrencyManager)
+            If _binding OrElse Source Is Nothing OrElse Context() Is Nothing OrElse Initializing Then Return
+            Dim m = TryCast(Context()(Source), CurrencyManager)
             If m Is Nothing OrElse m Is Cm Then Return
             Unhook() : Cm = m : List = m.List : Hook()
             _dirty = True : OnCmPosition(Nothing, Nothing)
@@ -263,14 +280,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             Active = r
             If r Is Nothing Then RequestCurrent() : Return True
-            If Cm IsNot Nothing AndAlso Not fromCm AndAlso r.ListIdx >= 0 Then
-                _cmSetting = True
-                Try
-                    Cm.Position = r.ListIdx
-                Finally
-                    _cmSetting = False
-                End Try
-            End If
+            If Not fromCm Then MoveCm(r)
             For Each x In Order
                 x.Sel = x Is r
             Next
@@ -280,11 +290,24 @@ Namespace Infragistics.Win.UltraWinGrid
             Return True
         End Function
 
+        ' The form's CurrencyManager follows the active row.
+        Private Sub MoveCm(r As UltraGridRow)
+            If Cm Is Nothing OrElse r.ListIdx < 0 Then Return
+            _cmSetting = True
+            Try
+                Cm.Position = r.ListIdx
+            Catch ex As Exception
+                ReportError(ex)
+            Finally
+                _cmSetting = False
+            End Try
+        End Sub
+
         Friend Property ActiveCell As UltraGridCell
             Get
                 EnsureBuilt()
                 If Active Is Nothing OrElse ActiveCol Is Nothing Then Return Nothing
-                Return Active.Cells(ActiveCol)
+                Return Active.Cells.ForColumn(ActiveCol)
             End Get
             Set(value As UltraGridCell)
                 If value Is Nothing Then ActiveCol = Nothing : Return
@@ -318,25 +341,25 @@ Namespace Infragistics.Win.UltraWinGrid
                 If r IsNot Active AndAlso d IsNot Nothing AndAlso Not d.IsNew Then d.EndEdit()
             Catch ex As Exception
                 If Not fromView Then Throw
-                ReportError(ex, r) : RefreshRow(r) : Return
+                ReportError(ex) : RefreshRow(r) : Return
             End Try
             If Not fromView Then RefreshRow(r)
-            Fire(GridEventIds.AfterCellUpdate, New CellEventArgs(r.Cells(c)))
+            Fire(GridEventIds.AfterCellUpdate, New CellEventArgs(r.Cells.ForColumn(c)))
         End Sub
 
         Friend Function CommitRow(r As UltraGridRow) As Boolean
             Dim d = If(r Is Nothing, Nothing, r.Drv)
             If d Is Nothing OrElse Not (d.IsEdit OrElse d.IsNew) Then Return True
-            Dim c As New CancelableRowEventArgs(r)
+            Dim c As New CancelableRowEventArgs
             Fire(GridEventIds.BeforeRowUpdate, c)
             If c.Cancel Then Return False
             Try
                 d.EndEdit()
             Catch ex As Exception
-                ReportError(ex, r)
+                ReportError(ex)
                 Return False
             End Try
-            Fire(GridEventIds.AfterRowUpdate, New RowEventArgs(r))
+            Fire(GridEventIds.AfterRowUpdate, New RowEventArgs)
             Return True
         End Function
 
@@ -349,8 +372,8 @@ Namespace Infragistics.Win.UltraWinGrid
             If r.ListIdx >= 0 Then RefreshRow(r)
         End Sub
 
-        Friend Sub ReportError(ex As Exception, r As UltraGridRow)
-            Dim e As New ErrorEventArgs(ex, r)
+        Friend Sub ReportError(ex As Exception)
+            Dim e As New ErrorEventArgs(ex)
             Fire(GridEventIds.Error, e)
             If Not e.Cancel Then MessageBox.Show(e.ErrorText, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Sub
@@ -358,7 +381,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Function AddNew() As UltraGridRow
             EnsureBuilt()
             If List Is Nothing Then Return Nothing
-            Dim b As New BeforeRowInsertEventArgs(Band)
+            Dim b As New BeforeRowInsertEventArgs
             Fire(GridEventIds.BeforeRowInsert, b)
             If b.Cancel Then Return Nothing
             EndViewEdit(False)
@@ -372,8 +395,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
             SetActive(r, True)
             RefreshRow(r)
-            Fire(GridEventIds.AfterRowInsert, New RowEventArgs(r))
+            Fire(GridEventIds.AfterRowInsert, New RowEventArgs)
             Return r
+        End Function
+
+        Private Function TryAddNew() As UltraGridRow
+            Try
+                Return AddNew()
+            Catch ex As Exception
+                ReportError(ex)
+                Return Nothing
+            End Try
         End Function
 
         Friend Sub DeleteSelected(prompt As Boolean)
@@ -406,10 +438,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case UltraGridAction.EnterEditMode : Return View.CurrentCell IsNot Nothing AndAlso View.BeginEdit(True)
                 Case UltraGridAction.CommitRow : EndViewEdit(False) : Return CommitRow(Active)
                 Case UltraGridAction.AboveCell, UltraGridAction.SelectPrevRowInAll : Return MoveRow(-1)
-                Case UltraGridAction.BelowCell, UltraGridAction.SelectNextRowInAll : Return MoveRow(1)
-                Case UltraGridAction.PrevCell, UltraGridAction.NextCell
-                    If View.IsCurrentCellInEditMode Then Return False
-                    Return MoveCell(If(a = UltraGridAction.PrevCell, -1, 1), False)
+                Case UltraGridAction.SelectNextRowInAll : Return MoveRow(1)
+                Case UltraGridAction.PrevCell : Return Not View.IsCurrentCellInEditMode AndAlso MoveCell(-1, False)
                 Case UltraGridAction.PrevCellByTab : Return MoveCell(-1, True)
                 Case UltraGridAction.NextCellByTab : Return MoveCell(1, True)
             End Select
@@ -531,7 +561,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If DeferView OrElse Updating > 0 Then Return
             If _colsDirty Then BuildColumns()
             If _viewDirty Then SyncView()
-            If _curDirty Then SyncCurrent()
+            If _curDirty Then SyncCurrent() : ShowSelection()
         End Sub
 
         Private Sub BeginViewEvent()
@@ -596,8 +626,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             Sync += 1
             Try
-                Dim mode = If(Eff(Function(o) o.CellClickAction) = CellClickAction.RowSelect, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.RowHeaderSelect)
-                If View.SelectionMode <> mode Then View.SelectionMode = mode
+                If View.SelectionMode <> DataGridViewSelectionMode.FullRowSelect Then View.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 Dim st = CType(Eff(Function(o) o.SelectTypeRow), SelectType)
                 View.MultiSelect = st = SelectType.Default OrElse st = SelectType.Extended
                 View.ReadOnly = Not CanUpdate
@@ -654,7 +683,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 View.Rows.Clear()
                 Dim vrs As New List(Of DataGridViewRow)
                 For Each r In Shown
-                    Dim vr As New DataGridViewRow
+                    Dim vr As New DataGridViewRow With {.Height = View.RowTemplate.Height}
                     vr.CreateCells(View)
                     For Each c In Band.Columns.Items
                         If c.View IsNot Nothing Then vr.Cells(c.View.Index).Value = ViewValue(r, c)
@@ -668,13 +697,12 @@ Namespace Infragistics.Win.UltraWinGrid
                     vr.DefaultCellStyle.BackColor = If(bc.IsEmpty, Color.LightYellow, bc)
                     vrs.Add(vr)
                 End If
-                View.Rows.AddRange(vrs.ToArray())
+                If View.Columns.Count > 0 Then View.Rows.AddRange(vrs.ToArray())
                 ApplyLooks()
             Finally
                 Sync -= 1
             End Try
-            ShowSelection()
-            SyncCurrent()
+            SyncCurrent() : ShowSelection()
         End Sub
 
         Private Sub SyncCurrent()
@@ -815,15 +843,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
                 ActiveCol = ColOfView(cc.ColumnIndex)
                 If r IsNot Nothing AndAlso r IsNot Active Then
-                    Active = r
-                    If Cm IsNot Nothing AndAlso r.ListIdx >= 0 Then
-                        _cmSetting = True
-                        Try
-                            Cm.Position = r.ListIdx
-                        Finally
-                            _cmSetting = False
-                        End Try
-                    End If
+                    Active = r : MoveCm(r)
                     Fire(GridEventIds.AfterRowActivate, EventArgs.Empty)
                 End If
             Finally
@@ -851,8 +871,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim v = FromView(c, View.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                 If r IsNot Nothing AndAlso Object.Equals(r.GetValue(c), v) Then Return
-                If r Is Nothing Then r = AddNew()
-                If r IsNot Nothing Then SetCellValue(r, c, v, True)
+                If r Is Nothing Then r = TryAddNew()
+                If r Is Nothing Then Return
+                SetCellValue(r, c, v, True)
+                If CType(Host, UltraGrid).UpdateMode = UpdateMode.OnCellChangeOrLostFocus Then CommitRow(r)
             Finally
                 EndViewEvent()
             End Try
@@ -862,7 +884,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim c = ColOfView(e.ColumnIndex)
             If Sync > 0 OrElse (RowOfView(e.RowIndex) Is Nothing AndAlso Not IsTemplate(e.RowIndex)) OrElse c Is Nothing OrElse View.IsCurrentCellInEditMode Then Return
             Dim a = If(c.CellClickAction <> CellClickAction.Default, c.CellClickAction, CType(Eff(Function(o) o.CellClickAction), CellClickAction))
-            If (a = CellClickAction.Edit OrElse a = CellClickAction.EditAndSelectText) AndAlso TypeOf c.View Is DataGridViewTextBoxColumn Then View.BeginEdit(a = CellClickAction.EditAndSelectText)
+            If (a = CellClickAction.Edit OrElse a = CellClickAction.EditAndSelectText) AndAlso (TypeOf c.View Is DataGridViewTextBoxColumn OrElse TypeOf c.View Is DataGridViewComboBoxColumn) Then View.BeginEdit(a = CellClickAction.EditAndSelectText)
         End Sub
 
         ' Check boxes are toggled here (the view keeps them read-only); buttons raise ClickCellButton.
@@ -873,10 +895,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 If TypeOf c.View Is DataGridViewCheckBoxColumn AndAlso c.Editable AndAlso CanUpdate Then
                     Dim v = Not CBool(View.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
-                    If r Is Nothing Then r = AddNew()
+                    If r Is Nothing Then r = TryAddNew()
                     If r IsNot Nothing Then SetCellValue(r, c, v)
                 ElseIf r IsNot Nothing AndAlso TypeOf c.View Is DataGridViewButtonColumn Then
-                    Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells(c)))
+                    Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells.ForColumn(c)))
                 End If
             Finally
                 EndViewEvent()
@@ -888,7 +910,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If Sync > 0 OrElse r Is Nothing Then Return
             BeginViewEvent()
             Try
-                Fire(GridEventIds.DoubleClickRow, New DoubleClickRowEventArgs(r))
+                Fire(GridEventIds.DoubleClickRow, New DoubleClickRowEventArgs)
             Finally
                 EndViewEvent()
             End Try
@@ -901,7 +923,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim d As New CellDataErrorEventArgs
                 Fire(GridEventIds.CellDataError, d)
-                If d.RaiseErrorEvent Then ReportError(If(e.Exception, New FormatException("Unable to update the data value.")), RowOfView(e.RowIndex))
+                ReportError(If(e.Exception, New FormatException("Unable to update the data value.")))
                 e.Cancel = d.StayInEditMode
                 If Not d.StayInEditMode Then View.CancelEdit()
             Finally
@@ -942,7 +964,6 @@ Namespace Infragistics.Win.UltraWinGrid
             If Sync > 0 OrElse c Is Nothing OrElse e.Button <> MouseButtons.Left OrElse a = HeaderClickAction.Select Then Return
             BeginViewEvent()
             Try
-                EndViewEdit(False)
                 Dim dir = If(c.SortIndicator = SortIndicator.Ascending, SortIndicator.Descending, SortIndicator.Ascending)
                 If Not (a = HeaderClickAction.SortMulti AndAlso (Control.ModifierKeys And Keys.Control) <> 0) Then
                     For Each x In Band.SortedColumns.Items.ToArray()
@@ -950,7 +971,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     Next
                 End If
                 c.SortIndicator = dir
-                Fire(GridEventIds.AfterSortChange, New BandEventArgs(Band))
+                Fire(GridEventIds.AfterSortChange, New BandEventArgs)
             Finally
                 EndViewEvent()
             End Try

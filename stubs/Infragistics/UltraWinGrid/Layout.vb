@@ -1,6 +1,7 @@
 ' Stand-in for the Infragistics grid layout objects: layout, band, columns, headers, overrides,
 ' column filters and sorted columns. Functional settings drive the grid; appearances are stored.
 Imports System.ComponentModel
+Imports System.Linq
 
 Namespace Infragistics.Win.UltraWinGrid
 
@@ -159,7 +160,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _rh
             End Get
             Set(value As Integer)
-                _rh = value : _c.ApplySettings()
+                _rh = value : _c.ApplySettings() : _c.RequestView()
             End Set
         End Property
         Public Property SelectTypeCell As SelectType
@@ -205,11 +206,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 If index <> 0 Then Throw New ArgumentOutOfRangeException(NameOf(index))
                 Return _b
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return 1
             End Get
         End Property
     End Class
@@ -273,9 +269,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return Items.Count
             End Get
         End Property
-        Public Function Exists(key As String) As Boolean
-            Return Find(key) IsNot Nothing
-        End Function
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Items.GetEnumerator()
         End Function
@@ -298,6 +291,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim ord = Order.FindAll(Function(c) Items.Contains(c))
             ord.AddRange(Items.FindAll(Function(c) Not ord.Contains(c)))
             Order = ord
+            Band.SortedColumns.Items.RemoveAll(Function(c) Not Items.Contains(c))
+            Band.ColumnFilters.Prune()
         End Sub
 
         Friend Sub Move(c As UltraGridColumn, pos As Integer)
@@ -325,7 +320,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property MaskDisplayMode As Object
         Public Property AllowRowSummaries As AllowRowSummaries
         Public Property ExcludeFromColumnChooser As ExcludeFromColumnChooser
-        Public Property CellAppearance As New Appearance
         Public ReadOnly Property Index As Integer
             Get
                 Return Idx
@@ -342,7 +336,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As Boolean)
                 _hidden = value
-                If View IsNot Nothing Then View.Visible = Not value
+                If View IsNot Nothing AndAlso View.Visible = value Then Band.Core.RequestColumns()
             End Set
         End Property
         Public Property Width As Integer
@@ -496,10 +490,15 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Friend Function Passes(r As UltraGridRow) As Boolean
             For Each f In _f.Values
-                If f.Column.Prop IsNot Nothing AndAlso Not f.Passes(r) Then Return False
+                If Not f.Passes(r) Then Return False
             Next
             Return True
         End Function
+        Friend Sub Prune()
+            For Each c In _f.Keys.Where(Function(k) Not _band.Columns.Items.Contains(k)).ToList()
+                _f.Remove(c)
+            Next
+        End Sub
     End Class
 
     Public Class ColumnFilter
@@ -548,11 +547,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub Clear()
             Items.Clear() : _c.Refilter()
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 
     Public Class SortedColumnsCollection
@@ -571,11 +565,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return Items.Count
             End Get
         End Property
-        Public Sub Clear()
-            For Each c In Items.ToArray()
-                c.SortIndicator = SortIndicator.None
-            Next
-        End Sub
     End Class
 
     Public Class SummarySettings

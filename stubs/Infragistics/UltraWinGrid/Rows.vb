@@ -76,11 +76,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
         Public Property Fixed As Boolean
-        Public ReadOnly Property ListObject As Object
-            Get
-                Return Item
-            End Get
-        End Property
         Public Sub CancelUpdate()
             Core.CancelRow(Me)
         End Sub
@@ -121,17 +116,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return ForColumn(_row.Core.Band.Columns(index))
             End Get
         End Property
-        Default Public ReadOnly Property Item(column As UltraGridColumn) As UltraGridCell
-            Get
-                Return ForColumn(column)
-            End Get
-        End Property
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _row.Core.Band.Columns.Count
-            End Get
-        End Property
-        Private Function ForColumn(c As UltraGridColumn) As UltraGridCell
+        Friend Function ForColumn(c As UltraGridColumn) As UltraGridCell
             Dim x As UltraGridCell = Nothing
             If Not _cells.TryGetValue(c, x) Then x = New UltraGridCell(_row, c) : _cells(c) = x
             Return x
@@ -143,7 +128,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(r As UltraGridRow, c As UltraGridColumn)
             _row = r : _col = c
         End Sub
-        Public ReadOnly Property Row As UltraGridRow
+        Friend ReadOnly Property Row As UltraGridRow
             Get
                 Return _row
             End Get
@@ -195,18 +180,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 If t IsNot Nothing Then t.SelectionLength = value
             End Set
         End Property
-        Public Property Activated As Boolean
-            Get
-                Return _row.Core.ActiveCell Is Me
-            End Get
-            Set(value As Boolean)
-                If value Then _row.Core.ActiveCell = Me
-            End Set
-        End Property
     End Class
 
     Public Class RowsCollection
-        Implements IEnumerable
         Private ReadOnly _c As GridCore
         Friend Sub New(c As GridCore)
             _c = c
@@ -242,10 +218,6 @@ Namespace Infragistics.Win.UltraWinGrid
             _c.EnsureBuilt()
             Return _c.Order.IndexOf(row)
         End Function
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            _c.EnsureBuilt()
-            Return _c.Order.ToArray().GetEnumerator()
-        End Function
     End Class
 
     Public Class Selected
@@ -256,7 +228,6 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class SelectedRowsCollection
-        Implements IEnumerable
         Private ReadOnly _c As GridCore
         Friend Sub New(c As GridCore)
             _c = c
@@ -281,14 +252,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
             _c.ShowSelection()
         End Sub
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List().GetEnumerator()
-        End Function
     End Class
 
-    ' Rows handed to BeforeRowsDeleted (the code reads e.Rows.Item(0) and e.Rows.Length).
+    ' Rows handed to BeforeRowsDeleted (the code reads e.Rows.Item(0)).
     Public Class RowsArrayProxy
-        Implements IEnumerable
         Private ReadOnly _r As UltraGridRow()
         Friend Sub New(r As UltraGridRow())
             _r = r
@@ -298,14 +265,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _r(index)
             End Get
         End Property
-        Public ReadOnly Property Length As Integer
-            Get
-                Return _r.Length
-            End Get
-        End Property
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _r.GetEnumerator()
-        End Function
     End Class
 
     Public Class GridEventManager
@@ -314,7 +273,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub SetEnabled(id As GridEventIds, enabled As Boolean)
             If enabled Then _off.Remove(id) Else _off.Add(id)
         End Sub
-        Public Function IsEnabled(id As GridEventIds) As Boolean
+        Friend Function IsEnabled(id As GridEventIds) As Boolean
             Return AllEventsEnabled AndAlso Not _off.Contains(id)
         End Function
     End Class
@@ -342,11 +301,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub Add(mapping As GridKeyActionMapping)
             Items.Add(mapping)
         End Sub
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Items.ToArray().GetEnumerator()
         End Function
@@ -366,42 +320,22 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class RowEventArgs
         Inherits EventArgs
-        Friend Sub New(r As UltraGridRow)
-            Row = r
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
     End Class
 
     Public Class CancelableRowEventArgs
         Inherits CancelEventArgs
-        Friend Sub New(r As UltraGridRow)
-            Row = r
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
     End Class
 
     Public Class RowSelectedEventArgs
         Inherits EventArgs
-        Friend Sub New(r As UltraGridRow)
-            Row = r
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
     End Class
 
     Public Class DoubleClickRowEventArgs
         Inherits EventArgs
-        Friend Sub New(r As UltraGridRow)
-            Row = r
-        End Sub
-        Public ReadOnly Property Row As UltraGridRow
     End Class
 
     Public Class BeforeRowInsertEventArgs
         Inherits CancelEventArgs
-        Friend Sub New(b As UltraGridBand)
-            Band = b
-        End Sub
-        Public ReadOnly Property Band As UltraGridBand
     End Class
 
     Public Class BeforeRowsDeletedEventArgs
@@ -410,7 +344,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Me.Rows = New RowsArrayProxy(rows) : DisplayPromptMsg = prompt
         End Sub
         Public ReadOnly Property Rows As RowsArrayProxy
-        Public Property DisplayPromptMsg As Boolean
+        Friend Property DisplayPromptMsg As Boolean
     End Class
 
     Public Class CellEventArgs
@@ -424,30 +358,23 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class CellDataErrorEventArgs
         Inherits EventArgs
         Public Property StayInEditMode As Boolean = True
-        Public Property RaiseErrorEvent As Boolean = True
-        Public Property RestoreOriginalValue As Boolean
     End Class
 
     Public Class BandEventArgs
         Inherits EventArgs
-        Friend Sub New(b As UltraGridBand)
-            Band = b
-        End Sub
-        Public ReadOnly Property Band As UltraGridBand
     End Class
 
     Public Class DataErrorInfo
-        Friend Sub New(ex As Exception, r As UltraGridRow)
-            Exception = ex : Row = r
+        Friend Sub New(ex As Exception)
+            Exception = ex
         End Sub
         Public ReadOnly Property Exception As Exception
-        Public ReadOnly Property Row As UltraGridRow
     End Class
 
     Public Class ErrorEventArgs
         Inherits CancelEventArgs
-        Friend Sub New(ex As Exception, r As UltraGridRow)
-            DataErrorInfo = New DataErrorInfo(ex, r) : ErrorText = ex.Message
+        Friend Sub New(ex As Exception)
+            DataErrorInfo = New DataErrorInfo(ex) : ErrorText = ex.Message
         End Sub
         Public ReadOnly Property DataErrorInfo As DataErrorInfo
         Public Property ErrorText As String

@@ -19,7 +19,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Event InitializeLayout(sender As Object, e As InitializeLayoutEventArgs)
         Public Event RowSelected(sender As Object, e As RowSelectedEventArgs)
         Public Event BeforeDropDown As CancelEventHandler
-        Public Event AfterDropDown As EventHandler
         Public Event AfterCloseUp As EventHandler
         Public Event ValueChanged As EventHandler
         Friend Event SourceChanged As EventHandler
@@ -64,7 +63,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim old = _value, r = Core.Active
                 _value = RowValue(r) : SetTextQuiet(RowText(r))
                 If Focused Then SelectAll()
-                RaiseEvent RowSelected(Me, New RowSelectedEventArgs(r))
+                RaiseEvent RowSelected(Me, New RowSelectedEventArgs)
                 If Not Same(old, _value) Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End If
         End Sub
@@ -171,7 +170,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function PerformAction(action As UltraComboAction) As Boolean
             Select Case action
                 Case UltraComboAction.Dropdown : DropDown()
-                Case UltraComboAction.CloseDropdown : CloseUp()
                 Case UltraComboAction.FirstRowInTheList
                     Core.EnsureBuilt()
                     If Core.Shown.Count > 0 Then Core.SetActive(Core.Shown(0))
@@ -237,7 +235,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _setting = False
             End Try
             _value = If(r IsNot Nothing, RowValue(r), fallback)
-            If r IsNot oldRow Then RaiseEvent RowSelected(Me, New RowSelectedEventArgs(r))
+            If r IsNot oldRow Then RaiseEvent RowSelected(Me, New RowSelectedEventArgs)
             If Not Same(old, _value) Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
@@ -349,7 +347,6 @@ Namespace Infragistics.Win.UltraWinGrid
             _grid.Visible = True : _grid.BringToFront()
             Core.ScrollIntoView(Core.Active)
             Focus()
-            RaiseEvent AfterDropDown(Me, EventArgs.Empty)
         End Sub
 
         Private Sub CloseUp()

@@ -138,7 +138,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Sub EndUpdate()
             Core.Updating = Math.Max(0, Core.Updating - 1)
-            Core.Flush()
+            Core.RequestView() : Core.Flush()
         End Sub
 
         Public Overrides Sub Refresh()
@@ -209,7 +209,7 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 w.WriteLine(String.Join(vbTab, cols.ConvertAll(Function(c) c.Header.Caption)))
                 For i = 0 To grid.Rows.Count - 1
                     Dim r = grid.Rows(i)
-                    If r.VisibleIndex >= 0 Then w.WriteLine(String.Join(vbTab, cols.ConvertAll(Function(c) r.Cells(c).Text)))
+                    If r.VisibleIndex >= 0 Then w.WriteLine(String.Join(vbTab, cols.ConvertAll(Function(c) r.Cells.ForColumn(c).Text)))
                 Next
             End Using
             Return Nothing

@@ -27,11 +27,6 @@ Namespace Infragistics.Win
             Items.Add(i)
             Return i
         End Function
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 
     <Flags()> Public Enum DrawPhase
@@ -51,13 +46,10 @@ Namespace Infragistics.Win
         Public Property Rect As Rectangle
     End Class
 
+    ' The grids never call draw filters, so no element is ever handed out to be drawn.
     Public Structure UIElementDrawParams
         Public Property Element As UIElement
-        Public Property Graphics As Graphics
-
         Public Sub DrawBorders(style As UIElementBorderStyle, sides As Border3DSide, rect As Rectangle)
-            If Graphics Is Nothing OrElse style = UIElementBorderStyle.None Then Return
-            ControlPaint.DrawBorder3D(Graphics, rect, Border3DStyle.Flat, sides)
         End Sub
     End Structure
 
