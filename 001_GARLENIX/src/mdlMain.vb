@@ -66,6 +66,10 @@ Module mdlMain
             ' This must run before any form or control is created, which is why it comes before
             ' the splash.
             Application.EnableVisualStyles()
+            ' .NET answers an exception that a handler lets escape with this dialog, and the user
+            ' can go on; Mono would end the program instead.
+            AddHandler Application.ThreadException, Sub(sender As Object, e As Threading.ThreadExceptionEventArgs) _
+                If New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort Then Application.Exit()
 
             ' On the primary screen the bounds start at 0,0, so Right and Bottom are the width and
             ' height. 1024 x 768 passes, while 1024 x 576 or 640 x 480 stops startup.
