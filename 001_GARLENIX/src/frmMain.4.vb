@@ -105,5 +105,4 @@ ErrHandler:
     End Sub
 
     Friend WithEvents PrtDialog As System.Windows.Forms.PrintDialog
-    Public VelroVioPrinter As System.Drawing.Printing.PrintDocument
 End Class

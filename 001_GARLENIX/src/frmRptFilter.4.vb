@@ -487,8 +487,8 @@ Partial Public Class frmRptFilter
         If frmMain.DefInstance.PrtDialog.PrinterSettings.Copies = 1 And frmMain.DefInstance.PrtDialog.PrinterSettings.PrinterName = tstrDevice Then
         Else
             gb_UserPrinter = True
-            frmMain.DefInstance.VelroVioPrinter.PrinterSettings = frmMain.DefInstance.PrtDialog.PrinterSettings
-            frmMain.DefInstance.VelroVioPrinter.PrinterSettings.Copies = frmMain.DefInstance.PrtDialog.PrinterSettings.Copies
+            VelroVioPrinter.PrinterSettings = frmMain.DefInstance.PrtDialog.PrinterSettings
+            VelroVioPrinter.PrinterSettings.Copies = frmMain.DefInstance.PrtDialog.PrinterSettings.Copies
         End If
 
         Try

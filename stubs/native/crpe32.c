@@ -22,7 +22,7 @@ typedef struct { short StructSize, flags[15]; } PEWindowOptions;
 
 enum { E_JOB = 501, E_ENGINE, E_INDEX, E_NAME, E_SIZE, E_OUTPUT, E_FILE, E_FULL, E_LOG };
 static const char *errtext[] = { "No error.", "Invalid print job number.", "The print engine is not open.",
-	"Index or handle out of range.", "No formula or subreport of that name.", "Wrong structure size.",
+	"Index or handle out of range.", "No subreport of that name.", "Wrong structure size.",
 	"No output destination has been chosen.", "Report file not found.", "Too many print jobs or report items.",
 	"Cannot write the print record." };
 
@@ -258,15 +258,18 @@ short PESetNthTableLocation(short job, short n, PETableLocation *loc)
 	return 1;
 }
 
-short PESetFormula(short job, char *name, char *text)
+short PESetFormula(short job, char *name, char *text)   /* a formula the report lacks is added */
 {
 	Job *j = J(job);
-	for (int i = 0; j && i < j->nfrm; i++)
-		if (!strcasecmp(j->frm[i].a, name)) {
-			set(&j->frm[i].b, text);
-			return 1;
-		}
-	return j ? fail(j, E_NAME) : 0;
+	int i = 0;
+	while (j && i < j->nfrm && strcasecmp(j->frm[i].a, name))
+		i++;
+	if (!j || i == MAXITEMS)
+		return j ? fail(j, E_FULL) : 0;
+	if (i == j->nfrm)
+		j->frm[j->nfrm++] = (Item){ dup(name), NULL, NULL };
+	set(&j->frm[i].b, text);
+	return 1;
 }
 
 short PEGetNFormulas(short job) { Job *j = J(job); return j ? j->nfrm : -1; }

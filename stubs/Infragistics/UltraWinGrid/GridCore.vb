@@ -86,12 +86,37 @@ Namespace Infragistics.Win.UltraWinGrid
                 If IsGrid AndAlso Context() IsNot Nothing Then Cm = TryCast(Context()(Source), CurrencyManager)
                 List = If(Cm IsNot Nothing, Cm.List, TryCast(ListBindingHelper.GetList(Source), IList))
             End If
-            Band.Columns.Sync(If(List Is Nothing, Nothing, ListBindingHelper.GetListItemProperties(List)))
+            Band.Columns.Sync(If(List Is Nothing, Nothing, If(ListBindingHelper.GetListItemType(List) Is GetType(String),
+                New PropertyDescriptorCollection({New ItemItself}), ListBindingHelper.GetListItemProperties(List))))
             Hook()
             _dirty = True : EnsureBuilt()
             If List IsNot Nothing Then Fire(GridEventIds.InitializeLayout, New InitializeLayoutEventArgs(Layout))
             _colsDirty = True
         End Sub
+
+        ' A list of strings shows each string in one column "Value" (not its Length).
+        Private Class ItemItself
+            Inherits PropertyDescriptor
+            Friend Sub New()
+                MyBase.New("Value", Nothing)
+            End Sub
+            Public Overrides Function GetValue(component As Object) As Object
+                Return component
+            End Function
+            Public Overrides ReadOnly Property PropertyType As Type = GetType(String)
+            Public Overrides ReadOnly Property ComponentType As Type = GetType(String)
+            Public Overrides ReadOnly Property IsReadOnly As Boolean = True
+            Public Overrides Function CanResetValue(component As Object) As Boolean
+                Return False
+            End Function
+            Public Overrides Sub ResetValue(component As Object)
+            End Sub
+            Public Overrides Sub SetValue(component As Object, value As Object)
+            End Sub
+            Public Overrides Function ShouldSerializeValue(component As Object) As Boolean
+                Return False
+            End Function
+        End Class
 
         Private Sub Hook()
             _list = TryCast(List, IBindingList) : _cm = Cm
