@@ -123,7 +123,7 @@ Public Class clsBQHRCreateNewSQLDB
             ' Only the password is stored encrypted, through gf_crypt with mode "E". Server,
             ' catalog and user name are stored as plain text. The user name and password are
             ' written even when Windows authentication was chosen.
-            oClsRegKey.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "SQLsaPwd", gf_crypt("E", "YOUR_CRYPT_KEY", _Pwd))
+            oClsRegKey.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "SQLsaPwd", gf_crypt("E", "BRINOMEX", _Pwd))
             ' CInt(True) is -1 and CInt(False) is 0, so the stored value is -1 for Windows
             ' authentication and 0 for SQL authentication.
             oClsRegKey.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "UseWinAuth", CInt(_bWindAuthentication))

@@ -338,7 +338,7 @@ Public Class frmSSDB
             MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "InitialCatalog", cmbDatabaseName.Text)
             MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "SQLsaID", txtUserID.Text)
             ' The password is written only in encrypted form, under the connection key.
-            MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "SQLsaPwd", gf_crypt("E", "BQESQL", txtPassword.Text))
+            MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "SQLsaPwd", gf_crypt("E", "BRINOMEX", txtPassword.Text))
             ' CInt(True) is -1 in Visual Basic, so this stores "-1" or "0".
             MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "UseWinAuth", CStr(CInt(chkUseWinAuth.Checked)))
         End If

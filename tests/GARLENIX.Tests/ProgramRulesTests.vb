@@ -10,13 +10,7 @@ Public Class ProgramRulesTests
         Assert.NotEqual("s3cret pass", stored)
         Assert.Equal("s3cret pass", DoDecrypt(stored))
         Assert.Equal("", DoDecrypt(Nothing))
-    End Sub
-
-    <Fact>
-    Public Sub CryptNeedsTheSameKeyBothWays()
-        Dim enc As String = CStr(gf_crypt("E", "BQESQL", "admin"))
-        Assert.Equal("admin", CStr(gf_crypt("D", "BQESQL", enc)))
-        Assert.NotEqual("admin", CStr(gf_crypt("D", "BRINOMEX", enc)))
+        Assert.NotEqual("s3cret pass", CStr(gf_crypt("D", "BQESQL", stored)))
     End Sub
 
     <Fact>
