@@ -117,7 +117,7 @@ Public Class clsBQHRCreateNewDB
     ''' Shows the startup wizard on the new datafile, then runs the imports the user chose from
     ''' the sister payroll datafile.
     ''' </summary>
-    Private Sub fp_RunStartupWizard()
+    Friend Sub fp_RunStartupWizard()
         Dim myConn As OleDbConnection = BQHRConnectionObject.BQHRConnection
         Dim wizard As New VelroVioHRStartupWizard.frmVelroVioHRStartupWizard(myConn, _sProvider, "BQHR08E")
         wizard.ShowDialog()
@@ -137,6 +137,9 @@ Public Class clsBQHRCreateNewDB
             If wizard.GetSickAndVackHour Then
                 Dim getSickVac As New BQToBQHRIntegration.clsGetSickVacfromBQ(myConn, connBQ)
             End If
+        Catch ex As Exception
+            ' E.g. usage rows for benefit types the new datafile's BenefitList does not hold yet.
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             connBQ.Close()
         End Try

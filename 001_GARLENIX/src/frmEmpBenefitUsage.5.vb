@@ -124,6 +124,7 @@ Partial Public Class frmEmpBenefitUsage
             End If
             cmbBenefitName.DataSource = Nothing
             da_BenefitUsage.Fill(ds_BenefitUsage, "BenefitUsage")
+            cmbBenefitName.DataSource = ds_BenefitUsage.Tables("BenefitList")
             ' A missing employee is checked first. Closing the picker without a choice exits
             ' before the usage grid is reset. Only a found employee recalculates totals.
             If myGetSickVacfromBQ.DoesEmpExist = BQToBQHRIntegration.clsGetSickVacfromBQ.EmployeeIDExist.NO Then

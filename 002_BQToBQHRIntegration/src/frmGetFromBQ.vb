@@ -11,8 +11,8 @@ Public Class frmGetFromBQ
     End Enum
 
     Public WithEvents grdEmployee As System.Windows.Forms.DataGridView
-    Private dtStart, dtEnd As System.Windows.Forms.DateTimePicker
-    Private optBoth, optVac, optSick As System.Windows.Forms.RadioButton
+    Friend dtStart, dtEnd As System.Windows.Forms.DateTimePicker
+    Friend optBoth, optVac, optSick As System.Windows.Forms.RadioButton
     Private WithEvents cmdOK, cmdCancel As System.Windows.Forms.Button
 
     Public EmployeeIDPassed As String = ""

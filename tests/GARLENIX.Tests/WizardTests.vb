@@ -1,0 +1,101 @@
+Imports System.Data.OleDb
+Imports GARLENIX
+Imports VelroVioHRStartupWizard
+
+''' <summary>Part 003: the startup wizard that follows the creation of a company datafile.</summary>
+Public Class WizardTests
+
+    ''' <summary>Once the wizard is up (modal), runs the user's steps on it from a timer tick.</summary>
+    Private Shared Sub WhenShown(ByVal steps As Action(Of frmVelroVioHRStartupWizard))
+        Dim tick As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tick.Tick, Sub()
+                                  Dim w As frmVelroVioHRStartupWizard = Application.OpenForms.OfType(Of frmVelroVioHRStartupWizard)().FirstOrDefault()
+                                  If w Is Nothing OrElse Not w.Visible Then Return
+                                  tick.Stop()
+                                  steps(w)
+                              End Sub
+        tick.Start()
+    End Sub
+
+    ''' <summary>Clicks the toolbar button of the tool with this key.</summary>
+    Private Shared Function Tool(ByVal parent As Control, ByVal key As String) As Boolean
+        For Each c As Control In parent.Controls
+            For Each item As ToolStripItem In If(TryCast(c, ToolStrip)?.Items, New ToolStripItemCollection(New ToolStrip, {}))
+                If TypeOf item.Tag Is Infragistics.Win.UltraWinToolbars.ToolBase AndAlso CType(item.Tag, Infragistics.Win.UltraWinToolbars.ToolBase).Key = key Then item.PerformClick() : Return True
+            Next
+            If Tool(c, key) Then Return True
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub WizardSavesTheCompanyAndSettingsThenImportsTheChosenEmployees()
+        NewDatafile()
+        Using bq As OleDbConnection = IntegrationTests.NewSisterDatafile()
+            WhenShown(Sub(w)
+                          Tool(w, "kNext")
+                          w.txtCompanyName.Text = "Acme Widgets"
+                          Tool(w, "kNext")
+                          Tool(w, "kNext")
+                          w.optGetEmployesYes.Checked = True
+                          Tool(w, "kNext")
+                          Tool(w, "kFinish")
+                      End Sub)
+            Call New clsBQHRCreateNewDB("JET").fp_RunStartupWizard()
+        End Using
+        Assert.Equal("Acme Widgets", Scalar("SELECT CoName FROM BQHRCompany"))
+        Assert.Equal("True", Scalar("SELECT ParamValue FROM BQHRSettings WHERE ParamName = 'REMINDER_WEEKLY'"))
+        Assert.Equal("100", Scalar("SELECT ParamValue FROM BQHRSettings WHERE ParamName = 'MISC_AUTO_RUNS'"))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM BQLicense")))
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM Emp")))
+    End Sub
+
+    <Fact>
+    Public Sub ATypedLicenceKeyIsRefusedAndTheUserStaysOnItsPanel()
+        NewDatafile()
+        Dim shown As New List(Of String), panel As String = ""
+        WhenShown(Sub(w)
+                      Tool(w, "kNext")
+                      w.txtCompanyName.Text = "Acme Widgets"
+                      Tool(w, "kNext")
+                      w.mtxtLicenceKey.Text = "ABCD1234EFGH5678"
+                      Using answers As New DialogAnswers("OK")
+                          Tool(w, "kNext")
+                          shown.AddRange(answers.Shown)
+                      End Using
+                      panel = w.utcVelroVioHRStartUpWizard.SelectedTab.Key
+                      w.mtxtLicenceKey.Text = ""
+                      Tool(w, "kNext")
+                      Tool(w, "kNext")
+                      Tool(w, "kFinish")
+                  End Sub)
+        Call New clsBQHRCreateNewDB("JET").fp_RunStartupWizard()
+        Assert.Contains(shown, Function(s) s.Contains("Invalid License Key"))
+        Assert.Equal("tpLicensingAndRegistration", panel)
+        Assert.Equal("Acme Widgets", Scalar("SELECT CoName FROM BQHRCompany"))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM BQLicense")))
+    End Sub
+
+    <Fact>
+    Public Sub ChosenImportsWithoutASisterDatafileAreReported()
+        NewDatafile()
+        Environment.SetEnvironmentVariable("BQ90_DATAFILE", Nothing)
+        gs_BQConnectString = Nothing
+        Dim answers As DialogAnswers = Nothing
+        WhenShown(Sub(w)
+                      Tool(w, "kNext")
+                      w.txtCompanyName.Text = "Acme Widgets"
+                      Tool(w, "kNext")
+                      Tool(w, "kNext")
+                      w.optGetVacAndSickYes.Checked = True
+                      Tool(w, "kNext")
+                      answers = New DialogAnswers("OK")
+                      Tool(w, "kFinish")
+                  End Sub)
+        Call New clsBQHRCreateNewDB("JET").fp_RunStartupWizard()
+        answers.Dispose()
+        Assert.Contains(answers.Shown, Function(s) s.Contains("No VelroVio Datafile found"))
+        Assert.Equal("Acme Widgets", Scalar("SELECT CoName FROM BQHRCompany"))
+    End Sub
+
+End Class
