@@ -22,6 +22,7 @@ Public Class clsBQHRCreateNewDB
             frmSQL.fromOpen = False
             frmSQL.ShowDialog()
             fp_Reconnect()
+            fp_ShowInMain()
             Return 0
         End If
 
@@ -46,6 +47,7 @@ Public Class clsBQHRCreateNewDB
         fp_Reconnect()
         ' The first-run interview follows a datafile the user has just made.
         If bAsk Then fp_RunStartupWizard()
+        fp_ShowInMain()
         Return 0
     End Function
 
@@ -55,6 +57,7 @@ Public Class clsBQHRCreateNewDB
             frmSQL.fromOpen = True
             frmSQL.ShowDialog()
             fp_Reconnect()
+            fp_ShowInMain()
             Return 0
         End If
 
@@ -90,6 +93,7 @@ Public Class clsBQHRCreateNewDB
         VoReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "Database", fd.FileName)
         VoReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "PWD", gf_doEncrypt(sPwd))
         fp_Reconnect()
+        fp_ShowInMain()
         Return 0
     End Function
 
@@ -102,6 +106,24 @@ Public Class clsBQHRCreateNewDB
         Try
             BQHRConnectionObject.BQHRConnection.Close()
         Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' From the File menu the main window then lists the datafile's employees and shows its company
+    ''' and path, as File › Open Sample Company does.
+    ''' </summary>
+    Private Sub fp_ShowInMain()
+        If Not CalledFromFile Then Exit Sub
+        Try
+            With frmMain.DefInstance
+                .selEmpCmd.Connection = BQHRConnectionObject.BQHRConnection
+                ds_G_Emp.Tables("Employee").Clear()
+                .da_G_Emp.Fill(ds_G_Emp, "Employee")
+                .sbfrmMain.Panels(1).Text = BQHRTimeLock.gs_CoName & " " & BQHRConnectionObject.sBQHRDBPath
+            End With
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

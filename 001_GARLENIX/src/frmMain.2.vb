@@ -131,6 +131,8 @@ Partial Public Class frmMain
             ' computed above.
             If myReg.gf_GetRegSetting("State", "0") <> "2" Then
                 Me.WindowState = System.Windows.Forms.FormWindowState.Normal
+                ' The bounds are placed here; Mono would centre the form again after Load.
+                Me.StartPosition = FormStartPosition.Manual
                 Me.SetBounds(lnMainLeft, lnMainTop, lnMainWidth, lnMainHeight)
                 System.Windows.Forms.Application.DoEvents()
             Else

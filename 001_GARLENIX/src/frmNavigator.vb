@@ -382,31 +382,38 @@ Public Class frmNavigator
     End Sub
 
     Private Sub lnk1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnk1.LinkClicked
+        ' No browser opens on every system; a link that cannot open does nothing.
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http:\\www.hrsuite.example")
         Process.Start(psi)
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http://www.hrsuite.example/Support.asp")
         Process.Start(psi)
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http://www.hrsuite.example/ProductPages/products.asp")
         Process.Start(psi)
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http://www.hrsuite.example/Consulting/Consulting.htm")
         Process.Start(psi)
     End Sub
 
     Private Sub LinkLabel4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http://www.vendor.example/Trainingportal/traininglist.aspx")
         Process.Start(psi)
     End Sub
 
     Private Sub LinkLabel5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
+        On Error Resume Next
         Dim psi As New ProcessStartInfo("http://www.vendor.example/ProductPages/HR.htm")
         Process.Start(psi)
     End Sub

@@ -302,6 +302,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return _pos
             End Get
             Set(v As DockedPosition)
+                If v = _pos Then Return
                 _pos = v
                 If Manager IsNot Nothing Then Manager.Place(Me)
             End Set

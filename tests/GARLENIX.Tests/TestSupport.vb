@@ -25,6 +25,49 @@ Public Module TestSupport
         Return cmd.ExecuteScalar()
     End Function
 
+    ''' <summary>Clicks the menu or toolbar item a form's toolbars manager made for a tool, as a user does.</summary>
+    Public Sub ClickTool(ByVal owner As Control, ByVal key As String, Optional ByVal menu As String = Nothing)
+        Dim item As ToolStripItem = FindTool(owner, key, menu)
+        Assert.NotNull(item)
+        item.PerformClick()
+    End Sub
+
+    Private Function FindTool(ByVal c As Control, ByVal key As String, ByVal menu As String) As ToolStripItem
+        If TypeOf c Is ToolStrip Then
+            Dim found As ToolStripItem = FindTool(CType(c, ToolStrip).Items, key, menu)
+            If found IsNot Nothing Then Return found
+        End If
+        For Each child As Control In c.Controls
+            Dim found As ToolStripItem = FindTool(child, key, menu)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Function FindTool(ByVal items As ToolStripItemCollection, ByVal key As String, ByVal menu As String) As ToolStripItem
+        For Each item As ToolStripItem In items
+            Dim tool = TryCast(item.Tag, Infragistics.Win.UltraWinToolbars.ToolBase)
+            If tool IsNot Nothing AndAlso tool.Key = key AndAlso (menu Is Nothing OrElse (tool.OwningMenu IsNot Nothing AndAlso CType(tool.OwningMenu, Infragistics.Win.UltraWinToolbars.ToolBase).Key = menu)) Then Return item
+            If TypeOf item Is ToolStripDropDownItem Then
+                Dim found As ToolStripItem = FindTool(CType(item, ToolStripDropDownItem).DropDownItems, key, menu)
+                If found IsNot Nothing Then Return found
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Raises a control's click the way a user's click does (also for labels and links).</summary>
+    Public Sub ClickControl(ByVal c As Control)
+        If TypeOf c Is Button Then
+            CType(c, Button).PerformClick()
+        ElseIf TypeOf c Is LinkLabel Then
+            Dim link = CType(c, LinkLabel)
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        Else
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        End If
+    End Sub
+
 End Module
 
 ''' <summary>
@@ -51,14 +94,41 @@ Public Class DialogAnswers
             Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Shown.Add(f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f))))
             Dim answer As String = If(answers.Count > 0, answers.Dequeue(), "OK")
+            ' "text:..." types into the dialog's text box (an InputBox) and takes OK.
+            If answer.StartsWith("text:") Then
+                For Each c As Control In f.Controls
+                    If TypeOf c Is TextBox Then c.Text = answer.Substring(5)
+                Next
+                answer = "OK"
+            End If
+            ' A control's name (a form's image button or link) is clicked wherever it sits.
+            Dim named() As Control = f.Controls.Find(answer, True)
+            If named.Length > 0 Then
+                ClickControl(named(0))
+                Exit Sub
+            End If
             For Each c As Control In f.Controls
                 If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = answer Then
                     CType(c, Button).PerformClick()
                     Exit Sub
                 End If
             Next
+            ' "type:..." types into every text and combo box (a file name, a login) and takes the default
+            ' button once this tick is over, so that a message it shows is answered too.
+            If answer.StartsWith("type:") Then
+                TypeInto(f, answer.Substring(5))
+                f.BeginInvoke(New MethodInvoker(AddressOf CType(f.AcceptButton, Button).PerformClick))
+                Exit Sub
+            End If
             f.Close()
             Exit Sub
+        Next
+    End Sub
+
+    Private Shared Sub TypeInto(ByVal c As Control, ByVal text As String)
+        If TypeOf c Is TextBox OrElse TypeOf c Is ComboBox Then c.Text = text
+        For Each child As Control In c.Controls
+            TypeInto(child, text)
         Next
     End Sub
 
