@@ -113,8 +113,22 @@ Public Class DialogAnswers
                     Exit Sub
                 End If
             Next
+            ' "type:..." types into every text and combo box (a file name, a login) and takes the default
+            ' button once this tick is over, so that a message it shows is answered too.
+            If answer.StartsWith("type:") Then
+                TypeInto(f, answer.Substring(5))
+                f.BeginInvoke(New MethodInvoker(AddressOf CType(f.AcceptButton, Button).PerformClick))
+                Exit Sub
+            End If
             f.Close()
             Exit Sub
+        Next
+    End Sub
+
+    Private Shared Sub TypeInto(ByVal c As Control, ByVal text As String)
+        If TypeOf c Is TextBox OrElse TypeOf c Is ComboBox Then c.Text = text
+        For Each child As Control In c.Controls
+            TypeInto(child, text)
         Next
     End Sub
 
