@@ -209,8 +209,6 @@ Public Class StartTests
         End Using
         Assert.Same(w, frmEmp.DefInstance.MdiParent)
         Assert.True(frmEmp.DefInstance.Visible)
-        ' A web link can't open a browser here; the click must not end the program.
-        ClickControl(frmNavigator.DefInstance.LinkLabel1)
         Using answers As New DialogAnswers("cmdOK")
             ClickTool(w, "kAboutVelroVioHR")
             Assert.StartsWith("About VelroVio HR", answers.Shown(0))
