@@ -16,7 +16,6 @@ Public Class frmCompany
     Dim fi_updateclick As Integer
 
     Dim dAdapterCo As OleDb.OleDbDataAdapter
-    Dim dAdapterLic As OleDb.OleDbDataAdapter
     Dim cmdBldr As OleDb.OleDbCommandBuilder
     Dim cmdBldrLic As OleDb.OleDbCommandBuilder
 
@@ -548,7 +547,6 @@ Public Class frmCompany
 
         Try
             dAdapterCo = Nothing
-            dAdapterLic = Nothing
             cmdBldr = Nothing
             cmdBldrLic = Nothing
             dsCompany = Nothing
@@ -691,7 +689,7 @@ Public Class frmCompany
         Cursor.Current = Cursors.WaitCursor
         Try
             ' Every finished grid row is saved at once through daMyLicKey; failures are ignored.
-            dAdapterLic.Update(dsCompany.Tables("Lic"))
+            daMyLicKey.Update(dsCompany.Tables("Lic"))
 
         Catch ex As Exception
 
@@ -886,7 +884,7 @@ Public Class frmCompany
     End Sub
 #End Region
 #Region "LogoPic_Click"
-    Private Sub LogoPic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub LogoPic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles logopic.Click
         CmdChange_Click()
     End Sub
 #End Region

@@ -483,7 +483,7 @@ Public Class frmJournalStatus
         End If
 
     End Sub
-    Private Sub da_JournalStatus_RowUpdating(ByVal sender As System.Object, ByVal e As System.Data.OleDb.OleDbRowUpdatingEventArgs)
+    Private Sub da_JournalStatus_RowUpdating(ByVal sender As System.Object, ByVal e As System.Data.OleDb.OleDbRowUpdatingEventArgs) Handles da_JournalStatus.RowUpdating
 
         If fb_delete <> True Then
             If e.Row.Item("StatusName").ToString.Trim = "" Or e.Row.Item("StatusName") Is System.DBNull.Value Then

@@ -411,7 +411,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub DeleteSelected(prompt As Boolean)
             EnsureBuilt()
             Dim sel = Order.FindAll(Function(r) r.Sel)
-            If sel.Count = 0 OrElse Eff(Function(o) o.AllowDelete) = DefaultableBoolean.False Then Return
+            ' AllowDelete keeps the user's Delete key off; the screens' own Delete tools still delete through this.
+            If sel.Count = 0 Then Return
             Dim e As New BeforeRowsDeletedEventArgs(sel.ToArray(), prompt)
             Fire(GridEventIds.BeforeRowsDeleted, e)
             If e.Cancel Then Return
@@ -882,6 +883,8 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub OnViewClick(sender As Object, e As DataGridViewCellEventArgs)
             Dim c = ColOfView(e.ColumnIndex)
+            ' A click on the view's current cell moves no current cell, yet makes it the active cell.
+            If Sync = 0 AndAlso c IsNot Nothing AndAlso Active IsNot Nothing AndAlso RowOfView(e.RowIndex) Is Active Then ActiveCol = c
             If Sync > 0 OrElse (RowOfView(e.RowIndex) Is Nothing AndAlso Not IsTemplate(e.RowIndex)) OrElse c Is Nothing OrElse View.IsCurrentCellInEditMode Then Return
             Dim a = If(c.CellClickAction <> CellClickAction.Default, c.CellClickAction, CType(Eff(Function(o) o.CellClickAction), CellClickAction))
             If (a = CellClickAction.Edit OrElse a = CellClickAction.EditAndSelectText) AndAlso (TypeOf c.View Is DataGridViewTextBoxColumn OrElse TypeOf c.View Is DataGridViewComboBoxColumn) Then View.BeginEdit(a = CellClickAction.EditAndSelectText)

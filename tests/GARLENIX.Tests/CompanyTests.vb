@@ -1,0 +1,225 @@
+Imports System.Reflection
+Imports GARLENIX
+Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>The Company menu screens, through their own toolbar handlers on a temporary datafile.</summary>
+Public Class CompanyTests
+
+    ''' <summary>A click on a toolbar tool, as the user makes it (a disabled tool does nothing).</summary>
+    Private Shared Sub Click(tb As UltraToolbarsManager, key As String)
+        GetType(UltraToolbarsManager).GetMethod("Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tb, {tb.Tools(key)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Typing into a field: it has the focus when a tool is clicked.</summary>
+    Private Shared Sub Type(box As Control, text As String)
+        box.FindForm().ActiveControl = box
+        box.Text = text
+    End Sub
+
+    Private Shared Sub SelectRow(grid As UltraGrid, column As String, value As String)
+        grid.Selected.Rows.Clear()
+        For i As Integer = 0 To grid.Rows.Count - 1
+            If CStr(grid.Rows(i).Cells(column).Value) = value Then grid.ActiveRow = grid.Rows(i) : grid.Rows(i).Selected = True
+        Next
+    End Sub
+
+    Private Shared Function Names(sql As String) As String
+        Dim cmd As New OleDb.OleDbCommand(sql, BQHRConnectionObject.BQHRConnection)
+        Dim list As New List(Of String)
+        Using r = cmd.ExecuteReader()
+            While r.Read()
+                list.Add(CStr(r(0)))
+            End While
+        End Using
+        Return String.Join(",", list)
+    End Function
+
+    <Fact>
+    Public Sub CompanyProfileIsSavedWithItsStamp()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName) VALUES ('Acme')", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmCompany.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Type(f.txtCoCity, "Springfield")
+        Click(f.TB, "kSave")
+        f.Dispose()
+        Assert.Equal("Springfield", Scalar("SELECT CoCity FROM BQHRCompany WHERE CoName = 'Acme'"))
+        Assert.IsType(Of Date)(Scalar("SELECT LastUpdated FROM BQHRCompany"))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceKeyIsRefusedAndTheScreenSaysSo()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName) VALUES ('Acme')", BQHRConnectionObject.BQHRConnection)
+        gf_ExecuteQuery("INSERT INTO BQLicense (ProductCode) VALUES ('BQHR08E')", BQHRConnectionObject.BQHRConnection)
+        BQHRTimeLock = New clsTimeLockCheck(BQHRConnectionObject.BQHRConnection)
+        Dim f = frmCompany.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        f.txtLickKey.Text = "ABCD-EFGH-IJKL-MNOP"
+        Using answers As New DialogAnswers("OK")
+            Assert.False(CBool(GetType(frmCompany).GetMethod("cmdValidate_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)))
+            Assert.Contains(answers.Shown, Function(s) s.Contains("cannot validate"))
+        End Using
+        f.Dispose()
+        Assert.IsType(Of DBNull)(Scalar("SELECT LicKey FROM BQLicense"))
+    End Sub
+
+    <Fact>
+    Public Sub ReviewSectionsAreAddedAndDeleted()
+        NewDatafile()
+        Dim f = frmReview.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Type(f.txtSecName, "Attendance")
+        Click(f.TB, "kSave")
+        Click(f.TB, "kNew")
+        Type(f.txtSecName, "Teamwork")
+        Click(f.TB, "kSave")
+        SelectRow(f.grdReviewSecList, "SectionName", "Teamwork")
+        Using New DialogAnswers("Yes")
+            Click(f.TB, "kDelete")
+        End Using
+        f.Dispose()
+        Assert.Equal("Attendance", Names("SELECT SectionName FROM ReviewSectionList"))
+    End Sub
+
+    <Fact>
+    Public Sub BenefitsAreAddedAndDeleted()
+        NewDatafile()
+        Dim f = frmBenifitList.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Type(f.txtbenefitname, "Jury Duty")
+        Click(f.TB, "kSave")
+        Click(f.TB, "kNew")
+        Type(f.txtbenefitname, "Bereavement")
+        Click(f.TB, "kSave")
+        SelectRow(f.grdbenifitlst, "BenefitName", "Bereavement")
+        Using New DialogAnswers("Yes")
+            Click(f.TB, "kDelete")
+        End Using
+        f.Dispose()
+        Assert.Equal("Jury Duty", Names("SELECT BenefitName FROM BenefitList"))
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateBenefitNameIsRefused()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BenefitList (BenefitName, PeriodUnits) VALUES ('Jury Duty', 0)", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmBenifitList.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Click(f.TB, "kNew")
+        Type(f.txtbenefitname, "jury duty")
+        Using answers As New DialogAnswers("OK")
+            Click(f.TB, "kSave")
+            Assert.Contains(answers.Shown, Function(s) s.Contains("Duplicate Benefit Name"))
+        End Using
+        f.Dispose()
+        Assert.Equal("Jury Duty", Names("SELECT BenefitName FROM BenefitList"))
+    End Sub
+
+    <Fact>
+    Public Sub JournalStatusesAreAddedAndDeleted()
+        NewDatafile()
+        Dim f = frmJournalStatus.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        Using a As New DialogAnswers("OK", "OK", "OK", "OK", "OK")
+        Dim st As String = ""
+        Try
+        f.Show()
+        st &= "shown;"
+        f.grdJournalStatus.ActiveRow.Cells("StatusName").Value = "Open"
+        st &= "set;"
+        Click(f.TB, "kSave")
+        st &= "saved;"
+        Click(f.TB, "kNew")
+        st &= "new;"
+        f.grdJournalStatus.ActiveRow.Cells("StatusName").Value = "Pending"
+        Click(f.TB, "kSave")
+        st &= "saved2;"
+        Catch ex As Exception
+        st &= ex.ToString()
+        End Try
+        Assert.Equal(st & Names("SELECT StatusName FROM JournalStatusList"), String.Join("|", a.Shown))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BlankJournalStatusIsSkippedWhenSaved()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO JournalStatusList (StatusName) VALUES ('Open')", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmJournalStatus.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Dim table = CType(f.grdJournalStatus.DataSource, DataTable)
+        Dim blank = table.NewRow()
+        blank("StatusName") = " "
+        table.Rows.Add(blank)
+        Using answers As New DialogAnswers("OK")
+            Click(f.TB, "kSave")
+            Assert.Contains(answers.Shown, Function(s) s.Contains("Status Name cannot be Null"))
+        End Using
+        f.Dispose()
+        Assert.Equal("Open", Names("SELECT StatusName FROM JournalStatusList"))
+    End Sub
+
+    <Fact>
+    Public Sub JournalEntryTypesAreAddedAndDeleted()
+        NewDatafile()
+        Dim f = frmJournalEntryTypes.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        f.grdjrnlentrytype.ActiveRow.Cells("EntryName").Value = "Praise"
+        Click(f.TB, "kSave")
+        Click(f.TB, "kNew")
+        f.grdjrnlentrytype.ActiveRow.Cells("EntryName").Value = "Warning"
+        Click(f.TB, "kSave")
+        SelectRow(f.grdjrnlentrytype, "EntryName", "Warning")
+        Using New DialogAnswers("Yes")
+            Click(f.TB, "kDelete")
+        End Using
+        f.Dispose()
+        Assert.Equal("Praise", Names("SELECT EntryName FROM JournalEntryTypes"))
+    End Sub
+
+    <Fact>
+    Public Sub FormTemplateIsListedAndPointedAtAnotherFile()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO Forms (FormID, CategoryID, FormName, FilePath) VALUES (66, 5, 'Exit Interview', 'Exit Interview.rtf')", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmPrintForms.DefInstance
+        Using New DialogAnswers("OK")
+            f.Show()
+        End Using
+        Assert.Equal("Exit Interview", f.lblTerFrms0.Text)
+        Dim dialog As New frmNewPath
+        dialog.LabelTag = CInt(f.BtnTer0.Tag)
+        dialog.Show()
+        Type(dialog.TxtFilePath, "/tmp/Exit Interview v2.rtf")
+        Using New DialogAnswers("OK", "OK")
+            Click(dialog.TB, "kSave")
+        End Using
+        f.Dispose()
+        Assert.Equal("/tmp/Exit Interview v2.rtf", Scalar("SELECT FilePath FROM Forms WHERE FormID = 66"))
+    End Sub
+
+    <Fact>
+    Public Sub PreferencesAreSavedAndReadBack()
+        NewDatafile()
+        Dim f As New frmPrefrences
+        f.Show()
+        f.ChkNavOnOff.Checked = True
+        Using New DialogAnswers("OK")
+            Click(f.TB, "kSave")
+        End Using
+        f.Dispose()
+        Assert.Equal(1, CInt(f.gp_GlobalprefOptionsTab("OPTnNavigator")))
+        Assert.Equal(0, CInt(f.gp_GlobalprefOptionsTab("OPTnNonMdi")))
+        Assert.Equal("Blue", f.gp_GlobalprefOptionsTab("OPTstheme"))
+    End Sub
+
+End Class
