@@ -18,6 +18,12 @@ Public Class CompanyTests
         box.Text = text
     End Sub
 
+    ''' <summary>A value entered in the active row's cell (its editor closed first).</summary>
+    Private Shared Sub Enter(grid As UltraGrid, column As String, value As String)
+        grid.PerformAction(UltraGridAction.ExitEditMode)
+        grid.ActiveRow.Cells(column).Value = value
+    End Sub
+
     Private Shared Sub SelectRow(grid As UltraGrid, column As String, value As String)
         grid.Selected.Rows.Clear()
         For i As Integer = 0 To grid.Rows.Count - 1
@@ -128,25 +134,18 @@ Public Class CompanyTests
         NewDatafile()
         Dim f = frmJournalStatus.DefInstance
         f.setConnection = BQHRConnectionObject.BQHRConnection
-        Using a As New DialogAnswers("OK", "OK", "OK", "OK", "OK")
-        Dim st As String = ""
-        Try
         f.Show()
-        st &= "shown;"
-        f.grdJournalStatus.ActiveRow.Cells("StatusName").Value = "Open"
-        st &= "set;"
+        Enter(f.grdJournalStatus, "StatusName", "Open")
         Click(f.TB, "kSave")
-        st &= "saved;"
         Click(f.TB, "kNew")
-        st &= "new;"
-        f.grdJournalStatus.ActiveRow.Cells("StatusName").Value = "Pending"
+        Enter(f.grdJournalStatus, "StatusName", "Pending")
         Click(f.TB, "kSave")
-        st &= "saved2;"
-        Catch ex As Exception
-        st &= ex.ToString()
-        End Try
-        Assert.Equal(st & Names("SELECT StatusName FROM JournalStatusList"), String.Join("|", a.Shown))
+        SelectRow(f.grdJournalStatus, "StatusName", "Pending")
+        Using New DialogAnswers("Yes")
+            Click(f.TB, "kDelete")
         End Using
+        f.Dispose()
+        Assert.Equal("Open", Names("SELECT StatusName FROM JournalStatusList"))
     End Sub
 
     <Fact>
@@ -174,10 +173,12 @@ Public Class CompanyTests
         Dim f = frmJournalEntryTypes.DefInstance
         f.setConnection = BQHRConnectionObject.BQHRConnection
         f.Show()
-        f.grdjrnlentrytype.ActiveRow.Cells("EntryName").Value = "Praise"
+        Enter(f.grdjrnlentrytype, "EntryName", "Praise")
         Click(f.TB, "kSave")
-        Click(f.TB, "kNew")
-        f.grdjrnlentrytype.ActiveRow.Cells("EntryName").Value = "Warning"
+        Using New DialogAnswers("OK")
+            Click(f.TB, "kNew")
+        End Using
+        Enter(f.grdjrnlentrytype, "EntryName", "Warning")
         Click(f.TB, "kSave")
         SelectRow(f.grdjrnlentrytype, "EntryName", "Warning")
         Using New DialogAnswers("Yes")
