@@ -8,7 +8,7 @@ Public Class CompanyTests
 
     ''' <summary>A click on a toolbar tool, as the user makes it (a disabled tool does nothing).</summary>
     Private Shared Sub Click(tb As UltraToolbarsManager, key As String)
-        GetType(UltraToolbarsManager).GetMethod("Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tb, {tb.Tools(key)})
+        ClickTool(tb.DockWithinContainer, key)
         Application.DoEvents()
     End Sub
 
