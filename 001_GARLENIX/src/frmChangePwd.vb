@@ -585,7 +585,7 @@ Public Class frmChangePwd
 #Region "Control Event Procedures"
 
 
-    Private Sub cmbEmpId_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmbEmpId_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles cmbEmpId.KeyDown
         gp_ddkeyup(eventArgs, cmbEmpId, True)
 
     End Sub

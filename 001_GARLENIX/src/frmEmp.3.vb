@@ -363,9 +363,10 @@ Partial Public Class frmEmp
 
     Public Sub gp_subSetCurrencyToDecimal(ByVal sender As Object, ByVal cEvent As System.Windows.Forms.ConvertEventArgs)
         Try
-            ' Only conversions back to a Decimal column are rewritten; a DBNull value is passed
-            ' through unchanged.
+            ' Only conversions back to a Decimal column are rewritten; an empty field is stored
+            ' as DBNull and a DBNull value is passed through unchanged.
             If cEvent.DesiredType IsNot GetType(Decimal) Then Exit Sub
+            If "".Equals(cEvent.Value) Then cEvent.Value = DBNull.Value
             If Not IsDBNull(cEvent.Value) Then
                 'Convert back to a decimal value.
                 cEvent.Value = Decimal.Parse(cEvent.Value.ToString(), Globalization.NumberStyles.Currency)

@@ -2,8 +2,8 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
-''' Termination details of terminated employees: one EmpTermination row per employee, shown in the
-''' fields for the employee active in the grid.
+''' Termination details of the employees: one EmpTermination row per terminated employee, shown in
+''' the fields for the employee active in the grid. Saving a new record terminates the employee.
 ''' </summary>
 Public Class frmEmpTermination
     Inherits System.Windows.Forms.Form
@@ -14,7 +14,7 @@ Public Class frmEmpTermination
     Private myReg As clsBQHRRegistry
     ''' <summary>
     ''' Set by frmEmp after it changed the employee's status to Terminated: fp_FindRow then reloads
-    ''' the records and puts the cursor in the first field of the found employee.
+    ''' the records and starts the found employee's record.
     ''' </summary>
     Public ForceTerminateEmp As Boolean = False
 
@@ -68,8 +68,6 @@ Public Class frmEmpTermination
             For Each sCol As String In New String() {"RecommendedRehiring", "ProtestUnemployment", "SeverancePaid", "Deceased"}
                 dt.Columns(sCol).DefaultValue = 0
             Next
-            ' Find in fp_ShowRecord looks the employee up in this sorted view.
-            dt.DefaultView.Sort = "EmployeeID"
             txtEmpID.DataBindings.Add("Text", dt, "EmployeeID")
             txtType.DataBindings.Add("Text", dt, "TerminationType")
             txtReason.DataBindings.Add("Text", dt, "TerminationReason")
@@ -92,44 +90,27 @@ Public Class frmEmpTermination
     End Sub
 
     ''' <summary>
-    ''' Lists the terminated employees and activates the first one.
+    ''' Lists the employees and activates the first one.
     ''' </summary>
     Private Sub fp_BindEmp()
         grdEmp.DataSource = dtEmp
         myReg.RetrieveGridSettings(grdEmp)
-        fp_StatusFilter()
         grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
         If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
         fp_ShowRecord()
     End Sub
 
-    Private Sub fp_StatusFilter()
-        With grdEmp.DisplayLayout.Bands(0).ColumnFilters("Status")
-            .ClearFilterConditions()
-            .FilterConditions.Add(FilterComparisionOperator.Equals, "Terminated")
-        End With
-    End Sub
-
     ''' <summary>
-    ''' Moves the fields to the active employee's record. A missing record is created at once, as
-    ''' the payroll screen does, so every terminated employee has one (and no one else gets one).
+    ''' Shows the active employee's record; an employee not yet terminated has none until New.
     ''' </summary>
     Private Sub fp_ShowRecord()
-        pnlRecord.Enabled = Not grdEmp.ActiveRow Is Nothing AndAlso grdEmp.ActiveRow.Cells("Status").Value.ToString = "Terminated"
-        If Not pnlRecord.Enabled Then Exit Sub
-        Try
-            Dim sEmpID As String = grdEmp.ActiveRow.Cells("EmployeeID").Value
-            Dim dt As DataTable = dsTerm.Tables("EmpTermination")
-            If dt.DefaultView.Find(sEmpID) < 0 Then
-                Dim drNew As DataRow = dt.NewRow
-                drNew("EmployeeID") = sEmpID
-                dt.Rows.Add(drNew)
-                daTerm.Update(New DataRow() {drNew})
-            End If
-            TermCrcyMgr.Position = dt.DefaultView.Find(sEmpID)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+        Dim sEmpID As String = ""
+        If Not grdEmp.ActiveRow Is Nothing Then sEmpID = grdEmp.ActiveRow.Cells("EmployeeID").Value.ToString
+        With dsTerm.Tables("EmpTermination").DefaultView
+            .RowFilter = "EmployeeID = '" & sEmpID.Replace("'", "''") & "'"
+            pnlRecord.Enabled = .Count > 0
+            pnlRecord.Visible = .Count > 0
+        End With
     End Sub
 
     Private Sub grdEmp_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdEmp.AfterRowActivate
@@ -137,16 +118,11 @@ Public Class frmEmpTermination
     End Sub
 
     ''' <summary>
-    ''' Returns 0 when the user cancels or the save fails (a close is then stopped), else 1.
+    ''' Saves the records; the employee of a new record is terminated with it. Returns 0 when the
+    ''' user cancels or the save fails (a close is then stopped), else 1.
     ''' </summary>
     Private Function cmdupdate_Click(Optional ByVal bPrompt As Boolean = False) As Integer
         If TermCrcyMgr Is Nothing Then Return 1
-        ' A toolbar click leaves the focus in the field, so its value is written here.
-        If Not ActiveControl Is Nothing Then
-            For Each bnd As Binding In ActiveControl.DataBindings
-                bnd.WriteValue()
-            Next
-        End If
         TermCrcyMgr.EndCurrentEdit()
         ' Leaving a field writes its empty text over a Null (Mono validates every field on close),
         ' so a row that reads as before is not counted as changed.
@@ -167,6 +143,15 @@ Public Class frmEmpTermination
             End Select
         End If
         Try
+            For Each drRow As DataRow In dsTerm.Tables("EmpTermination").Select(Nothing, Nothing, DataViewRowState.Added)
+                Dim cmd As New OleDb.OleDbCommand("UPDATE Emp SET Status = 'Terminated' WHERE EmployeeID = ?", myConn)
+                cmd.Parameters.AddWithValue("EmployeeID", drRow("EmployeeID"))
+                cmd.ExecuteNonQuery()
+                For Each drEmp As DataRow In dtEmp.Select("EmployeeID = '" & drRow("EmployeeID").ToString.Replace("'", "''") & "'")
+                    drEmp("Status") = "Terminated"
+                    drEmp.AcceptChanges()
+                Next
+            Next
             daTerm.Update(dsTerm.Tables("EmpTermination"))
             gp_ShowConfirmMessage("Update Successful", True)
             Return 1
@@ -176,17 +161,24 @@ Public Class frmEmpTermination
         End Try
     End Function
 
+    ''' <summary>
+    ''' Starts the active employee's record when there is none, and puts the cursor in it.
+    ''' </summary>
     Private Sub cmdnew_click()
-        If Not pnlRecord.Enabled Then
+        If grdEmp.ActiveRow Is Nothing Then
             MessageBox.Show("Please select an Employee before entering data", "VelroVio HR", MessageBoxButtons.OK)
-        Else
-            txtType.Focus()
+            Exit Sub
         End If
+        If Not pnlRecord.Enabled Then
+            TermCrcyMgr.AddNew()
+            CType(TermCrcyMgr.Current, DataRowView)("EmployeeID") = grdEmp.ActiveRow.Cells("EmployeeID").Value
+            TermCrcyMgr.EndCurrentEdit()
+            pnlRecord.Enabled = True
+            pnlRecord.Visible = True
+        End If
+        txtType.Focus()
     End Sub
 
-    ''' <summary>
-    ''' Deletes the active employee's record; the employee stays terminated and gets a blank one.
-    ''' </summary>
     Private Sub cmdDelete_Click()
         If Not pnlRecord.Enabled Then
             MessageBox.Show("Please select a record for deletion", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -227,7 +219,7 @@ Public Class frmEmpTermination
 
     ''' <summary>
     ''' Activates the first listed employee whose ID, last name, first name or department contains
-    ''' the text of the search box.
+    ''' the text of the search box; after frmEmp terminated that employee, starts the record.
     ''' </summary>
     Public Function fp_FindRow() As Boolean
         Try
@@ -237,11 +229,9 @@ Public Class frmEmpTermination
                 daTerm.Fill(dsTerm, "EmpTermination")
             End If
             If grdEmp.Rows.Count < 1 Then Return False
-            ' Set again first, so an employee terminated since the screen opened is listed.
-            fp_StatusFilter()
             fp_FindRow = gp_FindRow(grdEmp, CType(TB.Tools("kSearch"), TextBoxTool), "EmployeeID", "EmpLName", "EmpFName", "EmpDepartment", "")
             fp_ShowRecord()
-            If fp_FindRow AndAlso ForceTerminateEmp Then txtType.Focus()
+            If fp_FindRow AndAlso ForceTerminateEmp Then cmdnew_click()
         Catch ex As Exception
             fp_FindRow = False
         Finally
@@ -250,8 +240,8 @@ Public Class frmEmpTermination
     End Function
 
     Private Sub grdEmp_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles grdEmp.InitializeLayout
-        Dim sCols() As String = {"EmployeeID", "EmpLName", "EmpMI", "EmpFName", "EmpTitle", "EmpDepartment"}
-        Dim sCaps() As String = {"ID", "Last Name", "MI", "First Name", "Title", "Department"}
+        Dim sCols() As String = {"EmployeeID", "EmpLName", "EmpMI", "EmpFName", "Status", "EmpDepartment"}
+        Dim sCaps() As String = {"ID", "Last Name", "MI", "First Name", "Status", "Department"}
         With e.Layout.Bands(0)
             For Each col As UltraGridColumn In .Columns
                 col.Hidden = Array.IndexOf(sCols, col.Key) < 0

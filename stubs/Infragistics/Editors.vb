@@ -15,6 +15,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Sub New()
             Format = DateTimePickerFormat.Short
+            MyBase.Value = Date.Today
             Controls.Add(_blank)
             AddHandler _blank.MouseDown, Sub()
                                              Focus() : DateTime = Date.Today
@@ -79,6 +80,18 @@ Namespace Infragistics.Win.UltraWinEditors
             If _empty AndAlso Not _quiet AndAlso Focused Then SetEmpty(False, False)
             MyBase.OnValueChanged(e)
             OnTextChanged(e)
+            If Not Focused Then WriteSetByCode()
+        End Sub
+        ' A date set by code reaches its row, as EndCurrentEdit takes it on Windows.
+        Private Sub WriteSetByCode()
+            For Each b As Binding In DataBindings
+                Try
+                    Dim cur = b.BindingManagerBase.Current
+                    Dim sv = TypeDescriptor.GetProperties(cur)(b.BindingMemberInfo.BindingField).GetValue(cur)
+                    If IsDBNull(sv) <> _empty OrElse (Not _empty AndAlso CDate(sv).Date <> MyBase.Value.Date) Then b.WriteValue()
+                Catch
+                End Try
+            Next
         End Sub
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
             MyBase.OnLayout(e)

@@ -536,6 +536,22 @@ Namespace Infragistics.Win.UltraWinToolbars
             If Not inst.SharedProps.Enabled Then Return
             Dim sb = TryCast(inst, StateButtonTool)
             If sb IsNot Nothing Then sb.Checked = Not sb.Checked
+            ' A value typed in the focused field reaches its row first, as EndCurrentEdit takes it on Windows.
+            Dim c = TryCast(DockWithinContainer, ContainerControl)?.ActiveControl
+            Do While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing
+                c = CType(c, ContainerControl).ActiveControl
+            Loop
+            If c IsNot Nothing Then
+                For Each b As Binding In c.DataBindings
+                    Try
+                        Dim cur = b.BindingManagerBase.Current
+                        Dim typed = TypeDescriptor.GetProperties(c).Find(b.PropertyName, True).GetValue(c)
+                        Dim stored = TypeDescriptor.GetProperties(cur).Find(b.BindingMemberInfo.BindingField, True).GetValue(cur)
+                        If Convert.ToString(typed) <> Convert.ToString(stored) Then b.WriteValue()
+                    Catch
+                    End Try
+                Next
+            End If
             RaiseEvent ToolClick(Me, New ToolClickEventArgs(inst))
         End Sub
 

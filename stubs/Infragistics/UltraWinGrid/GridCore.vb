@@ -73,7 +73,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 _binding = False
             End Try
-            If Cm IsNot Nothing Then OnCmPosition(Nothing, Nothing)
+            ' No row is active (and no AfterRowActivate raised) until the position moves or code sets one.
             RequestView()
         End Sub
 
@@ -411,7 +411,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub DeleteSelected(prompt As Boolean)
             EnsureBuilt()
             Dim sel = Order.FindAll(Function(r) r.Sel)
-            If sel.Count = 0 OrElse Eff(Function(o) o.AllowDelete) = DefaultableBoolean.False Then Return
+            ' AllowDelete governs the user's Delete key only; code deletes whatever is selected.
+            If sel.Count = 0 Then Return
             Dim e As New BeforeRowsDeletedEventArgs(sel.ToArray(), prompt)
             Fire(GridEventIds.BeforeRowsDeleted, e)
             If e.Cancel Then Return
@@ -511,6 +512,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return True
             End If
             If keyData = Keys.Enter AndAlso View.IsCurrentCellInEditMode Then EndViewEdit(False) : Return True
+            If keyData = Keys.Delete AndAlso Not View.IsCurrentCellInEditMode AndAlso Eff(Function(o) o.AllowDelete) = DefaultableBoolean.True Then OnViewSelection(Nothing, Nothing) : DeleteSelected(True) : Return True
             Return False
         End Function
 
@@ -897,8 +899,9 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim v = Not CBool(View.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                     If r Is Nothing Then r = TryAddNew()
                     If r IsNot Nothing Then SetCellValue(r, c, v)
-                ElseIf r IsNot Nothing AndAlso TypeOf c.View Is DataGridViewButtonColumn Then
-                    Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells.ForColumn(c)))
+                ElseIf TypeOf c.View Is DataGridViewButtonColumn Then
+                    If r Is Nothing Then r = TryAddNew()
+                    If r IsNot Nothing Then ActiveCol = c : Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells.ForColumn(c)))
                 End If
             Finally
                 EndViewEvent()
