@@ -545,9 +545,10 @@ Namespace Infragistics.Win.UltraWinToolbars
             If c IsNot Nothing Then
                 For Each b As Binding In c.DataBindings
                     Try
-                        Dim pd = TypeDescriptor.GetProperties(c)(b.PropertyName), typed = pd.GetValue(c)
-                        b.ReadValue()
-                        If Not Equals(pd.GetValue(c), typed) Then pd.SetValue(c, typed) : b.WriteValue()
+                        Dim cur = b.BindingManagerBase.Current
+                        Dim typed = TypeDescriptor.GetProperties(c).Find(b.PropertyName, True).GetValue(c)
+                        Dim stored = TypeDescriptor.GetProperties(cur).Find(b.BindingMemberInfo.BindingField, True).GetValue(cur)
+                        If Convert.ToString(typed) <> Convert.ToString(stored) Then b.WriteValue()
                     Catch
                     End Try
                 Next

@@ -73,7 +73,12 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 _binding = False
             End Try
-            If Cm IsNot Nothing Then OnCmPosition(Nothing, Nothing)
+            ' The CurrencyManager's row becomes the active one, quietly: AfterRowActivate waits for a move.
+            If Cm IsNot Nothing AndAlso Not _cmSetting Then
+                EnsureBuilt()
+                Dim r = RowAt(Cm.Position)
+                If r IsNot Nothing Then SetActive(r, True, True)
+            End If
             RequestView()
         End Sub
 
@@ -292,9 +297,14 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Friend Function SetActive(r As UltraGridRow, Optional fromCm As Boolean = False) As Boolean
+        Private _quiet As Boolean
+        Friend Function SetActive(r As UltraGridRow, Optional fromCm As Boolean = False, Optional quiet As Boolean = False) As Boolean
             EnsureBuilt()
-            If r Is Active Then Return True
+            If r Is Active Then
+                ' A row made active quietly by binding is announced when code or the user activates it.
+                If _quiet AndAlso Not quiet AndAlso r IsNot Nothing Then _quiet = False : Fire(GridEventIds.AfterRowActivate, EventArgs.Empty)
+                Return True
+            End If
             If IsGrid AndAlso Active IsNot Nothing AndAlso Not fromCm Then
                 Dim c As New CancelEventArgs
                 Fire(GridEventIds.BeforeRowDeactivate, c)
@@ -311,7 +321,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
             RequestCurrent()
             ShowSelection()
-            Fire(GridEventIds.AfterRowActivate, EventArgs.Empty)
+            _quiet = quiet
+            If Not quiet Then Fire(GridEventIds.AfterRowActivate, EventArgs.Empty)
             Return True
         End Function
 
@@ -436,7 +447,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub DeleteSelected(prompt As Boolean)
             EnsureBuilt()
             Dim sel = Order.FindAll(Function(r) r.Sel)
-            ' AllowDelete keeps the user's Delete key off; the screens' own Delete tools still delete through this.
+            ' AllowDelete governs the user's Delete key only; code deletes whatever is selected.
             If sel.Count = 0 Then Return
             Dim e As New BeforeRowsDeletedEventArgs(sel.ToArray(), prompt)
             Fire(GridEventIds.BeforeRowsDeleted, e)
@@ -537,6 +548,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return True
             End If
             If keyData = Keys.Enter AndAlso View.IsCurrentCellInEditMode Then EndViewEdit(False) : Return True
+            If keyData = Keys.Delete AndAlso Not View.IsCurrentCellInEditMode AndAlso Eff(Function(o) o.AllowDelete) = DefaultableBoolean.True Then OnViewSelection(Nothing, Nothing) : DeleteSelected(True) : Return True
             Return False
         End Function
 
@@ -925,8 +937,9 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim v = Not CBool(View.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                     If r Is Nothing Then r = TryAddNew()
                     If r IsNot Nothing Then SetCellValue(r, c, v)
-                ElseIf r IsNot Nothing AndAlso TypeOf c.View Is DataGridViewButtonColumn Then
-                    Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells.ForColumn(c)))
+                ElseIf TypeOf c.View Is DataGridViewButtonColumn Then
+                    If r Is Nothing Then r = TryAddNew()
+                    If r IsNot Nothing Then ActiveCol = c : Fire(GridEventIds.ClickCellButton, New CellEventArgs(r.Cells.ForColumn(c)))
                 End If
             Finally
                 EndViewEvent()
