@@ -531,7 +531,7 @@ Partial Class frmAssignBenefits
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.grdAssignBenefits.Location = New System.Drawing.Point(0, 58)
         Me.grdAssignBenefits.Name = "grdAssignBenefits"
-        Me.grdAssignBenefits.Size = New System.Drawing.Size(622, 296)
+        Me.grdAssignBenefits.Size = New System.Drawing.Size(622, 198)
         Me.grdAssignBenefits.TabIndex = 0
         Me.grdAssignBenefits.UpdateMode = Infragistics.Win.UltraWinGrid.UpdateMode.OnRowChangeOrLostFocus
         '

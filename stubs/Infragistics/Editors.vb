@@ -15,6 +15,7 @@ Namespace Infragistics.Win.UltraWinEditors
 
         Public Sub New()
             Format = DateTimePickerFormat.Short
+            MyBase.Value = Date.Today
             Controls.Add(_blank)
             AddHandler _blank.MouseDown, Sub()
                                              Focus() : DateTime = Date.Today

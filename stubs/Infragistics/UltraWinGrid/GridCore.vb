@@ -73,7 +73,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Finally
                 _binding = False
             End Try
-            If Cm IsNot Nothing Then OnCmPosition(Nothing, Nothing)
+            ' No row is active (and no AfterRowActivate raised) until the position moves or code sets one.
             RequestView()
         End Sub
 
@@ -411,7 +411,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub DeleteSelected(prompt As Boolean)
             EnsureBuilt()
             Dim sel = Order.FindAll(Function(r) r.Sel)
-            If sel.Count = 0 OrElse Eff(Function(o) o.AllowDelete) = DefaultableBoolean.False Then Return
+            ' AllowDelete keeps the user's Delete key off; the screens' own Delete tools still delete through this.
+            If sel.Count = 0 Then Return
             Dim e As New BeforeRowsDeletedEventArgs(sel.ToArray(), prompt)
             Fire(GridEventIds.BeforeRowsDeleted, e)
             If e.Cancel Then Return
