@@ -650,6 +650,10 @@ Partial Public Class frmIncident
             .Columns("ReportedBy").Header.Caption = "Reported By"
             .Columns("isExternal").Header.Caption = "Work Related"
             .Columns("IsInActive").Header.Caption = "Closed"
+            ' The type shows its name from the type list, the two flags as check boxes.
+            .Columns("IncidentType").ValueList = cmbInctype
+            .Columns("isExternal").Style = ColumnStyle.CheckBox
+            .Columns("IsInActive").Style = ColumnStyle.CheckBox
         End With
         gp_SetColorScheme(sender, True, False, False, True, 10, 0)
         ' Read-only list: records are edited in the fields above, rows only selected and deleted.

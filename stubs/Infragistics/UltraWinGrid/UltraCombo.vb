@@ -110,6 +110,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As UltraGridRow)
                 Core.SetActive(value)
+                If Not Focused Then WriteSetByCode()
             End Set
         End Property
         Public Property SelectedRow As UltraGridRow
@@ -152,8 +153,21 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r = FindRow(value, True)
                 SetTextQuiet(If(r IsNot Nothing, RowText(r), AsText(value)))
                 Choose(r, value)
+                If Not Focused Then WriteSetByCode()
             End Set
         End Property
+
+        ' A value set by code reaches its row, as EndCurrentEdit takes it on Windows.
+        Private Sub WriteSetByCode()
+            For Each b As Binding In DataBindings
+                Try
+                    Dim cur = b.BindingManagerBase.Current
+                    Dim sv = TypeDescriptor.GetProperties(cur)(b.BindingMemberInfo.BindingField).GetValue(cur)
+                    If Not GridCore.SameValue(sv, _value, GetType(Object)) Then b.WriteValue()
+                Catch
+                End Try
+            Next
+        End Sub
 
         Public Overrides Property Text As String
             Get
