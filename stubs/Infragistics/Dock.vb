@@ -341,8 +341,8 @@ Namespace Infragistics.Win.UltraWinDock
         ' Shows each docking area and unpinned tab as its area's state says.
         Friend Sub Apply()
             For Each w In Parts.OfType(Of WindowDockingArea)
-                Dim a = w.Pane
-                If a IsNot Nothing Then w.Visible = _visible AndAlso Not a.Closed AndAlso (Not a.Unpinned OrElse a.Out)
+                Dim a = w.Pane ' an area that holds no pane is never shown
+                w.Visible = a IsNot Nothing AndAlso _visible AndAlso Not a.Closed AndAlso (Not a.Unpinned OrElse a.Out)
             Next
             For Each t In Parts.OfType(Of UnpinnedTabArea)
                 t.Shown.Clear()
