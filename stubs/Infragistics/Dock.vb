@@ -198,6 +198,7 @@ Namespace Infragistics.Win.UltraWinDock
         Friend Sub UpdateView()
             Dim p = ShownPane
             _text.Text = If(p?.Text, "")
+            Visible = p IsNot Nothing ' an empty window would cover its area's other windows
         End Sub
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)

@@ -206,7 +206,10 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Friend Sub Refilter()
-            EnsureBuilt() : FilterRows() : RequestView()
+            EnsureBuilt()
+            ' A new row the filter now hides is left, and so saved to its list, as the real grid does.
+            If Active IsNot Nothing AndAlso IsNewRow(Active) AndAlso Not Band.ColumnFilters.Passes(Active) Then EndViewEdit(False) : CommitRow(Active)
+            FilterRows() : RequestView()
         End Sub
 
         Friend Sub Resort()
@@ -833,6 +836,8 @@ Namespace Infragistics.Win.UltraWinGrid
             BeginViewEvent()
             Try
                 Dim cc = View.CurrentCell, r = RowOfView(cc.RowIndex)
+                ' Until the view is rebuilt, a row just added still shows as the template row.
+                If r Is Nothing AndAlso _viewDirty AndAlso Active IsNot Nothing AndAlso IsNewRow(Active) Then r = Active
                 If Not _restore AndAlso Active IsNot Nothing AndAlso r IsNot Active Then
                     Dim c As New CancelEventArgs
                     Fire(GridEventIds.BeforeRowDeactivate, c)

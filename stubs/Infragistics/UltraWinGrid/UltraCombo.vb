@@ -216,7 +216,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Function Col(name As String) As UltraGridColumn
             Dim cs = Core.Band.Columns
             If cs.Count = 0 Then Return Nothing
-            Return If(If(String.IsNullOrEmpty(name), Nothing, cs.Find(name)), cs(0))
+            ' Without a member name: the first column shown, as the combo's own list shows it.
+            Return If(If(String.IsNullOrEmpty(name), Nothing, cs.Find(name)), If(cs.Order.Find(Function(c) Not c.Hidden), cs(0)))
         End Function
 
         Private Function RowValue(r As UltraGridRow) As Object
