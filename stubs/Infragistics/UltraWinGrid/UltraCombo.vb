@@ -110,6 +110,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As UltraGridRow)
                 Core.SetActive(value)
+                If Not Focused Then WriteSetByCode()
             End Set
         End Property
         Public Property SelectedRow As UltraGridRow
@@ -152,8 +153,21 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r = FindRow(value, True)
                 SetTextQuiet(If(r IsNot Nothing, RowText(r), AsText(value)))
                 Choose(r, value)
+                If Not Focused Then WriteSetByCode()
             End Set
         End Property
+
+        ' A value set by code reaches its row, as EndCurrentEdit takes it on Windows.
+        Private Sub WriteSetByCode()
+            For Each b As Binding In DataBindings
+                Try
+                    Dim cur = b.BindingManagerBase.Current
+                    Dim sv = TypeDescriptor.GetProperties(cur)(b.BindingMemberInfo.BindingField).GetValue(cur)
+                    If Not GridCore.SameValue(sv, _value, GetType(Object)) Then b.WriteValue()
+                Catch
+                End Try
+            Next
+        End Sub
 
         Public Overrides Property Text As String
             Get
@@ -202,7 +216,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Function Col(name As String) As UltraGridColumn
             Dim cs = Core.Band.Columns
             If cs.Count = 0 Then Return Nothing
-            Return If(If(String.IsNullOrEmpty(name), Nothing, cs.Find(name)), cs(0))
+            ' Without a member name: the first column shown, as the combo's own list shows it.
+            Return If(If(String.IsNullOrEmpty(name), Nothing, cs.Find(name)), If(cs.Order.Find(Function(c) Not c.Hidden), cs(0)))
         End Function
 
         Private Function RowValue(r As UltraGridRow) As Object
