@@ -182,10 +182,10 @@ Public Class frmJournalEntryTypes
         oRow = grdjrnlentrytype.ActiveRow
         If Not oRow Is Nothing Then
             grdjrnlentrytype.Selected.Rows.Clear()
-            grdjrnlentrytype.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First).CancelUpdate()
+            grdjrnlentrytype.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.Last).CancelUpdate()
             grdjrnlentrytype.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
             grdjrnlentrytype.DisplayLayout.Bands(0).AddNew()
-            grdjrnlentrytype.ActiveRow = grdjrnlentrytype.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First)
+            grdjrnlentrytype.ActiveRow = grdjrnlentrytype.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.Last)
             grdjrnlentrytype.ActiveCell = grdjrnlentrytype.ActiveRow.Cells.Item("EntryName")
             grdjrnlentrytype.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 

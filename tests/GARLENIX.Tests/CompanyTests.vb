@@ -175,8 +175,9 @@ Public Class CompanyTests
         f.Show()
         Enter(f.grdjrnlentrytype, "EntryName", "Praise")
         Click(f.TB, "kSave")
-        Using New DialogAnswers("OK")
+        Using answers As New DialogAnswers()
             Click(f.TB, "kNew")
+            Assert.Empty(answers.Shown)
         End Using
         Enter(f.grdjrnlentrytype, "EntryName", "Warning")
         Click(f.TB, "kSave")

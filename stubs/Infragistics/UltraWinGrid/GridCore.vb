@@ -45,6 +45,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler view.CellClick, AddressOf OnViewClick
             AddHandler view.CellContentClick, AddressOf OnViewContentClick
             AddHandler view.CellDoubleClick, AddressOf OnViewDoubleClick
+            AddHandler view.RowHeaderMouseClick, AddressOf OnViewRowHeader
             AddHandler view.DataError, AddressOf OnViewError
             AddHandler view.EditingControlShowing, AddressOf OnViewEditor
             AddHandler host.BindingContextChanged, AddressOf OnBindingContext
@@ -420,11 +421,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Function AddNew() As UltraGridRow
             EnsureBuilt()
             If List Is Nothing Then Return Nothing
+            ' The row being left is committed first, so BeforeRowInsert finds it in its table.
+            EndViewEdit(False)
+            If Active IsNot Nothing AndAlso Not CommitRow(Active) Then Return Nothing
             Dim b As New BeforeRowInsertEventArgs
             Fire(GridEventIds.BeforeRowInsert, b)
             If b.Cancel Then Return Nothing
-            EndViewEdit(False)
-            If Active IsNot Nothing AndAlso Not CommitRow(Active) Then Return Nothing
             Dim item = If(Cm IsNot Nothing, Nothing, CType(List, IBindingList).AddNew())
             If Cm IsNot Nothing Then Cm.AddNew() : item = Cm.Current
             _dirty = True : EnsureBuilt()
@@ -930,6 +932,12 @@ Namespace Infragistics.Win.UltraWinGrid
             If Sync > 0 OrElse (RowOfView(e.RowIndex) Is Nothing AndAlso Not IsTemplate(e.RowIndex)) OrElse c Is Nothing OrElse View.IsCurrentCellInEditMode Then Return
             Dim a = If(c.CellClickAction <> CellClickAction.Default, c.CellClickAction, CType(Eff(Function(o) o.CellClickAction), CellClickAction))
             If (a = CellClickAction.Edit OrElse a = CellClickAction.EditAndSelectText) AndAlso (TypeOf c.View Is DataGridViewTextBoxColumn OrElse TypeOf c.View Is DataGridViewComboBoxColumn) Then View.BeginEdit(a = CellClickAction.EditAndSelectText)
+        End Sub
+
+        ' A click on a row selector activates that row as well.
+        Private Sub OnViewRowHeader(sender As Object, e As DataGridViewCellMouseEventArgs)
+            Dim r = RowOfView(e.RowIndex)
+            If Sync = 0 AndAlso r IsNot Nothing Then SetActive(r)
         End Sub
 
         ' Check boxes are toggled here (the view keeps them read-only); buttons raise ClickCellButton.
