@@ -110,6 +110,8 @@ Public Class CompanyTests
         End Using
         f.Dispose()
         Assert.Equal("Jury Duty", Names("SELECT BenefitName FROM BenefitList"))
+        ' A new benefit starts as Active.
+        Assert.Equal("0", Scalar("SELECT IsInActive FROM BenefitList").ToString())
     End Sub
 
     <Fact>

@@ -157,7 +157,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
-        ' A value set by code reaches its row, as EndCurrentEdit takes it on Windows.
+        ' A value or text set by code reaches its row, as EndCurrentEdit takes it on Windows.
         Private Sub WriteSetByCode()
             For Each b As Binding In DataBindings
                 Try
@@ -178,6 +178,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetTextQuiet(value)
                 Dim r = FindRow(value, False)
                 Choose(r, If(value = "", Nothing, value))
+                If Not Focused Then WriteSetByCode()
             End Set
         End Property
 
