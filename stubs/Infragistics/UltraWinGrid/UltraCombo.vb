@@ -110,7 +110,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As UltraGridRow)
                 Core.SetActive(value)
-                If Not Focused Then WriteSetByCode()
+                WriteSetByCode()
             End Set
         End Property
         Public Property SelectedRow As UltraGridRow
@@ -153,7 +153,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r = FindRow(value, True)
                 SetTextQuiet(If(r IsNot Nothing, RowText(r), AsText(value)))
                 Choose(r, value)
-                If Not Focused Then WriteSetByCode()
+                WriteSetByCode()
             End Set
         End Property
 
@@ -178,7 +178,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetTextQuiet(value)
                 Dim r = FindRow(value, False)
                 Choose(r, If(value = "", Nothing, value))
-                If Not Focused Then WriteSetByCode()
+                WriteSetByCode()
             End Set
         End Property
 
