@@ -97,8 +97,9 @@ Public Class frmCompany
         txtOther3.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "Other3")
         txtOther4.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "Other4")
         txtOther5.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "Other5")
-        txtCoFYBeginDate.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "CoFYBeginDate")
-        txtCoFYEndDate.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "CoFYEndDate")
+        ' The dates reach the pickers in their own display format (Mono's picker reads only that).
+        txtCoFYBeginDate.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "CoFYBeginDate", True, DataSourceUpdateMode.OnValidation, "", "dd MMMM yyyy")
+        txtCoFYEndDate.DataBindings.Add("Text", ds_BQHRCompany.Tables("BQHRCompany"), "CoFYEndDate", True, DataSourceUpdateMode.OnValidation, "", "dd MMMM yyyy")
         Dim mstream As System.IO.MemoryStream
         ' Only the first row's logo is shown; a null logo leaves the placeholder label showing.
         If Not ds_BQHRCompany.Tables("BQHRCompany").Rows.Count <= 0 Then

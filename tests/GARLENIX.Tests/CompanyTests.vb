@@ -45,12 +45,15 @@ Public Class CompanyTests
     <Fact>
     Public Sub CompanyProfileIsSavedWithItsStamp()
         NewDatafile()
-        gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName) VALUES ('Acme')", BQHRConnectionObject.BQHRConnection)
+        ' A company saved before has its fiscal year.
+        gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName, CoFYBeginDate, CoFYEndDate) VALUES ('Acme', #1/1/2026#, #12/31/2026#)", BQHRConnectionObject.BQHRConnection)
         Dim f = frmCompany.DefInstance
         f.setConnection = BQHRConnectionObject.BQHRConnection
         f.Show()
         Type(f.txtCoCity, "Springfield")
-        Click(f.TB, "kSave")
+        Using New DialogAnswers()
+            Click(f.TB, "kSave")
+        End Using
         f.Dispose()
         Assert.Equal("Springfield", Scalar("SELECT CoCity FROM BQHRCompany WHERE CoName = 'Acme'"))
         Assert.IsType(Of Date)(Scalar("SELECT LastUpdated FROM BQHRCompany"))
