@@ -186,7 +186,7 @@ Partial Public Class frmEmployeeReview
                 ' cell of the chosen row.
                 drEmpReview("ReviewerID") = cmbReviewerID.ActiveRow.Cells("EmployeeId").Value
                 drEmpReview("ReviewType") = cmbReviewType.ActiveRow.Cells("ReviewType").Value
-                drEmpReview("NextReview") = dtNextReviewDate.Value
+                drEmpReview("NextReview") = If(dtNextReviewDate.Value, DBNull.Value)
                 drEmpReview("ReviewDate") = dtReviewDate.Value
                 drEmpReview("Location") = sLocation
             End If

@@ -105,6 +105,20 @@ Namespace Infragistics.Win.UltraWinEditors
             If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then Value = Nothing : e.Handled = True
             MyBase.OnKeyDown(e)
         End Sub
+        ' A date is typed as the real editor takes it ("1/5/2026"): digits start in the first part, and
+        ' a part typed in full, or ended by a separator, moves on to the next part (Mono's picker does neither).
+        Private Shared ReadOnly Part As Reflection.MethodInfo = GetType(DateTimePicker).GetMethod("GetSelectedPartIndex", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private Shared ReadOnly EndPart As Reflection.MethodInfo = GetType(DateTimePicker).GetMethod("EndDateEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private Shared ReadOnly Typing As Reflection.FieldInfo = GetType(DateTimePicker).GetField("editing_part_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            Dim sep = "/-.".IndexOf(e.KeyChar) >= 0, mono = Part IsNot Nothing AndAlso EndPart IsNot Nothing AndAlso Typing IsNot Nothing
+            If mono AndAlso Char.IsDigit(e.KeyChar) AndAlso CInt(Part.Invoke(Me, Nothing)) < 0 Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+            Dim pending = mono AndAlso CInt(Typing.GetValue(Me)) >= 0
+            MyBase.OnKeyPress(e)
+            If Not mono Then Return
+            If sep AndAlso pending Then EndPart.Invoke(Me, {True})
+            If (sep AndAlso pending) OrElse (Char.IsDigit(e.KeyChar) AndAlso CInt(Typing.GetValue(Me)) < 0) Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _init = True

@@ -383,6 +383,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If Not fromView Then Throw
                 ReportError(ex) : RefreshRow(r) : Return
             End Try
+            r.Changed = True
             If Not fromView Then RefreshRow(r)
             Fire(GridEventIds.AfterCellUpdate, New CellEventArgs(r.Cells.ForColumn(c)))
         End Sub
@@ -399,6 +400,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 ReportError(ex)
                 Return False
             End Try
+            r.Changed = False
             Fire(GridEventIds.AfterRowUpdate, New RowEventArgs)
             Return True
         End Function
@@ -431,6 +433,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If Cm IsNot Nothing Then Cm.AddNew() : item = Cm.Current
             _dirty = True : EnsureBuilt()
             Dim r = _byKey(KeyOf(item))
+            r.Changed = True
             For Each c In Band.Columns.Items
                 If c.DefaultCellValue IsNot Nothing AndAlso c.Prop IsNot Nothing Then c.Prop.SetValue(item, c.DefaultCellValue)
             Next
@@ -557,10 +560,12 @@ Namespace Infragistics.Win.UltraWinGrid
             Return False
         End Function
 
+        ' Only a row edited through the grid is saved on leaving it (not one the form's own
+        ' CurrencyManager added for its bound fields).
         Friend Sub LostFocus()
             If Not IsGrid OrElse Host.Disposing Then Return
             EndViewEdit(False)
-            If CType(Host, UltraGrid).UpdateMode <> UpdateMode.OnUpdate Then CommitRow(Active)
+            If CType(Host, UltraGrid).UpdateMode <> UpdateMode.OnUpdate AndAlso Active IsNot Nothing AndAlso Active.Changed Then CommitRow(Active)
         End Sub
 
         Friend Sub ScrollIntoView(r As UltraGridRow)
@@ -844,6 +849,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim src = TryCast(c.ValueList, IValueSource)
             If src IsNot Nothing Then
                 Dim s = AsText(v)
+                If s = "" Then Return DBNull.Value
                 For Each p In src.Pairs(False)
                     If String.Equals(p.Value, s, StringComparison.OrdinalIgnoreCase) Then Return p.Key
                 Next
@@ -908,7 +914,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
         End Sub
 
-        ' A value entered in the template row first adds the new row.
+        ' A value entered in the template row first adds the new row (leaving it empty adds none).
         Private Sub OnViewValue(sender As Object, e As DataGridViewCellEventArgs)
             Dim r = RowOfView(e.RowIndex), c = ColOfView(e.ColumnIndex)
             If Sync > 0 OrElse c Is Nothing OrElse (r Is Nothing AndAlso Not IsTemplate(e.RowIndex)) Then Return
@@ -916,6 +922,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim v = FromView(c, View.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
                 If r IsNot Nothing AndAlso Object.Equals(r.GetValue(c), v) Then Return
+                If r Is Nothing AndAlso IsNull(v) Then Return
                 If r Is Nothing Then r = TryAddNew()
                 If r Is Nothing Then Return
                 SetCellValue(r, c, v, True)

@@ -8,7 +8,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ReadOnly Core As GridCore
         Friend Item As Object
         Friend ListIdx As Integer = -1, Idx As Integer = -1
-        Friend Filtered, HiddenFlag, Sel As Boolean
+        Friend Filtered, HiddenFlag, Sel, Changed As Boolean
         Private _cells As CellsCollection, _height As Integer
 
         Friend Sub New(c As GridCore)
