@@ -151,6 +151,8 @@ Public Class CompanyTests
         End Using
         f.Dispose()
         Assert.Equal("Open", Names("SELECT StatusName FROM JournalStatusList"))
+        ' The first status, typed into the row the empty screen starts with, is active too.
+        Assert.Equal("0", Scalar("SELECT IsInActive FROM JournalStatusList").ToString())
     End Sub
 
     <Fact>
