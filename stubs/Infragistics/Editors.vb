@@ -110,12 +110,13 @@ Namespace Infragistics.Win.UltraWinEditors
         Private Shared ReadOnly Part As Reflection.MethodInfo = GetType(DateTimePicker).GetMethod("GetSelectedPartIndex", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private Shared ReadOnly EndPart As Reflection.MethodInfo = GetType(DateTimePicker).GetMethod("EndDateEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Private Shared ReadOnly Typing As Reflection.FieldInfo = GetType(DateTimePicker).GetField("editing_part_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private Shared ReadOnly OnMono As Boolean = Part IsNot Nothing AndAlso EndPart IsNot Nothing AndAlso Typing IsNot Nothing
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
-            Dim sep = "/-.".IndexOf(e.KeyChar) >= 0, mono = Part IsNot Nothing AndAlso EndPart IsNot Nothing AndAlso Typing IsNot Nothing
-            If mono AndAlso Char.IsDigit(e.KeyChar) AndAlso CInt(Part.Invoke(Me, Nothing)) < 0 Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
-            Dim pending = mono AndAlso CInt(Typing.GetValue(Me)) >= 0
+            Dim sep = "/-.".IndexOf(e.KeyChar) >= 0
+            If OnMono AndAlso Char.IsDigit(e.KeyChar) AndAlso CInt(Part.Invoke(Me, Nothing)) < 0 Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+            Dim pending = OnMono AndAlso CInt(Typing.GetValue(Me)) >= 0
             MyBase.OnKeyPress(e)
-            If Not mono Then Return
+            If Not OnMono Then Return
             If sep AndAlso pending Then EndPart.Invoke(Me, {True})
             If (sep AndAlso pending) OrElse (Char.IsDigit(e.KeyChar) AndAlso CInt(Typing.GetValue(Me)) < 0) Then MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
         End Sub

@@ -160,9 +160,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorDeleted, ListChangedType.PropertyDescriptorChanged
                     Band.Columns.Sync(ListBindingHelper.GetListItemProperties(List)) : _colsDirty = True
                 Case ListChangedType.ItemAdded
-                    ' A new row the form's own CurrencyManager adds takes the columns' default values too.
+                    ' A new row takes the columns' default values, whether the grid or the form's own
+                    ' CurrencyManager adds it.
                     Dim d = If(e.NewIndex >= 0 AndAlso e.NewIndex < List.Count, TryCast(List(e.NewIndex), DataRowView), Nothing)
-                    If IsGrid AndAlso d IsNot Nothing AndAlso d.IsNew Then SetDefaults(d)
+                    If IsGrid AndAlso d IsNot Nothing AndAlso d.IsNew Then
+                        For Each c In Band.Columns.Items
+                            If c.DefaultCellValue IsNot Nothing AndAlso c.Prop IsNot Nothing Then c.Prop.SetValue(d, c.DefaultCellValue)
+                        Next
+                    End If
             End Select
             _dirty = True : Schedule()
         End Sub
@@ -438,18 +443,11 @@ Namespace Infragistics.Win.UltraWinGrid
             _dirty = True : EnsureBuilt()
             Dim r = _byKey(KeyOf(item))
             r.Changed = True
-            SetDefaults(item)
             SetActive(r, True)
             RefreshRow(r)
             Fire(GridEventIds.AfterRowInsert, New RowEventArgs)
             Return r
         End Function
-
-        Private Sub SetDefaults(item As Object)
-            For Each c In Band.Columns.Items
-                If c.DefaultCellValue IsNot Nothing AndAlso c.Prop IsNot Nothing Then c.Prop.SetValue(item, c.DefaultCellValue)
-            Next
-        End Sub
 
         Private Function TryAddNew() As UltraGridRow
             Try
