@@ -661,6 +661,8 @@ StartThePrintJob:
 			If li_result = 1 Then
 				'Close the report.
 				PEClosePrintJob(li_CRPEiJobNumber)
+				' A later report that takes no as-of date is calculated for today.
+				gd_DateAsOFF = Date.MinValue
 				' From here errors are ignored, so nothing below can reach the error trap after
 				' the job has been closed.
 				On Error Resume Next

@@ -120,23 +120,22 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub BenefitUsageAsOfSendsTheStringsComputedForThatDate()
+    Public Sub BenefitUsageAsOfSendsTheStringsComputedForThatDateAndALaterReportForToday()
         Dim f = Filter("KEmployeeBenefitUsageAsOf ", "Employee Benefit Usage (As_Of).rpt")
-        f.cmbDate1a.Value = #6/30/2024#
+        f.cmbDate1a.Value = #4/1/2024#
         f.Opt2From.Checked = True
         Click(f, "kPreview")
+        ' E002's usage of 5/6/2024 falls after the date and is not counted.
         Assert.Equal("report: {bin}/Reports/Employee Benefit Usage (As_Of).rpt" & vbLf &
                      "table: Emp||{cn}" & vbLf & "table: EmpBenefits||{cn}" & vbLf & "table: BenefitList||{cn}" & vbLf & "table: EmpBenefitUsage||{cn}" & vbLf &
-                     "formula: HR_BENEFITUSAGESTRING=""Vacation;E001=15$$Sick;E001=0$$Vacation;E002=8$$""" & vbLf &
-                     "formula: HR_BENEFITACCUREDSTRING=""Vacation;E001=45$$Sick;E001=22.5$$Vacation;E002=48$$""" & vbLf &
-                     "formula: AsofDate=Date(2024,06,30) " & vbLf &
+                     "formula: HR_BENEFITUSAGESTRING=""Vacation;E001=15$$Sick;E001=0$$Vacation;E002=0$$""" & vbLf &
+                     "formula: HR_BENEFITACCUREDSTRING=""Vacation;E001=22.5$$Sick;E001=11.25$$Vacation;E002=24$$""" & vbLf &
+                     "formula: AsofDate=Date(2024,04,01) " & vbLf &
                      "selection: ({EmpBenefits.EmployeeID} IN 'E002' TO 'E003')", Record())
-    End Sub
-
-    <Fact>
-    Public Sub BenefitStringsCountUsageAndAccrualUpToTheDate()
-        Assert.Equal("Vacation;E001=15$$Sick;E001=0$$Vacation;E002=0$$", gf_GetEmpBenefitsUsed(#4/1/2024#))
-        Assert.Equal("Vacation;E001=22.5$$Sick;E001=11.25$$Vacation;E002=24$$", gf_GetEmpBenefitsAccrued(#4/1/2024#))
+        IO.File.WriteAllText(log, "")
+        Click(Filter("kEmployeeBenefitUsageRpt", "Employee Benefit Usage.rpt"), "kPreview")
+        Assert.Contains("formula: HR_BENEFITUSAGESTRING=""Vacation;E001=15$$Sick;E001=0$$Vacation;E002=8$$""" & vbLf &
+                        "formula: HR_BENEFITACCUREDSTRING=""" & gf_GetEmpBenefitsAccrued(Today) & """", Record())
     End Sub
 
     <Fact>
