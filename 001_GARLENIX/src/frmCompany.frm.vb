@@ -16,6 +16,7 @@ Public Class frmCompany
     Dim fi_updateclick As Integer
 
     Dim dAdapterCo As OleDb.OleDbDataAdapter
+    Dim dAdapterLic As OleDb.OleDbDataAdapter
     Dim cmdBldr As OleDb.OleDbCommandBuilder
     Dim cmdBldrLic As OleDb.OleDbCommandBuilder
 
@@ -548,6 +549,7 @@ Public Class frmCompany
 
         Try
             dAdapterCo = Nothing
+            dAdapterLic = Nothing
             cmdBldr = Nothing
             cmdBldrLic = Nothing
             dsCompany = Nothing

@@ -95,7 +95,8 @@ Public Class IntegrationTests
     <Fact>
     Public Sub PostedHoursOfTheChosenEmployeeBecomeDaysOfUsage()
         Using bq As OleDbConnection = HrAndSister()
-            Pick(#3/1/2008#, #3/31/2008#, frmGetFromBQ.DefInstance.optBoth)
+            ' The range holds both its end days.
+            Pick(#3/3/2008#, #3/10/2008#, frmGetFromBQ.DefInstance.optBoth)
             Dim import As clsGetSickVacfromBQ
             Using answers As New DialogAnswers("OK")
                 import = New clsGetSickVacfromBQ(BQHRConnectionObject.BQHRConnection, bq, "E100")
@@ -104,18 +105,6 @@ Public Class IntegrationTests
             Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM EmpBenefitUsage")))
             Assert.Equal(0.5, CDbl(Scalar("SELECT TotalDaysOff FROM EmpBenefitUsage WHERE BenefitTypeID = 2 AND Description = 'flu'")))
             Assert.Equal(1.5, CDbl(Scalar("SELECT TotalDaysOff FROM EmpBenefitUsage WHERE BenefitTypeID = 1 AND StartDate = #3/10/2008#")))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub TheDateRangeHoldsBothEndDays()
-        Using bq As OleDbConnection = HrAndSister()
-            Pick(#3/4/2008#, #3/10/2008#, frmGetFromBQ.DefInstance.optBoth)
-            Using answers As New DialogAnswers("OK")
-                Dim import As New clsGetSickVacfromBQ(BQHRConnectionObject.BQHRConnection, bq, "E100")
-            End Using
-            Assert.Equal("beach", Scalar("SELECT Description FROM EmpBenefitUsage"))
-            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM EmpBenefitUsage")))
         End Using
     End Sub
 

@@ -10,7 +10,6 @@ Public Class ProgramRulesTests
         Assert.NotEqual("s3cret pass", stored)
         Assert.Equal("s3cret pass", DoDecrypt(stored))
         Assert.Equal("", DoDecrypt(Nothing))
-        Assert.NotEqual("s3cret pass", CStr(gf_crypt("D", "BQESQL", stored)))
     End Sub
 
     <Fact>

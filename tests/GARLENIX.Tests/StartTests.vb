@@ -155,11 +155,12 @@ Public Class StartTests
     <Fact>
     Public Sub LoginRefusesAWrongPassword()
         NewDatafile()
-        gf_ExecuteQuery("INSERT INTO Emp (EmployeeID, EmpLName, BQUser) VALUES ('JSMITH', 'Smith', -1)", BQHRConnectionObject.BQHRConnection)
-        gf_ExecuteQuery("INSERT INTO BQHRSecurity (EmployeeID, ModuleID, Settings) VALUES ('JSMITH', 0, '" & gf_doEncrypt("pw1") & "|')", BQHRConnectionObject.BQHRConnection)
+        gf_ExecuteQuery("INSERT INTO Emp (EmployeeID, EmpLName, BQUser) VALUES ('jsmith', 'Smith', -1)", BQHRConnectionObject.BQHRConnection)
+        gf_ExecuteQuery("INSERT INTO BQHRSecurity (EmployeeID, ModuleID, Settings) VALUES ('jsmith', 0, '" & gf_doEncrypt("pw1") & "|')", BQHRConnectionObject.BQHRConnection)
         Dim login As New frmPassword
-        Assert.True(login.gf_validateLogin("JSMITH", "pw1"))
-        Assert.False(login.gf_validateLogin("JSMITH", "pw2"))
+        ' The user ID is found whatever its case; the password must match in case.
+        Assert.True(login.gf_validateLogin("JSmith", "pw1"))
+        Assert.False(login.gf_validateLogin("JSMITH", "PW1"))
         Assert.False(login.gf_validateLogin("SUPERVISOR", "pw1"))
         Assert.False(login.gf_validateLogin("NOBODY", "SUPERVISOR"))
     End Sub
