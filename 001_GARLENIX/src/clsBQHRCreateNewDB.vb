@@ -20,6 +20,7 @@ Public Class clsBQHRCreateNewDB
         If _sProvider = "SQL" Then
             Dim frmSQL As New frmSSDB
             frmSQL.fromOpen = False
+            frmSQL.Type = _sProvider
             frmSQL.ShowDialog()
             fp_Reconnect()
             fp_ShowInMain()
@@ -55,6 +56,7 @@ Public Class clsBQHRCreateNewDB
         If _sProvider = "SQL" Then
             Dim frmSQL As New frmSSDB
             frmSQL.fromOpen = True
+            frmSQL.Type = _sProvider
             frmSQL.ShowDialog()
             fp_Reconnect()
             fp_ShowInMain()

@@ -392,6 +392,9 @@ Public Class clsBQHRCreateNewSQLDB
         frmPrgBar.DefInstance.prgBar.Value = 100
         System.Windows.Forms.Application.DoEvents()
         EmpTermination(cmdExec)
+        EmpDocuments(cmdExec)
+        Forms(cmdExec)
+        Prefrences(cmdExec)
         gf_CreateNewFile = 0
 
 
@@ -430,7 +433,7 @@ Public Class clsBQHRCreateNewSQLDB
             sSQL = sSQL & " Other4 VARCHAR(50) NULL,"
             sSQL = sSQL & " Other5 VARCHAR(50) NULL,"
             sSQL = sSQL & " CompanyLogo IMAGE NULL,"
-            sSQL = sSQL & " SBALinkID uniqueIdentifier"
+            sSQL = sSQL & " SBALinkID uniqueIdentifier,"
             sSQL = sSQL & " PRIMARY KEY(CoName)"
             sSQL = sSQL & " );"
 
@@ -1040,8 +1043,58 @@ Public Class clsBQHRCreateNewSQLDB
             sSQL = sSQL & " ProtestUnemployment  SMALLINT DEFAULT 0,"
             sSQL = sSQL & " SeverancePaid  SMALLINT DEFAULT 0,"
             sSQL = sSQL & " SeveranceDescription   VARCHAR(50),"
-            sSQL = sSQL & " Deceased  SMALLINT DEFAULT 0"
+            sSQL = sSQL & " Deceased  SMALLINT DEFAULT 0,"
             sSQL = sSQL & " PRIMARY KEY(EmployeeID)"
+            sSQL = sSQL & " );"
+
+            cmd.CommandText = sSQL
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub EmpDocuments(ByVal cmd As System.Data.OleDb.OleDbCommand)
+        Try
+            Dim sSQL As String
+
+            sSQL = "CREATE TABLE EmpDocuments"
+            sSQL = sSQL & " (EmployeeID VARCHAR(65) NOT NULL,"
+            sSQL = sSQL & " DocumentType  VARCHAR(50),"
+            sSQL = sSQL & " FileID  [uniqueidentifier] NOT NULL,"
+            sSQL = sSQL & " FilePath TEXT,"
+            sSQL = sSQL & " LastModified DATETIME,"
+            sSQL = sSQL & " PRIMARY KEY(FileID)"
+            sSQL = sSQL & " );"
+
+            cmd.CommandText = sSQL
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub Forms(ByVal cmd As System.Data.OleDb.OleDbCommand)
+        Try
+            Dim sSQL As String
+
+            sSQL = "CREATE TABLE Forms"
+            sSQL = sSQL & " (FormID INT NOT NULL,"
+            sSQL = sSQL & " CategoryID  INT,"
+            sSQL = sSQL & " FormName  VARCHAR(65),"
+            sSQL = sSQL & " FilePath VARCHAR(250),"
+            sSQL = sSQL & " PRIMARY KEY(FormID)"
+            sSQL = sSQL & " );"
+
+            cmd.CommandText = sSQL
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub Prefrences(ByVal cmd As System.Data.OleDb.OleDbCommand)
+        Try
+            Dim sSQL As String
+
+            sSQL = "CREATE TABLE Prefrences"
+            sSQL = sSQL & " (ParamName VARCHAR(50),"
+            sSQL = sSQL & " ParamValue  TEXT,"
+            sSQL = sSQL & " PRIMARY KEY(ParamName)"
             sSQL = sSQL & " );"
 
             cmd.CommandText = sSQL

@@ -76,6 +76,37 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub NewSqlCatalogHasEveryTableAndTheProgramStartsOnIt()
+        NewDatafile()
+        Dim tableNames = Function() String.Join(",", From t As DataRow In BQHRConnectionObject.BQHRConnection.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, Nothing).Rows Select t("TABLE_NAME"))
+        Dim datafileTables As String = tableNames()
+        FreshInstall()
+        ' The dialog shows the server and catalog it was last given, and the user sa.
+        Dim catalog As String = "HR" & Guid.NewGuid().ToString("N")
+        Dim dialog As New clsBQHRRegistry("frmSSDB")
+        dialog.gf_SaveRegSetting("ServerName", "HRSRV", "")
+        dialog.gf_SaveRegSetting("DatabaseName", catalog, "")
+        Using answers As New DialogAnswers("tool:kOK")
+            Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
+            ' OK is taken: no message follows the dialog.
+            Assert.All(answers.Shown, Sub(s) Assert.Equal("VelroVio HR SQL database: ", s))
+        End Using
+        Assert.Equal("SQL", Reg("DataProvider"))
+        ' main on the next start: the catalog the registry names, the licence check, the login.
+        BQHRConnectionObject.gf_getConnectionString()
+        Assert.Equal(datafileTables, tableNames())
+        Using answers As New DialogAnswers("type:SUPERVISOR")
+            Dim login As New frmPassword
+            login.setConnection = BQHRConnectionObject.BQHRConnection
+            login.ShowDialog()
+            Assert.True(login.IsValidLogon)
+        End Using
+        Dim w As frmMain = ShowMain()
+        Assert.Equal(" " & catalog & " at HRSRV", w.sbfrmMain.Panels(1).Text)
+        ExitMain(w)
+    End Sub
+
+    <Fact>
     Public Sub OpeningADatafileAtStartAsksAgainForAWrongPassword()
         Dim path As String = NewDatafile()
         gf_ExecuteQuery("UPDATE MSysPassword SET Pwd = 's3cret'", BQHRConnectionObject.BQHRConnection)

@@ -101,6 +101,12 @@ Public Class DialogAnswers
                 Next
                 answer = "OK"
             End If
+            ' "tool:..." clicks the form's toolbar tool of that key once this tick is over, so that a
+            ' message it shows is answered too.
+            If answer.StartsWith("tool:") Then
+                f.BeginInvoke(New MethodInvoker(Sub() ClickTool(f, answer.Substring(5))))
+                Exit Sub
+            End If
             ' A control's name (a form's image button or link) is clicked wherever it sits.
             Dim named() As Control = f.Controls.Find(answer, True)
             If named.Length > 0 Then
