@@ -316,9 +316,9 @@ Partial Public Class frmEmp
             Try
                 ' Commits the active control's own binding first, in case it belongs to a manager
                 ' other than empCrcyMannager; any failure, including no active control, is
-                ' ignored. WriteValue takes its value, which EndCurrentEdit alone leaves under Mono.
+                ' ignored. ValidateChildren takes the changed fields, which EndCurrentEdit alone leaves under Mono.
                 If Not ActiveControl.DataBindings.Count <= 0 Then
-                    ActiveControl.DataBindings(0).WriteValue()
+                    ValidateChildren()
                     ActiveControl.DataBindings(0).BindingManagerBase.EndCurrentEdit()
                 End If
             Catch exp

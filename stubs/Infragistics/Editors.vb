@@ -1,8 +1,68 @@
 ' Stand-in for the Infragistics editors: UltraWinEditors (date editor on a DateTimePicker with an
 ' empty state, check editor), UltraWinMaskedEdit (on a MaskedTextBox), Misc.UltraButton and
-' UltraWinProgressBar.
+' UltraWinProgressBar; and BoundFields, which lets a bound field write to its row only when changed,
+' as on Windows.
 Imports System.ComponentModel
+Imports System.Runtime.CompilerServices
 Imports Infragistics.Win
+
+Namespace Infragistics.Win
+
+    ''' <summary>
+    ''' A bound field writes to its row when validated only if its value was changed (by the user or
+    ''' by code) since its binding set it or took it, as on Windows. Mono's binding writes every field
+    ''' it validates, and Mono validates every field of a form when the form closes, so a screen closed
+    ''' untouched would read as changed. Mono's binding keeps the value it last set or took; a field
+    ''' still showing it, or showing what its row holds, is held from writing for that validation. An
+    ''' editor stand-in shows a value in its own form, so it tells (Took) how it showed the value it
+    ''' was last given.
+    ''' </summary>
+    Friend Module BoundFields
+        Private ReadOnly Given As Reflection.FieldInfo = GetType(Binding).GetField("data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private ReadOnly Looks As New ConditionalWeakTable(Of Control, Object()), Held As New ConditionalWeakTable(Of Binding, Object)
+
+        ''' <summary>Watches the fields of a form; called before they are bound, so that it validates them first.</summary>
+        Friend Sub Watch(c As Control)
+            If Given Is Nothing OrElse c Is Nothing Then Return
+            AddHandler c.Validating, AddressOf Hold
+            AddHandler c.Validated, AddressOf Release
+            For Each child As Control In c.Controls
+                Watch(child)
+            Next
+        End Sub
+
+        ''' <summary>An editor was given v and shows it as shown.</summary>
+        Friend Sub Took(c As Control, v As Object, shown As Object)
+            Looks.Remove(c)
+            Looks.Add(c, {v, shown})
+        End Sub
+
+        Private Sub Hold(sender As Object, e As CancelEventArgs)
+            Release(sender, e)
+            Dim c = CType(sender, Control), look As Object() = Nothing
+            For Each b As Binding In c.DataBindings
+                Dim v = TypeDescriptor.GetProperties(c).Find(b.PropertyName, True).GetValue(c), gave = Given.GetValue(b)
+                If Looks.TryGetValue(c, look) AndAlso Object.Equals(look(0), gave) Then gave = look(1)
+                If b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation AndAlso (Object.Equals(v, gave) OrElse Object.Equals(v, Stored(b))) Then
+                    b.DataSourceUpdateMode = DataSourceUpdateMode.Never : Held.Add(b, Nothing)
+                End If
+            Next
+        End Sub
+
+        Private Function Stored(b As Binding) As Object
+            Dim m = b.BindingManagerBase
+            If m Is Nothing OrElse m.Position < 0 Then Return Nothing
+            Return TypeDescriptor.GetProperties(m.Current).Find(b.BindingMemberInfo.BindingField, True)?.GetValue(m.Current)
+        End Function
+
+        Private Sub Release(sender As Object, e As EventArgs)
+            For Each b As Binding In CType(sender, Control).DataBindings
+                If Held.Remove(b) Then b.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
+            Next
+        End Sub
+    End Module
+
+End Namespace
 
 Namespace Infragistics.Win.UltraWinEditors
 
@@ -42,6 +102,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 Else
                     DateTime = CDate(v)
                 End If
+                Took(Me, v, Value)
             End Set
         End Property
         Public Property DateTime As Date
@@ -64,6 +125,7 @@ Namespace Infragistics.Win.UltraWinEditors
             End Get
             Set(v As String)
                 Value = v
+                Took(Me, v, Text)
             End Set
         End Property
 
@@ -193,6 +255,7 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
             End Get
             Set(v As String)
                 MyBase.Text = v
+                Took(Me, v, Text)
             End Set
         End Property
         Public Property Value As Object
@@ -203,6 +266,7 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
             End Get
             Set(v As Object)
                 Text = If(v Is Nothing OrElse IsDBNull(v), "", CStr(v))
+                Took(Me, v, Value)
             End Set
         End Property
 

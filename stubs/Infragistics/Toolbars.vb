@@ -442,6 +442,8 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _built Then Return
             _built = True
+            ' The screen's fields, all made by now and bound later, write only when changed.
+            BoundFields.Watch(TryCast(DockWithinContainer, Form))
             For Each bar In Toolbars
                 Dim strip As ToolStrip = If(bar.IsMainMenuBar, New MenuStrip(), New ToolStrip())
                 strip.GripStyle = ToolStripGripStyle.Hidden

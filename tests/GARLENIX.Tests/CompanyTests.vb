@@ -60,6 +60,25 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub CompanyClosedUntouchedAsksNothingAndChangesNothing()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName, CoZip, CoPhone, CoFYBeginDate, CoFYEndDate) VALUES ('Acme', '90001', '(555) 555-0100', #1/1/2026#, #12/31/2026#)", BQHRConnectionObject.BQHRConnection)
+        BQHRTimeLock = New clsTimeLockCheck(BQHRConnectionObject.BQHRConnection)
+        frmMain.DefInstance.nNonMdi = 1
+        Using answers As New DialogAnswers("No")
+            frmMain.DefInstance.fp_openForms("kCompany")
+            Dim f = frmCompany.DefInstance
+            Dim ds = CType(GetType(frmCompany).GetField("ds_BQHRCompany", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), DataSet)
+            Application.DoEvents()
+            f.Close()
+            Assert.False(ds.HasChanges())
+            ' Neither the save question nor, the name being unchanged, the licence check.
+            Assert.Empty(answers.Shown)
+        End Using
+        frmMain.DefInstance.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub LicenceKeyIsRefusedAndTheScreenSaysSo()
         NewDatafile()
         gf_ExecuteQuery("INSERT INTO BQHRCompany (CoName) VALUES ('Acme')", BQHRConnectionObject.BQHRConnection)

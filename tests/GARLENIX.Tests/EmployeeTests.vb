@@ -82,7 +82,8 @@ Public Class EmployeeTests
             Type(f, f.txtEmpID, "", f.txtFName, "Bo", f.txtLName, "Ray")
             Tool(f, "kSave")
             Assert.Contains(answers.Shown, Function(s) s.Contains("Cannot Enter a Duplicate Employee ID"))
-            Assert.Contains(answers.Shown, Function(s) s.Contains("Employee ID cannot be Null"))
+            ' An ID left empty was never entered: the new row keeps no ID, which the table refuses.
+            Assert.Contains(answers.Shown, Function(s) s.Contains("Employee ID, First Name & Last Name  are required fields"))
         End Using
         Assert.Equal("1", gf_ExecuteQueryScalar("SELECT COUNT(*) FROM Emp"))
     End Sub

@@ -154,6 +154,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetTextQuiet(If(r IsNot Nothing, RowText(r), AsText(value)))
                 Choose(r, value)
                 WriteSetByCode()
+                Took(Me, value, _value)
             End Set
         End Property
 
@@ -179,6 +180,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r = FindRow(value, False)
                 Choose(r, If(value = "", Nothing, value))
                 WriteSetByCode()
+                Took(Me, value, Text)
             End Set
         End Property
 
