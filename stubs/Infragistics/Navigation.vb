@@ -290,6 +290,10 @@ Namespace Infragistics.Win.UltraWinTree
             MyBase.OnAfterSelect(e)
             RaiseEvent AfterSelect(Me, New SelectEventArgs())
         End Sub
+        ' The focus alone selects no node (Mono's TreeView selects its first one and raises AfterSelect).
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            If SelectedNode IsNot Nothing Then MyBase.OnGotFocus(e)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -231,4 +231,34 @@ Public Class CompanyTests
         Assert.Equal("Blue", f.gp_GlobalprefOptionsTab("OPTstheme"))
     End Sub
 
+    <Fact>
+    Public Sub GridColourPreferenceShowsOnTheScreensGrid()
+        frmMain.DefInstance.Dispose()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BenefitList (BenefitName, PeriodUnits) VALUES ('Jury Duty', 0), ('Vacation', 0)", BQHRConnectionObject.BQHRConnection)
+        ' Preferences opens inside the main window, which has the focus.
+        Dim main As New Form With {.IsMdiContainer = True}
+        main.Show() : main.Activate()
+        Dim f As New frmPrefrences With {.MdiParent = main}
+        f.Show()
+        ' The first screen's settings are shown: the defaults, as the table is empty.
+        Assert.Equal("Lucida", f.lblFontName.Text)
+        ' Benifit Lists, even rows: yellow picked in the colour dialog.
+        f.TreeUP.Nodes(0).Nodes(1).Selected = True
+        f.CDPref.Color = Drawing.Color.Yellow
+        Using New DialogAnswers("OK", "OK")
+            ClickControl(f.cmdBG)
+            Click(f.TB, "kSave")
+        End Using
+        main.Dispose()
+        frmMain.DefInstance.nNonMdi = 1
+        frmMain.DefInstance.fp_openForms("kBenefits")
+        Application.DoEvents()
+        Dim rows = CType(frmBenifitList.DefInstance.grdbenifitlst, DataGridView).Rows
+        Assert.Equal(Drawing.Color.Yellow.ToArgb(), rows(0).Cells(0).InheritedStyle.BackColor.ToArgb())
+        Assert.Equal(Drawing.Color.White.ToArgb(), rows(1).Cells(0).InheritedStyle.BackColor.ToArgb())
+        frmBenifitList.DefInstance.Dispose()
+        frmMain.DefInstance.Dispose()
+    End Sub
+
 End Class

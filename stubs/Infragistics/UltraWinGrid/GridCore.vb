@@ -700,6 +700,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ' Fonts and row colours from the layout's appearances; the rest of the look is stored only.
+        ' The layout's row colours are laid over the band's: the screens set a scheme on the band
+        ' and then the preferred colours on the layout, and show the latter.
         Private Sub ApplyLooks()
             Dim f = Layout.Appearance.FontData
             If f.Name IsNot Nothing OrElse f.SizeInPoints > 0 OrElse f.Bold = DefaultableBoolean.True OrElse f.Italic = DefaultableBoolean.True Then
@@ -708,7 +710,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If Not nf.Equals(View.Font) Then View.Font = nf
             End If
             If Not Layout.Appearance.BackColor.IsEmpty Then View.BackgroundColor = Layout.Appearance.BackColor
-            For Each o In {Layout.Override, Band.Override}
+            For Each o In {Band.Override, Layout.Override}
                 If Not o.RowAppearance.BackColor.IsEmpty Then View.RowsDefaultCellStyle.BackColor = o.RowAppearance.BackColor
                 If Not o.RowAppearance.ForeColor.IsEmpty Then View.RowsDefaultCellStyle.ForeColor = o.RowAppearance.ForeColor
                 If Not o.RowAlternateAppearance.BackColor.IsEmpty Then View.AlternatingRowsDefaultCellStyle.BackColor = o.RowAlternateAppearance.BackColor
