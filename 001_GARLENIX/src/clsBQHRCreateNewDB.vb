@@ -45,6 +45,7 @@ Public Class clsBQHRCreateNewDB
         Dim newDB As New clsBQHRCreateNewAccessDB(sPath)
         newDB.CreateAccessDB()
         fp_Reconnect()
+        fp_AddBenefitTypes()
         ' The first-run interview follows a datafile the user has just made.
         If bAsk Then fp_RunStartupWizard()
         fp_ShowInMain()
@@ -70,7 +71,8 @@ Public Class clsBQHRCreateNewDB
             Return -1
         End If
 
-        ' Datafiles are made with the password "admin"; another one is asked for until it opens.
+        ' Datafiles are made with the password "admin"; another one is asked for until it opens. A
+        ' file that is no datafile, an empty answer or Cancel is a cancelled choice.
         Dim sPwd As String = "admin"
         Do
             Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & fd.FileName & ";Jet OLEDB:Database Password=" & sPwd)
@@ -81,10 +83,14 @@ Public Class clsBQHRCreateNewDB
             Catch ex As OleDbException
                 If ex.ErrorCode <> &H80040E4D Then
                     MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    sPwd = ""
+                Else
+                    sPwd = InputBox(ex.Message & vbCrLf & " Please enter the correct password", "VelroVio HR")
+                End If
+                If sPwd = "" Then
+                    fp_BackToOptions()
                     Return -1
                 End If
-                sPwd = InputBox(ex.Message & vbCrLf & " Please enter the correct password", "VelroVio HR")
-                If sPwd = "" Then Return -1
             End Try
         Loop
 
@@ -96,6 +102,30 @@ Public Class clsBQHRCreateNewDB
         fp_ShowInMain()
         Return 0
     End Function
+
+    ''' <summary>
+    ''' A new datafile starts with the two benefits the import of sick and vacation hours writes to
+    ''' (BQToBQHRIntegration.clsGetSickVacfromBQ.BenefitType), accruing as in the sample datafile.
+    ''' </summary>
+    Private Sub fp_AddBenefitTypes()
+        fp_AddBenefit(1, "Vacation", "VAC", 12, 1, 48, 1.5)
+        fp_AddBenefit(2, "Sick Leave", "SICK", 12, 0.5)
+    End Sub
+
+    ''' <summary>
+    ''' An active benefit counted in months (PeriodUnits 3) that earns days (EarnUnits 1); the tiers
+    ''' are Period1, EarnRate1, Period2, ... and those not given are 0.
+    ''' </summary>
+    Private Sub fp_AddBenefit(ByVal iID As Integer, ByVal sName As String, ByVal sType As String, ByVal ParamArray dTiers() As Double)
+        Dim cmd As New OleDbCommand("INSERT INTO BenefitList (BenefitTypeID, BenefitName, BenefitType, PeriodUnits, EarnUnits, IsInActive, Period1, EarnRate1, Period2, EarnRate2, Period3, EarnRate3, Period4, EarnRate4, Period5, EarnRate5, Period6, EarnRate6) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", BQHRConnectionObject.BQHRConnection)
+        For Each v As Object In New Object() {iID, sName, sType, 3, 1, 0}
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        For i As Integer = 0 To 11
+            cmd.Parameters.AddWithValue("?", If(i < dTiers.Length, dTiers(i), 0.0))
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
 
     ''' <summary>
     ''' Closing the shared connection makes its next use rebuild the string from the registry.
@@ -160,7 +190,6 @@ Public Class clsBQHRCreateNewDB
                 Dim getSickVac As New BQToBQHRIntegration.clsGetSickVacfromBQ(myConn, connBQ)
             End If
         Catch ex As Exception
-            ' E.g. usage rows for benefit types the new datafile's BenefitList does not hold yet.
             MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             connBQ.Close()

@@ -91,6 +91,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub NoDatafileOrNoPasswordAtStartGoesBackToTheDatafileOptions()
+        Dim path As String = NewDatafile()
+        gf_ExecuteQuery("UPDATE MSysPassword SET Pwd = 's3cret'", BQHRConnectionObject.BQHRConnection)
+        Dim junk As String = FreshInstall()
+        IO.File.WriteAllText(junk, "not a datafile")
+        Using answers As New DialogAnswers("optExisting", "cmdOK", "type:" & junk, "OK", "optExisting", "cmdOK", "type:" & path, "text:wrong", "text:", "optSample", "cmdOK")
+            BQHRConnectionObject.gf_getConnectionString()
+            Assert.Contains("not a database", answers.Shown(3))
+            Assert.Equal(11, answers.Shown.Count)
+        End Using
+        Assert.Equal(sample, Reg("Database"))
+    End Sub
+
+    <Fact>
     Public Sub FileMenuNewAndOpenShowTheDatafileInTheMainWindow()
         Dim other As String = NewDatafile()
         gf_ExecuteQuery("INSERT INTO Emp (EmployeeID, EmpLName) VALUES ('E1', 'One')", BQHRConnectionObject.BQHRConnection)

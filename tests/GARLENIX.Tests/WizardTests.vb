@@ -1,6 +1,7 @@
 Imports System.Data.OleDb
 Imports GARLENIX
 Imports VelroVioHRStartupWizard
+Imports BQToBQHRIntegration
 
 ''' <summary>Part 003: the startup wizard that follows the creation of a company datafile.</summary>
 Public Class WizardTests
@@ -48,6 +49,23 @@ Public Class WizardTests
         Assert.Equal("100", Scalar("SELECT ParamValue FROM BQHRSettings WHERE ParamName = 'MISC_AUTO_RUNS'"))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM BQLicense")))
         Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM Emp")))
+    End Sub
+
+    <Fact>
+    Public Sub ANewDatafileTakesTheImportedEmployeesSickAndVacationHours()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "hr" & Guid.NewGuid().ToString("N") & ".mdb")
+        Using bq As OleDbConnection = IntegrationTests.NewSisterDatafile()
+            frmGetFromBQ.DefInstance.dtStart.Value = #3/1/2008#
+            frmGetFromBQ.DefInstance.dtEnd.Value = #4/30/2008#
+            ' The wizard is closed once both imports are chosen, then the hours' dialog takes its OK.
+            Using answers As New DialogAnswers("type:" & path, "optGetEmployesYes", "optGetVacAndSickYes", "wizard", "OK")
+                Call New clsBQHRCreateNewDB("JET").CreateBQHRDB()
+            End Using
+        End Using
+        Assert.Equal(path, BQHRConnectionObject.BQHRConnection.DataSource)
+        Assert.Equal(1.5, CDbl(Scalar("SELECT u.TotalDaysOff FROM EmpBenefitUsage u INNER JOIN BenefitList b ON u.BenefitTypeID = b.BenefitTypeID WHERE u.EmployeeID = 'E100' AND b.BenefitType = 'VAC'")))
+        Assert.Equal(2.0, CDbl(Scalar("SELECT u.TotalDaysOff FROM EmpBenefitUsage u INNER JOIN BenefitList b ON u.BenefitTypeID = b.BenefitTypeID WHERE u.EmployeeID = 'E200' AND b.BenefitType = 'SICK'")))
+        Assert.Equal(4, CInt(Scalar("SELECT COUNT(*) FROM EmpBenefitUsage")))
     End Sub
 
     <Fact>
