@@ -842,6 +842,11 @@ Public Class frmEmpContacts
     ''' the close.
     ''' </summary>
     Private Sub frmEmpContacts_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' The blank row fp_reInit started, never given a name, is dropped before the edit is ended.
+        If fb_CancelCrcyMgr = True And txtContactName.Text.Trim = String.Empty Then
+            ContactCrcyMannager.CancelCurrentEdit()
+            fb_CancelCrcyMgr = False
+        End If
         ContactCrcyMannager.EndCurrentEdit()
         If dsContacts.HasChanges Or fb_CancelCrcyMgr = True Then
 
