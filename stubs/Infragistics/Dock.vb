@@ -309,8 +309,11 @@ Namespace Infragistics.Win.UltraWinDock
             End Set
         End Property
 
+        ' Closed panes are shown and unpinned ones docked again.
         Public Sub ShowAll()
-            SetAll(Sub(a) a.Closed = False)
+            SetAll(Sub(a)
+                       a.Closed = False : a.Unpinned = False
+                   End Sub)
         End Sub
         Public Sub HideAll()
             SetAll(Sub(a) a.Closed = True)

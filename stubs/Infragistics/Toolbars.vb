@@ -611,7 +611,9 @@ Namespace Infragistics.Win.UltraWinToolbars
             End If
             item.ToolTipText = sp.ToolTipText
             item.Enabled = sp.Enabled
-            item.Available = sp.Visible AndAlso inst.InstanceProps.Visible AndAlso Not TypeOf inst Is MdiWindowListTool
+            ' A tool shown again is laid out again (Mono's strip lays out anew only items it has placed).
+            Dim avail = sp.Visible AndAlso inst.InstanceProps.Visible AndAlso Not TypeOf inst Is MdiWindowListTool
+            If item.Available <> avail Then item.Available = avail : item.Owner?.PerformLayout()
             Dim sb = TryCast(inst, StateButtonTool)
             If TypeOf item Is ToolStripMenuItem Then
                 Dim mi = CType(item, ToolStripMenuItem)

@@ -183,6 +183,13 @@ Namespace Infragistics.Win.UltraWinGrid
             Return Core.HandleKey(keyData) OrElse MyBase.ProcessDialogKey(keyData)
         End Function
 
+        ' A click gives the grid the keys, also while Mono, after a dialog closed, still counts it as
+        ' the form's active control and so does not focus it again.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not ContainsFocus Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Protected Overrides Sub OnLeave(e As EventArgs)
             MyBase.OnLeave(e)
             Core.LostFocus()
