@@ -276,15 +276,30 @@ Partial Public Class frmEmployeeJournal
         ' The flag is only set by fp_reInit, and it is cleared here whether or not the edit was
         ' cancelled, so it applies to a single row change.
         If fb_CancelCrcyMgr = True Then
-            ' The pending edit is only cancelled while the dataset has no changes, so a new entry
-            ' the user has filled in is kept.
-            If ds_EmpJournal.HasChanges = False Then
-                EmployeeJournalCrcyMgr.CancelCurrentEdit()
-                fp_EnableDisableToolBar("E")
+            ' Only the blank new entry is cancelled. One the user has filled in (a new row, which
+            ' HasChanges does not count yet) is saved for this employee, or dropped, as the user answers.
+            Dim row As DataRowView = Nothing
+            If EmployeeJournalCrcyMgr.Position >= 0 Then row = TryCast(EmployeeJournalCrcyMgr.Current, DataRowView)
+            If Not row Is Nothing AndAlso row.IsNew Then
+                If fb_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then cmdupdate_Click()
+                ' One not saved is dropped, so that it does not pass to the next employee.
+                If row.IsNew Then
+                    EmployeeJournalCrcyMgr.CancelCurrentEdit()
+                    fp_EnableDisableToolBar("E")
+                End If
             End If
             fb_CancelCrcyMgr = False
         End If
     End Sub
+
+    ' True when a field of the new entry holds something other than its blank or default value.
+    Private Function fb_IsTyped(ByVal row As DataRowView) As Boolean
+        For Each col As DataColumn In row.Row.Table.Columns
+            Dim v As Object = row(col.ColumnName)
+            If Not IsDBNull(v) AndAlso v.ToString() <> "" AndAlso Not v.Equals(col.DefaultValue) Then Return True
+        Next
+        Return False
+    End Function
 
 #End Region
 

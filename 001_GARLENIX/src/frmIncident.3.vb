@@ -629,15 +629,31 @@ Partial Public Class frmIncident
     End Sub
 
     Private Sub grdEmplyee_BeforeRowDeactivate(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles grdEmplyee.BeforeRowDeactivate
-        ' Drops the blank incident setValueForSelectedGrid started, unless something was saved in it.
+        ' Drops the blank incident setValueForSelectedGrid started. One the user has typed in is
+        ' saved for this employee, or dropped, as the user answers.
         If fb_CancelCrcyMgr Then
-            If Not dsEmpInc.HasChanges Then
-                empIncCrcyMannager.CancelCurrentEdit()
-                fp_EnableDisableToolBar("E")
+            Dim row As DataRowView = Nothing
+            If empIncCrcyMannager.Position >= 0 Then row = TryCast(empIncCrcyMannager.Current, DataRowView)
+            If row IsNot Nothing AndAlso row.IsNew Then
+                If fb_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then fp_SaveChanges()
+                ' One not saved is dropped, so that it does not pass to the next employee.
+                If row.IsNew Then
+                    empIncCrcyMannager.CancelCurrentEdit()
+                    fp_EnableDisableToolBar("E")
+                End If
             End If
             fb_CancelCrcyMgr = False
         End If
     End Sub
+
+    ' True when a field of the new incident holds something other than its blank or default value.
+    Private Function fb_IsTyped(ByVal row As DataRowView) As Boolean
+        For Each col As DataColumn In row.Row.Table.Columns
+            Dim v As Object = row(col.ColumnName)
+            If Not IsDBNull(v) AndAlso v.ToString() <> "" AndAlso Not v.Equals(col.DefaultValue) Then Return True
+        Next
+        Return False
+    End Function
 
     Private Sub grdIncident_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles grdIncident.InitializeLayout
         With e.Layout.Bands(0)
@@ -668,8 +684,10 @@ Partial Public Class frmIncident
     End Sub
 
     Private Sub grdIncident_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdIncident.KeyDown
+        ' The Delete key is the screen's delete, as the toolbar's: the grid deletes nothing of its own.
         If e.KeyData = Keys.Delete Then
             cmdDelete_Click()
+            e.Handled = True
         End If
     End Sub
 
