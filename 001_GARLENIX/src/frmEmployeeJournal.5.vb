@@ -281,7 +281,7 @@ Partial Public Class frmEmployeeJournal
             Dim row As DataRowView = Nothing
             If EmployeeJournalCrcyMgr.Position >= 0 Then row = TryCast(EmployeeJournalCrcyMgr.Current, DataRowView)
             If Not row Is Nothing AndAlso row.IsNew Then
-                If fb_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then cmdupdate_Click()
+                If gf_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then cmdupdate_Click()
                 ' One not saved is dropped, so that it does not pass to the next employee.
                 If row.IsNew Then
                     EmployeeJournalCrcyMgr.CancelCurrentEdit()
@@ -291,15 +291,6 @@ Partial Public Class frmEmployeeJournal
             fb_CancelCrcyMgr = False
         End If
     End Sub
-
-    ' True when a field of the new entry holds something other than its blank or default value.
-    Private Function fb_IsTyped(ByVal row As DataRowView) As Boolean
-        For Each col As DataColumn In row.Row.Table.Columns
-            Dim v As Object = row(col.ColumnName)
-            If Not IsDBNull(v) AndAlso v.ToString() <> "" AndAlso Not v.Equals(col.DefaultValue) Then Return True
-        Next
-        Return False
-    End Function
 
 #End Region
 

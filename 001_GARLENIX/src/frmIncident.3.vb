@@ -635,7 +635,7 @@ Partial Public Class frmIncident
             Dim row As DataRowView = Nothing
             If empIncCrcyMannager.Position >= 0 Then row = TryCast(empIncCrcyMannager.Current, DataRowView)
             If row IsNot Nothing AndAlso row.IsNew Then
-                If fb_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then fp_SaveChanges()
+                If gf_IsTyped(row) AndAlso MessageBox.Show("Do you want to save the changes?", "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then fp_SaveChanges()
                 ' One not saved is dropped, so that it does not pass to the next employee.
                 If row.IsNew Then
                     empIncCrcyMannager.CancelCurrentEdit()
@@ -645,15 +645,6 @@ Partial Public Class frmIncident
             fb_CancelCrcyMgr = False
         End If
     End Sub
-
-    ' True when a field of the new incident holds something other than its blank or default value.
-    Private Function fb_IsTyped(ByVal row As DataRowView) As Boolean
-        For Each col As DataColumn In row.Row.Table.Columns
-            Dim v As Object = row(col.ColumnName)
-            If Not IsDBNull(v) AndAlso v.ToString() <> "" AndAlso Not v.Equals(col.DefaultValue) Then Return True
-        Next
-        Return False
-    End Function
 
     Private Sub grdIncident_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles grdIncident.InitializeLayout
         With e.Layout.Bands(0)

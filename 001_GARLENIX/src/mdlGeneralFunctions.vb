@@ -1713,4 +1713,16 @@ Module mdlGeneralFunctions
     End Class
 
 
+    ''' <summary>
+    ''' True when a field of a new row holds something other than its blank or default value: the
+    ''' user has typed in it.
+    ''' </summary>
+    Public Function gf_IsTyped(ByVal row As DataRowView) As Boolean
+        For Each col As DataColumn In row.Row.Table.Columns
+            Dim v As Object = row(col.ColumnName)
+            If Not IsDBNull(v) AndAlso v.ToString() <> "" AndAlso Not v.Equals(col.DefaultValue) Then Return True
+        Next
+        Return False
+    End Function
+
 End Module

@@ -57,6 +57,7 @@ Public Class WizardTests
         Using bq As OleDbConnection = IntegrationTests.NewSisterDatafile()
             frmGetFromBQ.DefInstance.dtStart.Value = #3/1/2008#
             frmGetFromBQ.DefInstance.dtEnd.Value = #4/30/2008#
+            frmGetFromBQ.DefInstance.optBoth.Checked = True
             ' The wizard is closed once both imports are chosen, then the hours' dialog takes its OK.
             Using answers As New DialogAnswers("type:" & path, "optGetEmployesYes", "optGetVacAndSickYes", "wizard", "OK")
                 Call New clsBQHRCreateNewDB("JET").CreateBQHRDB()
