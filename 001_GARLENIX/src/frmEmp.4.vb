@@ -29,6 +29,9 @@ Partial Public Class frmEmp
             Case "kClone"
 
             Case "kSave"
+                ' A document row still being typed, also one just begun in the add row, is committed
+                ' to its table first, as the journal screen does with its grid.
+                grdEmpDocuments.PerformAction(UltraGridAction.CommitRow)
                 oResult = fp_SaveChanges()
                 ' Merge alone never removes rows that are missing from the source, so the global
                 ' copy is cleared first to drop deleted rows.

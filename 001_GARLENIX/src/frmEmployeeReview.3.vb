@@ -350,6 +350,9 @@ Partial Public Class frmEmployeeReview
             Case "kPrint"
 
             Case "kSave"
+                ' A grade row still being typed, also one just begun in the add row, is committed
+                ' to its table first, as the journal screen does with its grid.
+                grdEmpReview.PerformAction(UltraGridAction.CommitRow)
                 fp_SaveChanges()
                 Call fp_SelectNewlyCreatedReview()
 

@@ -202,6 +202,22 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
+    Public Sub DocumentTypedInTheAddRowIsSavedByTheSaveClickedWhileTheCursorIsInIt()
+        NewDatafileWithE1()
+        Dim f = OpenEmp()
+        f.TBEmpDetails.SelectedTab = f.TBEmpDetails.Tabs("kDocuments")
+        Dim v As DataGridView = f.grdEmpDocuments
+        v.Focus()
+        For Each type As String In {"Contract", "Review"}
+            v.CurrentCell = v.Rows(v.Rows.Count - 1).Cells("DocumentType") : v.BeginEdit(True)
+            v.EditingControl.Text = type : v.NotifyCurrentCellDirty(True)
+            Tool(f, "kSave")
+            Application.DoEvents()
+        Next
+        Assert.Equal("2", gf_ExecuteQueryScalar("SELECT COUNT(*) FROM EmpDocuments WHERE EmployeeID = 'E1' AND DocumentType IN ('Contract', 'Review')"))
+    End Sub
+
+    <Fact>
     Public Sub SalaryHistoryAddsARowForTheActiveEmployee()
         Dim emps = NewDatafileWithE1()
         Dim f As frmEmpSalaryHistory = frmEmpSalaryHistory.DefInstance

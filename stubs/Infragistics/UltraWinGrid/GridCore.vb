@@ -85,7 +85,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub BindCore()
             Unhook()
-            Active = Nothing : ActiveCol = Nothing
+            Active = Nothing : ActiveCol = Nothing : _onTemplate = False
             _byKey.Clear() : Order = New List(Of UltraGridRow) : Shown = New List(Of UltraGridRow)
             List = Nothing : Cm = Nothing
             If Source IsNot Nothing Then
@@ -310,7 +310,8 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Private _quiet As Boolean
+        ' The user's cell is in the template row: the view keeps it there, the row left stays the active row.
+        Private _quiet, _onTemplate As Boolean
         Friend Function SetActive(r As UltraGridRow, Optional fromCm As Boolean = False, Optional quiet As Boolean = False) As Boolean
             EnsureBuilt()
             If r Is Active Then
@@ -326,7 +327,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If Not CommitRow(Active) Then Return False
                 EnsureBuilt()
             End If
-            Active = r
+            Active = r : _onTemplate = False
             If r Is Nothing Then RequestCurrent() : Return True
             If Not fromCm Then MoveCm(r)
             For Each x In Order
@@ -761,7 +762,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub SyncCurrent()
             _curDirty = False
-            Dim i = If(Active Is Nothing, -1, Shown.IndexOf(Active))
+            Dim i = If(_onTemplate AndAlso HasTemplate, View.Rows.Count - 1, If(Active Is Nothing, -1, Shown.IndexOf(Active)))
             Sync += 1
             Try
                 If i < 0 OrElse i >= View.Rows.Count Then
@@ -899,6 +900,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     Return
                 End If
                 ActiveCol = ColOfView(cc.ColumnIndex)
+                _onTemplate = r Is Nothing AndAlso IsTemplate(cc.RowIndex)
                 If r IsNot Nothing AndAlso r IsNot Active Then
                     Active = r : MoveCm(r)
                     Fire(GridEventIds.AfterRowActivate, EventArgs.Empty)
@@ -910,6 +912,9 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub OnViewCellLeave(sender As Object, e As DataGridViewCellEventArgs)
             If Sync > 0 OrElse RowOfView(e.RowIndex) Is Nothing OrElse Not View.ContainsFocus Then Return
+            ' The cell left is the active cell, also in a row code made active (it has none until then).
+            If ActiveCol Is Nothing AndAlso RowOfView(e.RowIndex) Is Active Then ActiveCol = ColOfView(e.ColumnIndex)
+            If ActiveCell Is Nothing Then Return
             BeginViewEvent()
             Try
                 Dim c As New CancelEventArgs
@@ -1004,6 +1009,8 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler e.Control.KeyDown, AddressOf g.EditorKeyDown
             RemoveHandler e.Control.KeyPress, AddressOf g.EditorKeyPress
             AddHandler e.Control.KeyPress, AddressOf g.EditorKeyPress
+            ' The cell being edited is the active cell, also when the user typed into it without a click.
+            If Active IsNot Nothing AndAlso RowOfView(View.CurrentCell.RowIndex) Is Active Then ActiveCol = ColOfView(View.CurrentCell.ColumnIndex)
             ' A value list offers only the rows its source shows (its filters apply), plus the current text.
             Dim cb = TryCast(e.Control, ComboBox), c = ColOfView(View.CurrentCell.ColumnIndex)
             If cb Is Nothing OrElse c Is Nothing OrElse Not TypeOf c.ValueList Is IValueSource Then Return

@@ -187,6 +187,12 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnLeave(e)
             Core.LostFocus()
         End Sub
+
+        ' A form validates its active control before it closes: the row being typed is left then too.
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            MyBase.OnValidating(e)
+            Core.LostFocus()
+        End Sub
     End Class
 
     ' Only used as a parameter type by a helper the program never calls.
