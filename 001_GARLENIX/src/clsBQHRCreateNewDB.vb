@@ -23,6 +23,10 @@ Public Class clsBQHRCreateNewDB
             frmSQL.Type = _sProvider
             frmSQL.ShowDialog()
             fp_Reconnect()
+            If frmSQL.success Then
+                fp_AddBenefitTypes()
+                fp_RunStartupWizard()
+            End If
             fp_ShowInMain()
             Return 0
         End If

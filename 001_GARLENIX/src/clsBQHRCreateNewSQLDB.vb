@@ -484,6 +484,7 @@ Public Class clsBQHRCreateNewSQLDB
             sSQL = sSQL & " EarnRate6 FLOAT NULL,"
             sSQL = sSQL & " IsInActive SMALLINT NULL DEFAULT 0,"
             sSQL = sSQL & " LastUpdated DATETIME NULL,"
+            sSQL = sSQL & " BenefitType VARCHAR(15) NULL,"
             sSQL = sSQL & " PRIMARY KEY(BenefitTypeID)"
             sSQL = sSQL & " );"
 

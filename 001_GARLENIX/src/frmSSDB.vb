@@ -139,12 +139,13 @@ Public Class frmSSDB
             Exit Sub
         End If
 
+        ' Closed, which makes the catalog and clears success when that fails, may run within Close.
+        _success = True
         Me.Close()
 
         'Create SQLDB and exit the dialog
         Me.Visible = False
         bCreateSQL = True
-        _success = True
     End Sub
 
 

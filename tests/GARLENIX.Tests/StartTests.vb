@@ -86,15 +86,39 @@ Public Class StartTests
         Dim dialog As New clsBQHRRegistry("frmSSDB")
         dialog.gf_SaveRegSetting("ServerName", "HRSRV", "")
         dialog.gf_SaveRegSetting("DatabaseName", catalog, "")
-        Using answers As New DialogAnswers("tool:kOK")
-            Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
-            ' OK is taken: no message follows the dialog.
-            Assert.All(answers.Shown, Sub(s) Assert.Equal("VelroVio HR SQL database: ", s))
-        End Using
+        ' OK is taken; the messages until the dialog has closed (and made the catalog) are kept.
+        Dim shown As New List(Of String)
+        Dim takeOK = Sub() WizardTests.WhenShown(Sub(f As frmSSDB)
+                                                     Dim answers As New DialogAnswers()
+                                                     AddHandler f.Closed, Sub()
+                                                                              shown.AddRange(From s In answers.Shown Where Not s.EndsWith(": "))
+                                                                              answers.Dispose()
+                                                                          End Sub
+                                                     ClickTool(f, "kOK")
+                                                 End Sub)
+        takeOK()
+        ' Then the startup wizard, as on a new datafile: an empty company name is refused.
+        WizardTests.WhenShown(Sub(wizard As VelroVioHRStartupWizard.frmVelroVioHRStartupWizard)
+                                  ClickTool(wizard, "kNext")
+                                  Using answers As New DialogAnswers()
+                                      ClickTool(wizard, "kNext")
+                                      shown.AddRange(answers.Shown)
+                                  End Using
+                                  wizard.txtCompanyName.Text = "Acme Widgets Ltd"
+                                  ClickTool(wizard, "kNext")
+                                  ClickTool(wizard, "kNext")
+                                  ClickTool(wizard, "kNext")
+                                  ClickTool(wizard, "kFinish")
+                              End Sub)
+        Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
+        Assert.Equal({"Warning: Company name is a required field"}, shown)
         Assert.Equal("SQL", Reg("DataProvider"))
         ' main on the next start: the catalog the registry names, the licence check, the login.
         BQHRConnectionObject.gf_getConnectionString()
         Assert.Equal(datafileTables, tableNames())
+        Assert.Equal("Acme Widgets Ltd", Scalar("SELECT CoName FROM BQHRCompany"))
+        Assert.Equal("VAC", Scalar("SELECT BenefitType FROM BenefitList WHERE BenefitTypeID = 1"))
+        Assert.Equal("SICK", Scalar("SELECT BenefitType FROM BenefitList WHERE BenefitTypeID = 2"))
         Using answers As New DialogAnswers("type:SUPERVISOR")
             Dim login As New frmPassword
             login.setConnection = BQHRConnectionObject.BQHRConnection
@@ -102,8 +126,17 @@ Public Class StartTests
             Assert.True(login.IsValidLogon)
         End Using
         Dim w As frmMain = ShowMain()
-        Assert.Equal(" " & catalog & " at HRSRV", w.sbfrmMain.Panels(1).Text)
+        Assert.Equal("Acme Widgets Ltd " & catalog & " at HRSRV", w.sbfrmMain.Panels(1).Text)
         ExitMain(w)
+        ' At the next start the same catalog is refused, and no benefits or wizard follow (nothing is open to take them).
+        FreshInstall()
+        CalledFromFile = False
+        dialog.gf_SaveRegSetting("ServerName", "HRSRV", "")
+        dialog.gf_SaveRegSetting("DatabaseName", catalog, "")
+        shown.Clear()
+        takeOK()
+        Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
+        Assert.Equal({"VelroVio HR: VelroVio HR " & catalog & " already exists. Please provide another Database Name"}, shown)
     End Sub
 
     <Fact>

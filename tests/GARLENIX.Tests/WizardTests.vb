@@ -6,11 +6,11 @@ Imports BQToBQHRIntegration
 ''' <summary>Part 003: the startup wizard that follows the creation of a company datafile.</summary>
 Public Class WizardTests
 
-    ''' <summary>Once the wizard is up (modal), runs the user's steps on it from a timer tick.</summary>
-    Private Shared Sub WhenShown(ByVal steps As Action(Of frmVelroVioHRStartupWizard))
+    ''' <summary>Once a form of this kind (the wizard) is up (modal), runs the user's steps on it from a timer tick.</summary>
+    Friend Shared Sub WhenShown(Of T As Form)(ByVal steps As Action(Of T))
         Dim tick As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler tick.Tick, Sub()
-                                  Dim w As frmVelroVioHRStartupWizard = Application.OpenForms.OfType(Of frmVelroVioHRStartupWizard)().FirstOrDefault()
+                                  Dim w As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                   If w Is Nothing OrElse Not w.Visible Then Return
                                   tick.Stop()
                                   steps(w)
@@ -33,7 +33,7 @@ Public Class WizardTests
     Public Sub WizardSavesTheCompanyAndSettingsThenImportsTheChosenEmployees()
         NewDatafile()
         Using bq As OleDbConnection = IntegrationTests.NewSisterDatafile()
-            WhenShown(Sub(w)
+            WhenShown(Sub(w As frmVelroVioHRStartupWizard)
                           Tool(w, "kNext")
                           w.txtCompanyName.Text = "Acme Widgets"
                           Tool(w, "kNext")
@@ -73,7 +73,7 @@ Public Class WizardTests
     Public Sub ATypedLicenceKeyIsRefusedAndTheUserStaysOnItsPanel()
         NewDatafile()
         Dim shown As New List(Of String), panel As String = ""
-        WhenShown(Sub(w)
+        WhenShown(Sub(w As frmVelroVioHRStartupWizard)
                       Tool(w, "kNext")
                       w.txtCompanyName.Text = "Acme Widgets"
                       Tool(w, "kNext")
@@ -101,7 +101,7 @@ Public Class WizardTests
         Environment.SetEnvironmentVariable("BQ90_DATAFILE", Nothing)
         gs_BQConnectString = Nothing
         Dim answers As DialogAnswers = Nothing
-        WhenShown(Sub(w)
+        WhenShown(Sub(w As frmVelroVioHRStartupWizard)
                       Tool(w, "kNext")
                       w.txtCompanyName.Text = "Acme Widgets"
                       Tool(w, "kNext")
