@@ -156,6 +156,10 @@ Public Class clsUpgradeDataFile
             End If
         End If
 
+        oleExistingDBConnection.Close()
+        oleNewDBConnection.Close()
+        OleDbConnection.ReleaseObjectPool()
+
         Return result
 
     End Function
@@ -214,6 +218,7 @@ Public Class clsUpgradeDataFile
     Private Function ReverseBackupOfExistingDataFile(ByVal strDataBase As String) As Integer
         If File.Exists(strBackUpDataFilePath) = True Then
             Try
+                If File.Exists(strDataBase) = True Then File.Delete(strDataBase)
                 File.Move(strBackUpDataFilePath, strDataBase)
                 Return ImportErrors.Sucess
             Catch ex As Exception
@@ -306,12 +311,13 @@ Public Class clsUpgradeDataFile
     ''' Copies each table in a fixed order, with pbconv stepping per table and pbProg per row.
     ''' Lookup tables come ahead of the tables that hold their IDs: BenefitList before EmpBenefits,
     ''' ReviewSectionList before EmpReviewDetails, and JournalEntryTypes and JournalStatusList
-    ''' before Journal. Each call replaces the value in result, so per-table codes do not change the
-    ''' outcome. Only an exception reaching the outer Catch gives ImportProcessError.
+    ''' before Journal. The first per-table error code is kept and returned after the copy; an
+    ''' exception reaching the outer Catch gives ImportProcessError.
     ''' </summary>
     Private Function ImportRecordsFromExistingDBToNewDB(ByVal strProvider As String) As Integer
         Dim result As Integer = 0
         Dim strCommandText As String = ""
+        ieReturnErrorCode = ImportErrors.Sucess
         If strProvider.Trim.ToUpper() = "JET" Then
             Try
 
@@ -526,8 +532,7 @@ Public Class clsUpgradeDataFile
                 msgForm.DefInstance.pbconv.Value += 4
                 msgForm.DefInstance.Text1.Refresh()
                 msgForm.DefInstance.pbconv.Refresh()
-                ' BQHRSecurity is cleared the same way but copied through the adapter path, where
-                ' a failing row is skipped instead of stopping the table.
+                ' BQHRSecurity is cleared the same way but copied through the adapter path.
                 result = DeleteRecords("DELETE FROM BQHRSecurity")
                 result = DisImportRecordsIntoGivenTable(strCommandText, "BQHRSecurity")
                 '------------------------------------------------------------------------------------------------------------
@@ -594,7 +599,7 @@ Public Class clsUpgradeDataFile
 
                 ' The progress window is disposed on both the success and the failure path.
                 msgForm.DefInstance.Dispose()
-                result = ImportErrors.Sucess
+                result = ieReturnErrorCode
             Catch exc As Exception
                 msgForm.DefInstance.Dispose()
                 result = ImportErrors.ImportProcessError
@@ -770,17 +775,17 @@ Public Class clsUpgradeDataFile
                     ClientDS.Tables(strTableName).ImportRow(existingdbRow)
 
                     ' Update runs once per row, so each record is written as soon as it is
-                    ' imported rather than in one batch. A row whose import or write throws is
-                    ' passed over by the Catch, and the loop goes on. The table still returns
-                    ' Sucess.
+                    ' imported rather than in one batch. A row whose import or write throws ends
+                    ' this table with ImportTableError; rows already written stay in the new file.
                     oleNewDBAdapter.Update(ClientDS, strTableName)
 
                 Catch exf As Exception
+                    Return NoteImportError(ImportErrors.ImportTableError)
                 End Try
             Next
             Return ImportErrors.Sucess
         Catch ex As Exception
-            Return ImportErrors.ImportTableError
+            Return NoteImportError(ImportErrors.ImportTableError)
         End Try
 
 
@@ -872,15 +877,17 @@ Public Class clsUpgradeDataFile
                     newDBCommand.CommandText = sqlInsert
                     newDBCommand.ExecuteNonQuery()
                 Catch ex As Exception
-                    ' Unlike the adapter path, the first row that fails to insert ends this table
+                    ' As in the adapter path, the first row that fails to insert ends this table
                     ' with ImportTableError. Rows already inserted stay in the new file.
-                    Return ImportErrors.ImportTableError
+                    Return NoteImportError(ImportErrors.ImportTableError)
 
                 End Try
             End While
             Return ImportErrors.Sucess
         Catch exc As Exception
-            Return ImportErrors.ImportTableError
+            Return NoteImportError(ImportErrors.ImportTableError)
+        Finally
+            exRecordSet.Close()
         End Try
     End Function
 
@@ -893,8 +900,13 @@ Public Class clsUpgradeDataFile
             newDBCommand.ExecuteNonQuery()
             Return ImportErrors.Sucess
         Catch ex As Exception
-            Return ImportErrors.ExecuteQueryError
+            Return NoteImportError(ImportErrors.ExecuteQueryError)
         End Try
+    End Function
+
+    Private Function NoteImportError(ByVal ieCode As ImportErrors) As Integer
+        If ieReturnErrorCode = ImportErrors.Sucess Then ieReturnErrorCode = ieCode
+        Return ieCode
     End Function
 
 End Class

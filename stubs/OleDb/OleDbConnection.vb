@@ -12,6 +12,10 @@ Namespace System.Data.OleDb
         Public Sub New()
         End Sub
 
+        ' The stand-in keeps no pool of connections, so there is nothing to release.
+        Public Shared Sub ReleaseObjectPool()
+        End Sub
+
         Public Sub New(connectionString As String)
             Me.ConnectionString = connectionString
         End Sub
