@@ -11,6 +11,7 @@ Public Class clsBQHRCreateNewAccessDB
         sConnectString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _sDataFile & ";Jet OLEDB:Database Password=admin"
         catBQPM = New ADOX.Catalog
         catBQPM.Create(sConnectString)
+        catBQPM.ActiveConnection.Close()
     End Sub
 
     Public Function CreateAccessDB() As Integer
