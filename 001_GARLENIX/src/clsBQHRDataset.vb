@@ -109,9 +109,9 @@ Public Class clsBQHRDataset
         If pSQL = String.Empty Then
             Return Nothing
         End If
+        Dim L_cmdSQL As OleDb.OleDbCommand = Nothing
+        Dim L_daSQL As OleDb.OleDbDataAdapter = Nothing
         Try
-            Dim L_cmdSQL As OleDb.OleDbCommand
-            Dim L_daSQL As OleDb.OleDbDataAdapter
             Dim L_dtSQL As DataTable
 
             L_cmdSQL = New OleDb.OleDbCommand
@@ -130,7 +130,8 @@ Public Class clsBQHRDataset
             L_cmdSQL.Dispose()
             Return L_dtSQL
         Catch ex As Exception
-
+            If L_daSQL IsNot Nothing Then L_daSQL.Dispose()
+            If L_cmdSQL IsNot Nothing Then L_cmdSQL.Dispose()
             Return Nothing
         End Try
 
@@ -145,11 +146,12 @@ Public Class clsBQHRDataset
             Dim L_cmdSQL As OleDb.OleDbCommand
             Dim L_daSQL As OleDb.OleDbDataAdapter
             Dim L_dtSQL As DataTable
+            Dim L_cnBQ As New OleDb.OleDbConnection(connStringBQ)
 
             L_cmdSQL = New OleDb.OleDbCommand
             With L_cmdSQL
                 .CommandType = CommandType.Text
-                .Connection = BQHRConnectionObject.BQHRConnection
+                .Connection = L_cnBQ
                 .CommandText = pSQL
             End With
 
@@ -158,6 +160,7 @@ Public Class clsBQHRDataset
             L_daSQL.Fill(L_dtSQL)
             L_daSQL.Dispose()
             L_cmdSQL.Dispose()
+            L_cnBQ.Dispose()
             Return L_dtSQL
         Catch ex As Exception
             Return Nothing
@@ -212,7 +215,9 @@ Public Class clsBQHRDataset
 
             ' Gives the affected row count, or -1 for statements that report none; empty SQL and
             ' errors give 0.
-            Return L_cmdSQL.ExecuteNonQuery
+            Dim L_result As Integer = L_cmdSQL.ExecuteNonQuery
+            L_cmdSQL.Dispose()
+            Return L_result
 
 
         Catch ex As Exception
