@@ -293,6 +293,7 @@ Public Class clsBQHRRegistry
             End If
 
             strValue = FormKey.GetValue(value, "")
+            FormKey.Close()
 
             Return strValue
         Catch
@@ -333,12 +334,13 @@ Public Class clsBQHRRegistry
                 counter += 1
             Loop While decryptPwd <> pPwd.Trim AndAlso counter <= 100
 
-            ' CreateText overwrites an existing file. Errors are swallowed and Finally closes the
+            ' CreateText overwrites an existing file. Errors are shown and Finally closes the
             ' writer if it was opened.
             sw = testFile.CreateText
             'write to the file
             sw.WriteLine(encryptPwd)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             If Not IsNothing(sw) Then
                 sw.Close()
@@ -419,7 +421,7 @@ Public Class clsBQHRRegistry
 
             Next intCol
 
-            vKey = gf_RegistryRetrieveItem("ROWHEIGHT", strKey) & ""
+            vKey = gf_RegistryRetrieveItem("ROWHEIGHT") & ""
 
             If Trim(vKey) <> "" Then
                 gridname.DisplayLayout.Override.DefaultRowHeight = vKey
@@ -627,40 +629,40 @@ Public Class clsBQHRRegistry
             End If
         Else
 
-            ' ParentForm bounds are used here in place of the screen, with the same 10-pixel
+            ' The ParentForm client area is used here in place of the screen, with the same 10-pixel
             ' margins and minimum-size fallbacks.
-            If li_Left < myForm.ParentForm.Left Then
+            If li_Left < 0 Then
                 li_Left = 0
             End If
 
-            If li_Left > (myForm.ParentForm.Right - 10) Then
+            If li_Left > (myForm.ParentForm.ClientSize.Width - 10) Then
                 li_Left = 0
             End If
 
-            If li_Top < myForm.ParentForm.Top Then
+            If li_Top < 0 Then
                 li_Top = 0
             End If
 
-            If li_Top > myForm.ParentForm.Bottom - 10 Then
+            If li_Top > myForm.ParentForm.ClientSize.Height - 10 Then
                 li_Top = 0
             End If
 
-            If li_Height > myForm.ParentForm.Height - 10 Then
+            If li_Height > myForm.ParentForm.ClientSize.Height - 10 Then
                 li_Height = myForm.MinimumSize.Height
                 li_Top = 0
             End If
 
-            If li_Width > myForm.ParentForm.Width - 10 Then
+            If li_Width > myForm.ParentForm.ClientSize.Width - 10 Then
                 li_Width = myForm.MinimumSize.Width
                 li_Left = 0
             End If
 
-            If li_Left + li_Width > myForm.ParentForm.Right Then
+            If li_Left + li_Width > myForm.ParentForm.ClientSize.Width Then
                 li_Left = 0
                 li_Width = myForm.MinimumSize.Width
             End If
 
-            If li_Top + li_Height > myForm.ParentForm.Bottom Then
+            If li_Top + li_Height > myForm.ParentForm.ClientSize.Height Then
                 li_Top = 0
                 li_Height = myForm.MinimumSize.Height
             End If
