@@ -76,9 +76,9 @@ Public Class clsCalcBenifitsAccrued
                     Case 0  'hours
                         dtEnd(i) = DateAdd("h", CDbl(myRow(0)("Period" & i)), datStart)
                         If dtEnd(i) > datEnd Then
-                            dDatDiff = DateDiff("n", datStart, datEnd)
+                            dDatDiff = DateDiff("n", datStart, datEnd) / 60
                         Else
-                            dDatDiff = DateDiff("n", datStart, pDateAsof)
+                            dDatDiff = DateDiff("n", datStart, pDateAsof) / 60
                         End If
 
                     Case 1  'days
@@ -112,7 +112,7 @@ Public Class clsCalcBenifitsAccrued
                         End If
                 End Select
                 ' Have we calculated more units than expected
-                If dtEnd(i) >= pDateAsof Or dtEnd(i) > datEnd Or i < 6 And myRow(0)("EarnRate" & (i + 1)) = 0 And myRow(0)("EarnRate" & (i + 1)) = 0 Then
+                If dtEnd(i) >= pDateAsof Or dtEnd(i) > datEnd Or i < 6 AndAlso myRow(0)("EarnRate" & (i + 1)) = 0 AndAlso myRow(0)("EarnRate" & (i + 1)) = 0 Then
                     ' Yes
                     ' Flush out parts accrued
                     dBenefitAccrued = dBenefitAccrued + (myRow(0)("EarnRate" & i) * dDatDiff)
@@ -217,9 +217,9 @@ Public Class clsCalcBenifitsAccrued
                     Case 0  'hours
                         dtEnd(i) = DateAdd("h", CDbl(myRow(0)("Period" & i)), datStart)
                         If dtEnd(i) > datEnd Then
-                            dDatDiff = DateDiff("n", datStart, datEnd)
+                            dDatDiff = DateDiff("n", datStart, datEnd) / 60
                         Else
-                            dDatDiff = DateDiff("n", datStart, pDateAsOf)
+                            dDatDiff = DateDiff("n", datStart, pDateAsOf) / 60
                         End If
 
                     Case 1  'days
@@ -253,7 +253,7 @@ Public Class clsCalcBenifitsAccrued
                         End If
                 End Select
                 ' Have we calculated more units than expected
-                If dtEnd(i) >= pDateAsOf Or dtEnd(i) > datEnd Or i < 6 And myRow(0)("EarnRate" & (i + 1)) = 0 And myRow(0)("EarnRate" & (i + 1)) = 0 Then
+                If dtEnd(i) >= pDateAsOf Or dtEnd(i) > datEnd Or i < 6 AndAlso myRow(0)("EarnRate" & (i + 1)) = 0 AndAlso myRow(0)("EarnRate" & (i + 1)) = 0 Then
                     ' Yes
                     ' Flush out parts accrued
                     dBenefitAccrued = dBenefitAccrued + (myRow(0)("EarnRate" & i) * dDatDiff)
