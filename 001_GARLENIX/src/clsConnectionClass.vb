@@ -231,6 +231,8 @@ Public Class clsConnectionClass
             CN = Nothing
             Return True
         Catch Ex As Exception
+            Cursor.Current = System.Windows.Forms.Cursors.Default
+            MessageBox.Show("Error Occurred: " & Ex.Message, "VelroVio", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End Try
     End Function
@@ -283,8 +285,8 @@ Public Class clsConnectionClass
             Return True
         Catch Ex As OleDb.OleDbException
             ' On this error the saved Database, DataProvider and PWD are blanked, so the next
-            ' start finds no provider and goes straight to the database dialog. Every Catch branch
-            ' falls through to Return True, so the caller does not open the dialog a second time.
+            ' start finds no provider and goes straight to the database dialog. The two handled codes
+            ' fall through to Return True, so the caller does not open the dialog a second time.
             If Ex.ErrorCode = &H80004005 Then
                 cErrMsg = Ex.Message
                 MessageBox.Show(cErrMsg, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -309,6 +311,7 @@ Public Class clsConnectionClass
                 End If
             Else
                  MessageBox.Show(Ex.Message)
+                 Return False
             End If
         End Try
         Return True
