@@ -139,6 +139,9 @@ Public Class frmBenifitList
                 vsTmp = "This record cannot be deleted as it has been assigned to some employee."
                 MessageBox.Show(vsTmp, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 fp_FillDataSet()
+            Else
+                MessageBox.Show(excep.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fp_FillDataSet()
             End If
         End Try
 
@@ -239,7 +242,7 @@ Public Class frmBenifitList
                 ' finds the row being saved. Quotes are doubled so a name such as Mother's Day
                 ' becomes 'Mother''s Day' in the filter. The name check above must run first, or a
                 ' blank name matches no row.
-                drEmpData = dsBenefitList.Tables("BenefitList").Select("BenefitName ='" & txtbenefitname.Text.Trim.Replace("'", "''") & "'")
+                drEmpData = dsBenefitList.Tables("BenefitList").Select("BenefitName ='" & txtbenefitname.Text.Replace("'", "''") & "'")
                 drEmpData(0).BeginEdit()
                 ' LastUpdated is stamped in UTC and set before the prompt, so every save path
                 ' carries the timestamp.
@@ -254,12 +257,12 @@ Public Class frmBenifitList
                         Return 0
                     End If
                 End If
-                ' New rows are sent on their own, then the table is reloaded so it holds what the
+                ' When there are new rows, all pending changes are sent, then the table is reloaded so it holds what the
                 ' database now has. The saved name is put in the search box and found again, so
                 ' the new benefit is reselected after the refill.
                 If dsBenefitList.HasChanges(DataRowState.Added) Then
-                    ' Only rows in the Added state are passed to the adapter here.
-                    da_benefitlist.Update(dsBenefitList.Tables("BenefitList").Select(Nothing, Nothing, DataViewRowState.Added))
+                    ' Every pending row, added or edited, is passed to the adapter here.
+                    da_benefitlist.Update(dsBenefitList.Tables("BenefitList"))
                     gp_ShowConfirmMessage("Update Successful", True)
                     vsTmpName = Me.txtbenefitname.Text
                     fp_FillDataSet()
@@ -286,10 +289,12 @@ Public Class frmBenifitList
                 MessageBox.Show("Cannot Enter a Duplicate Benefit Name", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtbenefitname.Focus()
                 fp_EnableDisableToolBar("D")
-            End If
-            If excep.GetType.FullName = "System.Data.NoNullAllowedException" Then
+            ElseIf excep.GetType.FullName = "System.Data.NoNullAllowedException" Then
                 MessageBox.Show("Benefit Name cannot be blank.", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtbenefitname.Focus()
+                fp_EnableDisableToolBar("D")
+            Else
+                MessageBox.Show(excep.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 fp_EnableDisableToolBar("D")
             End If
 
