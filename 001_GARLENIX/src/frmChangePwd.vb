@@ -152,9 +152,10 @@ Public Class frmChangePwd
         Try
             Dim cmd As New OleDbCommand(sSQL, myConn)
             Dim reader As OleDbDataReader = cmd.ExecuteReader()
-            Dim array(1) As String
+            Dim array(0) As String
             Dim i As Integer = 0
             Dim j As Integer = 0
+            Try
             While reader.Read()
 
                 If i > 0 Then
@@ -163,8 +164,9 @@ Public Class frmChangePwd
                 array(i) = reader(0)
                 i = i + 1
             End While
-
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
 
             Dim index As Integer
             Dim msg_out As String
@@ -196,6 +198,7 @@ Public Class frmChangePwd
                     Else
                         sett = settingLongEncr
                     End If
+                    statusc = 0
                     If sett <> "" Then
                         statusc = gf_setSecuritySettings(index, array(j), sett, stringTmp)
                     End If
@@ -275,7 +278,7 @@ Public Class frmChangePwd
             cmbEmpId_AfterCloseUp(cmbEmpId, New System.EventArgs()) 'this is to fill whatever record is present as default on the combo.
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message & vbCrLf & "(" & ex.StackTrace & ")" & vbCrLf, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             cmd_sel.Dispose()
 
@@ -415,17 +418,17 @@ Public Class frmChangePwd
         Dim s_defaultVal As String, la_drSecurity() As DataRow, ll_cntr As Integer
 
         Try
-            la_drSecurity = f_dsSecurity.Tables("Security").Select
+            la_drSecurity = f_dsSecurity.Tables("Security").Select("EmployeeID='" & ls_EmpID.Replace("'", "''") & "'")
             Dim isSup As Boolean = False
             If ls_EmpID.Trim.ToUpper = "SUPERVISOR" Then
                 isSup = True
             End If
 
-            For ll_cntr = 0 To GI_TOTAL_SEC_MODULES
+            For ll_cntr = 0 To la_drSecurity.Length - 1
                 If isSup Then
-                    la_drSecurity(ll_cntr)(2) = gf_getDefaultSecuritySettings(ls_EmpID, "S", ll_cntr)
+                    la_drSecurity(ll_cntr)(2) = gf_getDefaultSecuritySettings(ls_EmpID, "S", CInt(la_drSecurity(ll_cntr)("ModuleID")))
                 Else
-                    la_drSecurity(ll_cntr)(2) = gf_getDefaultSecuritySettings(ls_EmpID, "H", ll_cntr)
+                    la_drSecurity(ll_cntr)(2) = gf_getDefaultSecuritySettings(ls_EmpID, "H", CInt(la_drSecurity(ll_cntr)("ModuleID")))
                 End If
             Next
 
@@ -436,6 +439,7 @@ Public Class frmChangePwd
             setSettings()
             MessageBox.Show("Changes Applied Successfully..", "SAVE", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
+            MessageBox.Show(ex.Message & vbCrLf & "(" & ex.StackTrace & ")" & vbCrLf, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             la_drSecurity = Nothing
         End Try
@@ -492,6 +496,7 @@ Public Class frmChangePwd
                 Cursor().Current = Cursors.Default
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message & vbCrLf & "(" & ex.StackTrace & ")" & vbCrLf, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
 
         End Try
@@ -699,7 +704,7 @@ Public Class frmChangePwd
 
     '---validate old pwd with the emp id provided before processing
     Public Function fp_validateOldPwd(ByVal pUserID As String, ByVal pPass As String) As Boolean
-        On Error Resume Next
+        On Error GoTo ErrHandler
         Dim sql As String
         Dim secSettings() As String
         sql = "SELECT * FROM BQHRSecurity where EmployeeID='" & pUserID.ToUpper().Trim().Replace("'", "''") & "' AND ModuleID=0;"
@@ -720,6 +725,9 @@ Public Class frmChangePwd
             End If
             fp_validateOldPwd = False
         End If
+        Exit Function
+ErrHandler:
+        fp_validateOldPwd = False
     End Function
 
     Private Sub frmChangePwd_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
