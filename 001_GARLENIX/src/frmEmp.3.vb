@@ -78,7 +78,7 @@ Partial Public Class frmEmp
 
             Me.cmbDateAsOf.DateTime = Date.Today
             Me.grdEmployee.ActiveRow = Me.grdEmployee.Rows.GetRowAtVisibleIndex(0)
-            Me.grdEmployee.ActiveRow.Selected = True
+            If Not Me.grdEmployee.ActiveRow Is Nothing Then Me.grdEmployee.ActiveRow.Selected = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -252,6 +252,7 @@ Partial Public Class frmEmp
             daManager.Dispose()
             ds.Dispose()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
    
     End Sub
@@ -344,6 +345,7 @@ Partial Public Class frmEmp
             Me.mskOTCostRate.DataBindings.Add(moneyBindingForFldSOTcostRate)
             Dim cvt As New System.Windows.Forms.Binding("Checked", Me.dsEmp.Tables("Employee"), "BQUser")
             AddHandler cvt.Format, AddressOf CheckBoxNullHandler
+            Me.chkUser.DataBindings.Add(cvt)
             ' Returns 1 on success and -1 on any error.
             Return 1
         Catch ex As Exception
@@ -353,8 +355,8 @@ Partial Public Class frmEmp
     Private Sub CheckBoxNullHandler(ByVal sender As Object, ByVal cevent As System.Windows.Forms.ConvertEventArgs)
         'This event is used to handle the CheckBox valueMember when data is DBNULL
         Try
-            If Not IsDBNull(cevent.Value) Then
-                cevent.Value = 0
+            If IsDBNull(cevent.Value) Then
+                cevent.Value = False
             End If
         Catch ex As System.InvalidCastException
 
