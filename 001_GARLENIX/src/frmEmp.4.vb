@@ -145,6 +145,7 @@ Partial Public Class frmEmp
             img = Image.FromFile(filename)
             Dim iHeight As Integer = img.Height
             Dim iWidth As Integer = img.Width
+            img.Dispose()
             num = Split(filename, "\")
             ' After reversing, num(0) is the file-name part of the path.
             Array.Reverse(num)
@@ -153,7 +154,7 @@ Partial Public Class frmEmp
             ' RawFormat keeps the file's own encoding in the bytes stored with the employee.
             picEmployee.Image.Save(oImg, picEmployee.Image.RawFormat)
             length = oImg.Capacity
-            ImgByte = oImg.GetBuffer()
+            ImgByte = oImg.ToArray()
             oImg.Close()
             ' The picture box already shows the chosen image when this check fails; the row is not
             ' changed.
@@ -169,9 +170,8 @@ Partial Public Class frmEmp
             empCrcyMannager.EndCurrentEdit()
             iEmpIndex = empCrcyMannager.Position
 
-            ' Position is used directly as a row index into the Employee table, so this holds only
-            ' while the bound list is in the same order as the table's rows.
-            oEmployee = dsEmp.Tables("Employee").Rows(iEmpIndex)
+            ' The current bound item gives the row itself, whatever the order of the bound list.
+            oEmployee = CType(empCrcyMannager.Current, System.Data.DataRowView).Row
             oEmployee.BeginEdit()
             oEmployee.Item("EmpPicture") = ImgByte
             oEmployee.EndEdit()
@@ -249,12 +249,13 @@ Partial Public Class frmEmp
                 fp_getEmpContactDetail(sPictureName)
                 fp_getEmpBenifitDetail(sPictureName)
                 fp_getEmpJournalDetail(sPictureName)
+                fp_getEmpDocumentDetail(sPictureName)
             Catch exp
                 MessageBox.Show(exp.Message)
             End Try
 
             txtEmpID.Focus()
-            Cursor.Current = Cursors.WaitCursor
+            Cursor.Current = Cursors.Default
         Catch exp
             MessageBox.Show(exp.Message)
         End Try
@@ -294,7 +295,7 @@ Partial Public Class frmEmp
 
     ''' <summary>
     ''' Returns 0 when the prompt is cancelled, when a required-field or duplicate-ID error is
-    ''' reported without prompting, or when any other exception ends the method with no message.
+    ''' reported without prompting, or when any other exception is reported.
     ''' Every other path returns 1, including the reserved-ID and nothing-to-save exits.
     ''' </summary>
     Private Function fp_SaveChanges(Optional ByVal bPrompt As Boolean = False) As Integer
@@ -347,7 +348,7 @@ Partial Public Class frmEmp
             If dsEmp.HasChanges() Then
                 ' Apostrophes are doubled so the ID fits inside the filter literal, e.g. O'Neil
                 ' becomes 'O''Neil'.
-                oEmpRows = dsEmp.Tables("Employee").Select("EmployeeID ='" & Replace(txtEmpID.Text.Trim, "'", "''") & "'")
+                oEmpRows = dsEmp.Tables("Employee").Select("EmployeeID ='" & Replace(txtEmpID.Text, "'", "''") & "'")
                 If oEmpRows.Length > 0 Then
                     oEmpRows(0).BeginEdit()
                     ' LastUpdated is stamped in UTC, and only on the row whose ID matches the text
@@ -371,13 +372,16 @@ Partial Public Class frmEmp
             End If
 
 
-            ' Only added rows are written when any exist, even if other rows are also modified.
+            ' When rows are added, the whole tables are written so other edits and deletes are saved too.
             ' The modified branch writes the whole tables, so any deletes go through it.
             If dsEmp.HasChanges(DataRowState.Added) Then
 
                 BQHRUserSetPwd(dsEmp.Tables("Employee").GetChanges(DataRowState.Added))
-                daEmp.Update(dsEmp.Tables("Employee").Select(Nothing, Nothing, DataViewRowState.Added))
-                daEmpDocuments.Update(dsEmp.Tables("EmpDocuments").Select(Nothing, Nothing, DataViewRowState.Added))
+                If Not dsEmp.Tables("Employee").GetChanges(DataRowState.Modified) Is Nothing Then
+                    BQHRUserSetPwd(dsEmp.Tables("Employee").GetChanges(DataRowState.Modified))
+                End If
+                daEmp.Update(dsEmp.Tables("Employee"))
+                daEmpDocuments.Update(dsEmp.Tables("EmpDocuments"))
                 gp_ShowConfirmMessage("Update Successful", True)
                 MergeGlobalDataset()
 
@@ -420,7 +424,9 @@ Partial Public Class frmEmp
                 txtEmpID.Focus()
                 fp_EnableDisableToolBar("D")
                 Return 0
-
+            Else
+                MessageBox.Show(exp.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return 0
             End If
         End Try
 
