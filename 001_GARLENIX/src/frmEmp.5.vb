@@ -218,7 +218,7 @@ Partial Public Class frmEmp
             Application.DoEvents()
             MergeGlobalDataset()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub dockableWindow_AfterPaneButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinDock.PaneButtonEventArgs) Handles dockableWindow.AfterPaneButtonClick
@@ -283,6 +283,7 @@ Partial Public Class frmEmp
         strMessage = strMessage & "mark the employee as terminated." & vbCrLf & vbCrLf
         strMessage = strMessage & "Are you sure you want to delete this Employee?" & vbCrLf
         Dim strEmpId As String, iVisibleIndex As Short
+        Dim bInUpdate As Boolean = False
         Try
             ' Button2 (No) is the default, so pressing Enter on the prompt does not delete.
             If MessageBox.Show(strMessage, "Delete Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
@@ -293,6 +294,7 @@ Partial Public Class frmEmp
                 strEmpId = txtEmpID.Text
                 strEmpId = gf_CleanString(strEmpId)
                 grdEmployee.BeginUpdate()
+                bInUpdate = True
 
                 ' The visible index is stored before the delete so a neighbouring row can be
                 ' reselected afterwards. CShort throws above 32767, and the Catch then ends the
@@ -315,6 +317,7 @@ Partial Public Class frmEmp
                 End If
 
                 grdEmployee.EndUpdate()
+                bInUpdate = False
                 ' Reselects the row that moved into the deleted row's place. For example, with 5
                 ' rows and the last one deleted (index 4), 4 rows remain, 4 >= 4, so row 3 is
                 ' selected.
@@ -327,6 +330,12 @@ Partial Public Class frmEmp
                 End If
             End If
         Catch ex As Exception
+            If bInUpdate Then
+                grdEmployee.EndUpdate()
+                bInUpdate = False
+            End If
+            dsEmp.Tables("Employee").RejectChanges()
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Finally
             ' This runs even after the Exit Sub in the Catch. When no employee rows are left, the
@@ -404,7 +413,7 @@ Partial Public Class frmEmp
 
     Private Sub grdEmpJournal_DoubleClick(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles grdEmpJournal.DoubleClick
         'USE this event to open an instance of the journal with the lookup for employee set to the current employee
-        If grdEmployee.ActiveRow.Cells("EmployeeID").Value Is System.DBNull.Value Then Exit Sub
+        If grdEmployee.ActiveRow Is Nothing OrElse grdEmployee.ActiveRow.Cells("EmployeeID").Value Is System.DBNull.Value Then Exit Sub
 
         'Assign the form level object in journal form to the one in BQH
         frmEmployeeJournal.DefInstance.setConnection = mdlBQHRConstants.BQHRConnectionObject.BQHRConnection
