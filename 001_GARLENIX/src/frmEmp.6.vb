@@ -16,7 +16,7 @@ Partial Public Class frmEmp
 
         ' Needs an active employee row with an ID. The contact screen shares the connection and
         ' the global employee table, then searches for this ID.
-        If grdEmployee.ActiveRow.Cells("EmployeeID").Value Is DBNull.Value Then Exit Sub
+        If grdEmployee.ActiveRow Is Nothing OrElse grdEmployee.ActiveRow.Cells("EmployeeID").Value Is DBNull.Value Then Exit Sub
         frmEmpContacts.DefInstance.setConnection = BQHRConnectionObject.BQHRConnection
         frmEmpContacts.DefInstance.setEmpTable = ds_G_Emp.Tables("Employee")
         frmEmpContacts.DefInstance.MdiParent() = Me.MdiParent
@@ -30,7 +30,7 @@ Partial Public Class frmEmp
     Private Sub grdEmpBenifits_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdEmpBenifits.DoubleClick
 
         ' Same pattern as the contact screen, for benefit usage.
-        If grdEmployee.ActiveRow.Cells("EmployeeID").Value Is DBNull.Value Then Exit Sub
+        If grdEmployee.ActiveRow Is Nothing OrElse grdEmployee.ActiveRow.Cells("EmployeeID").Value Is DBNull.Value Then Exit Sub
         frmEmpBenefitUsage.DefInstance.setConnection = BQHRConnectionObject.BQHRConnection
         frmEmpBenefitUsage.DefInstance.setEmpTable = ds_G_Emp.Tables("Employee")
         frmEmpBenefitUsage.DefInstance.MdiParent() = Me.MdiParent
@@ -135,17 +135,19 @@ Partial Public Class frmEmp
     End Sub
 
     ''' <summary>
-    ''' The first exception ends the loop without a message, so rows after the failing one are not
-    ''' processed. A DBNull BQUser value cannot convert to Boolean and throws here.
+    ''' An exception on one row is shown to the user and the loop goes on with the next row.
+    ''' A DBNull BQUser value cannot convert to Boolean and throws here.
     ''' </summary>
     Private Sub BQHRUserSetPwd(ByVal BQHRUserRow As DataTable)
-        Try
-            For i As Integer = 0 To BQHRUserRow.Rows.Count - 1
+        ' GetChanges gives Nothing when no Employee row has changes of that kind.
+        If BQHRUserRow Is Nothing Then Exit Sub
+        For i As Integer = 0 To BQHRUserRow.Rows.Count - 1
+            Try
                 fp_setAuthenticateduser(BQHRUserRow.Rows(i).Item("EmployeeID"), BQHRUserRow.Rows(i).Item("BQUser"))
-            Next i
-        Catch ex As Exception
-
-        End Try
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            End Try
+        Next i
     End Sub
 
     ''' <summary>
@@ -314,14 +316,18 @@ Partial Public Class frmEmp
     End Sub
 
     ''' <summary>
-    ''' Deletions are written to the database at once. A failure is discarded without a message.
+    ''' Deletions are written to the database at once. On a failure the deleted rows are restored
+    ''' and the error is shown.
     ''' </summary>
     Private Sub grdEmpDocuments_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdEmpDocuments.AfterRowsDeleted
         Try
             daEmpDocuments.Update(dsEmp.Tables("EmpDocuments"))
             gp_ShowConfirmMessage("Delete Successful", True)
         Catch ex As Exception
-
+            For Each r As DataRow In dsEmp.Tables("EmpDocuments").Select("", "", DataViewRowState.Deleted)
+                r.RejectChanges()
+            Next
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
 
     End Sub
