@@ -117,7 +117,7 @@ Partial Public Class frmEmpBenefitUsage
             ' Setting the Allow DBNULL property to False
             ds_BenefitUsage.Tables("BenefitUsage").Columns("BenefitTypeID").AllowDBNull = False
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -186,10 +186,15 @@ Partial Public Class frmEmpBenefitUsage
         Dim dr As DialogResult
         'end the currency manager
         Try
-            ' If the pending edit cannot be committed, the handler leaves without asking to save
-            ' and the form goes on closing.
+            ' If the pending edit cannot be committed, the close is cancelled so the edit can be
+            ' corrected or cancelled. A new record with nothing typed in it, as fp_reInit starts
+            ' one, is left to close.
             BenefitUsageCrcyMgr.EndCurrentEdit()
         Catch ex As Exception
+            Dim row As DataRowView = TryCast(BenefitUsageCrcyMgr.Current, DataRowView)
+            If row IsNot Nothing AndAlso row.IsNew AndAlso Not gf_IsTyped(row) Then Exit Sub
+            MessageBox.Show(ex.Message)
+            e.Cancel = True
             Exit Sub
         End Try
 
@@ -200,6 +205,7 @@ Partial Public Class frmEmpBenefitUsage
                 e.Cancel = True
             ElseIf dr = DialogResult.Yes Then
                 cmdupdate_Click()
+                If ds_BenefitUsage.HasChanges Then e.Cancel = True
             End If
 
         End If
@@ -240,10 +246,9 @@ Partial Public Class frmEmpBenefitUsage
             Me.setFilters()
             grdEmp.DisplayLayout.Bands(0).ColumnFilters("Status").FilterConditions.Add(FilterComparisionOperator.Equals, "Active")
             ' With only Active employees shown, this takes the first visible active employee. If
-            ' none are visible, ActiveRow is Nothing and the next line throws, which the handler
-            ' reports.
+            ' none are visible, ActiveRow is Nothing.
             grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
-            grdEmp.ActiveRow.Selected = True
+            If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -333,9 +338,8 @@ Partial Public Class frmEmpBenefitUsage
                     dr("LastUpdated") = TimeZone.CurrentTimeZone.ToUniversalTime(Now)
                     dr.EndEdit()
                 End If
-                ' Only rows in the Added state are sent here. Because the modified branch is an
-                ' ElseIf, edits to existing rows stay pending until a save runs with no added
-                ' rows.
+                ' Only rows in the Added state are sent here. Edits to existing rows are sent by
+                ' the modified branch below.
                 da_BenefitUsage.Update(ds_BenefitUsage.Tables("BenefitUsage").Select(Nothing, Nothing, DataViewRowState.Added))
 
                 'filter to show the selected employees records
@@ -346,7 +350,8 @@ Partial Public Class frmEmpBenefitUsage
                 grdBenefitUsage.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").ClearFilterConditions()
                 grdBenefitUsage.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").FilterConditions.Add(FilterComparisionOperator.Equals, EmployeeID)
 
-            ElseIf ds_BenefitUsage.HasChanges(DataRowState.Modified) Then
+            End If
+            If ds_BenefitUsage.HasChanges(DataRowState.Modified) Then
                 da_BenefitUsage.Update(ds_BenefitUsage.Tables("BenefitUsage").Select(Nothing, Nothing, DataViewRowState.ModifiedCurrent))
 
             End If
@@ -363,7 +368,7 @@ Partial Public Class frmEmpBenefitUsage
 			' This exception comes from the BenefitTypeID and TotalDaysOff columns, which
 			' fp_FillDataSet sets to disallow nulls. An empty benefit combo means the benefit is
 			' missing; otherwise the total is assumed to be missing. Any other exception is
-			' dropped without a message.
+			' shown as it is.
 			If ex.GetType.FullName = "System.Data.NoNullAllowedException" Then
 
                 If Me.cmbBenefitName.SelectedRow Is Nothing Then
@@ -375,6 +380,9 @@ Partial Public Class frmEmpBenefitUsage
                 End If
 
                 'Disabling Some Toolbar Buttons
+                fp_EnableDisableToolBar("D")
+            Else
+                MessageBox.Show(ex.Message)
                 fp_EnableDisableToolBar("D")
             End If
 
@@ -395,18 +403,19 @@ Partial Public Class frmEmpBenefitUsage
         Try
             If MessageBox.Show("Are you sure you want to Delete this Record? ", "Delete Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                 grdBenefitUsage.BeginUpdate()
+                Try
+                    ' False suppresses the grid's own confirmation, since one is asked above.
+                    grdBenefitUsage.DeleteSelectedRows(False)
 
-                ' False suppresses the grid's own confirmation, since one is asked above.
-                grdBenefitUsage.DeleteSelectedRows(False)
 
-
-                If ds_BenefitUsage.HasChanges(DataRowState.Deleted) Then
-                    ' Update on the whole table also sends any added or modified rows still
-                    ' pending, not only the deletions.
-                    da_BenefitUsage.Update(ds_BenefitUsage.Tables("BenefitUsage"))
-                End If
-
-                grdBenefitUsage.EndUpdate()
+                    If ds_BenefitUsage.HasChanges(DataRowState.Deleted) Then
+                        ' Update on the whole table also sends any added or modified rows still
+                        ' pending, not only the deletions.
+                        da_BenefitUsage.Update(ds_BenefitUsage.Tables("BenefitUsage"))
+                    End If
+                Finally
+                    grdBenefitUsage.EndUpdate()
+                End Try
             End If
 
         Catch ex As Exception
