@@ -36,7 +36,7 @@ Partial Public Class frmEmpBenefitUsage
             .Columns("BenefitName").Header.Caption = "Benefit Name"
             .Columns("BenefitName").Header.VisiblePosition = 0
             .Columns("BenefitName").Width = 150
-            .Columns("IsInActive").Header.Caption = "Active"
+            .Columns("IsInActive").Header.Caption = "Inactive"
             .Columns("IsInActive").Header.VisiblePosition = 1
             .Columns("IsInActive").Width = 70
             .Columns("IsInActive").Style = ColumnStyle.CheckBox
