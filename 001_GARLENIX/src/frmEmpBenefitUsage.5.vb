@@ -142,7 +142,7 @@ Partial Public Class frmEmpBenefitUsage
             myGetSickVacfromBQ = Nothing
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Runs on every exit path, including the early Exit Sub lines above.
             Cn_BQ.Close()
