@@ -107,7 +107,7 @@ Public Class frmEmpContacts
             ' shown.
             grdEmp.DisplayLayout.Bands(0).ColumnFilters("Status").FilterConditions.Add(FilterComparisionOperator.Equals, "Active")
             grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
-            grdEmp.ActiveRow.Selected = True
+            If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -356,10 +356,20 @@ Public Class frmEmpContacts
     '                              requiring user selection of Employee
     Private Function cmdupdate_Click(Optional ByVal bPrompt As Boolean = False) As Integer
 
-        ' Any exception in the body is swallowed and the function returns 0. From the Closing
-        ' handler, that keeps the form open.
+        ' A database error is shown and any other exception is swallowed. Either way the function
+        ' returns 0. From the Closing handler, that keeps the form open.
         Try
 
+            ' A row added by fp_reInit, or one left after the user cancelled the save prompt, is
+            ' not committed while its contact name is empty and nothing else changed; leaving
+            ' the employee or closing drops it. Once a name is typed the flag is cleared.
+            If fb_CancelCrcyMgr = True Then
+                If dsContacts.HasChanges = False AndAlso txtContactName.Text.Trim = String.Empty Then
+                    cmdupdate_Click = 1
+                    Exit Function
+                End If
+                fb_CancelCrcyMgr = False
+            End If
 
             Try
                 ' Pushes the active control's typed text into its row before HasChanges is
@@ -375,15 +385,6 @@ Public Class frmEmpContacts
 
             ' Ends a pending AddNew so the new row is in the table and HasChanges can see it.
             ContactCrcyMannager.EndCurrentEdit()
-            ' A row added by fp_reInit, or one left after the user cancelled the save prompt, is
-            ' dropped here if nothing else changed. The flag is cleared either way.
-            If fb_CancelCrcyMgr = True Then
-                If dsContacts.HasChanges = False Then
-                    ContactCrcyMannager.CancelCurrentEdit()
-                    fp_EnableDisableToolBar("D")
-                End If
-                fb_CancelCrcyMgr = False
-            End If
 
 
             If dsContacts Is Nothing Then
@@ -507,6 +508,10 @@ Public Class frmEmpContacts
 
             cmdupdate_Click = 1
             Exit Function
+        Catch Ex As OleDb.OleDbException
+            MessageBox.Show(Ex.Message)
+        Catch Ex As DBConcurrencyException
+            MessageBox.Show(Ex.Message)
         Catch
 
         Finally
