@@ -44,10 +44,9 @@ Partial Public Class frmEmpPayroll
             ' Only employees whose Status equals "Active" stay visible, so visible index 0 below
             ' is the first active row, not the first row of dtEmp.
             grdEmp.DisplayLayout.Bands(0).ColumnFilters.Item("Status").FilterConditions.Add(FilterComparisionOperator.Equals, "Active")
-            ' GetRowAtVisibleIndex returns Nothing when the filter leaves no visible rows; the
-            ' next line then throws and the Catch shows the message.
+            ' GetRowAtVisibleIndex returns Nothing when the filter leaves no visible rows.
             grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
-            grdEmp.ActiveRow.Selected = True
+            If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
@@ -321,7 +320,7 @@ Partial Public Class frmEmpPayroll
 
             End Try
             Try
-                chkAutoOT.Checked = CType(drEmpPayrollTable(0)("AutoOTCheck"), Integer)
+                chkAutoOT.Checked = CType(iiif(drEmpPayrollTable(0)("AutoOTCheck")), Integer)
                 ' A nonzero Integer converts to True and zero to False.
                 chkDeferred.Checked = CType(iiif(drEmpPayrollTable(0)("EPDeferred")), Integer)
                 chkFUTA.Checked = CType(iiif(drEmpPayrollTable(0)("EPFuta")), Integer)
