@@ -5,6 +5,7 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 Imports System.Data.OleDb
+Imports System.Globalization
 
 Partial Public Class frmEmpPayroll
     Inherits System.Windows.Forms.Form
@@ -475,10 +476,10 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' Reformats the value as currency, e.g. 1234.5 shows as "$1,234.50" under a
-                ' US-dollar culture. Substring(1) then drops the first character, so "1,234.50" is
-                ' stored. This relies on the currency format starting with a one-character symbol.
+                ' US-dollar culture. The current culture's currency symbol is then removed, so
+                ' "1,234.50" is stored, wherever the culture places the symbol.
                 mskSalary.Text = Format(iiif(mskSalary.Text), "C")
-                drEmpPayrollTable(0).Item("EPSalary") = mskSalary.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EPSalary") = mskSalary.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch ex As Exception
             ' A conversion error resets the box to zero currency without writing to the row.
@@ -574,9 +575,9 @@ Partial Public Class frmEmpPayroll
             Else
                 If fb_hasChngdEvent = False Then
                     ' Same currency round trip as the salary box; the row gets the value without
-                    ' its leading symbol.
+                    ' its currency symbol.
                     txtFedWithholding.Text = Format(iiif(txtFedWithholding.Text), "C")
-                    drEmpPayrollTable(0).Item("EPFedExtra") = txtFedWithholding.Text.Substring(1)
+                    drEmpPayrollTable(0).Item("EPFedExtra") = txtFedWithholding.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
                 End If
             End If
         Catch ex As Exception
@@ -602,7 +603,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 txtStateExtraWithholding.Text = Format(iiif(txtStateExtraWithholding.Text), "C")
-                drEmpPayrollTable(0).Item("EPStateExtra") = txtStateExtraWithholding.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EPStateExtra") = txtStateExtraWithholding.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch ex As Exception
         End Try
@@ -663,10 +664,9 @@ Partial Public Class frmEmpPayroll
     Private Sub txtPenPerc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPenPerc.TextChanged
         Try
             If fb_hasChngdEvent = False Then
-                ' Normalised like the state allowances box, but a conversion error resets the box
-                ' to "0".
-                txtPenPerc.Text = CStr(iiif(txtPenPerc.Text))
-                drEmpPayrollTable(0).Item("EmpPensionPerc") = txtPenPerc.Text
+                ' The numeric value is written to the row without rewriting the box, so a decimal
+                ' point can be typed; a conversion error resets the box to "0".
+                drEmpPayrollTable(0).Item("EmpPensionPerc") = CStr(iiif(txtPenPerc.Text))
             End If
         Catch ex As Exception
             txtPenPerc.Text = CStr(0)
@@ -680,7 +680,7 @@ Partial Public Class frmEmpPayroll
                 ' Same currency round trip as the salary box; errors reset the box to zero
                 ' currency.
                 txtPenAmt.Text = Format(iiif(txtPenAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpPensionAmt") = txtPenAmt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpPensionAmt") = txtPenAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch ex As Exception
             txtPenAmt.Text = Format(0, "C")
@@ -691,10 +691,8 @@ Partial Public Class frmEmpPayroll
     Private Sub txtDefPymtPerc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDefPymtPerc.TextChanged
         Try
             If fb_hasChngdEvent = False Then
-                ' Normalised like the pension percent box; a conversion error resets the box to
-                ' "0".
-                txtDefPymtPerc.Text = CStr(iiif(txtDefPymtPerc.Text))
-                drEmpPayrollTable(0).Item("EmpDefPymtPerc") = txtDefPymtPerc.Text
+                ' Stored like the pension percent box; a conversion error resets the box to "0".
+                drEmpPayrollTable(0).Item("EmpDefPymtPerc") = CStr(iiif(txtDefPymtPerc.Text))
             End If
 
         Catch ex As Exception
@@ -708,7 +706,7 @@ Partial Public Class frmEmpPayroll
                 ' Same currency round trip as the salary box; errors reset the box to zero
                 ' currency.
                 txtDefPymtAmt.Text = Format(iiif(txtDefPymtAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpDefPymt") = txtDefPymtAmt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpDefPymt") = txtDefPymtAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch ex As Exception
             txtDefPymtAmt.Text = Format(0, "C")
