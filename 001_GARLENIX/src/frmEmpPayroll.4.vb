@@ -1,5 +1,6 @@
 #Region "Imports"
 Imports System.Data.OleDb
+Imports System.Globalization
 Imports GARLENIX.General_Procedures
 #End Region
 
@@ -15,10 +16,10 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' The "C" format follows the current culture. Under en-US, 12.5 shows as "$12.50".
                 txtMedAmt.Text = Format(iiif(txtMedAmt.Text), "C")
-                ' Substring(1) drops the first character, taking the "$12.50" example to "12.50"
-                ' for storage. This assumes the formatted string starts with a one-character
-                ' currency symbol.
-                drEmpPayrollTable(0).Item("EmpMedAmt") = txtMedAmt.Text.Substring(1)
+                ' The current culture's currency symbol is removed, taking the "$12.50" example
+                ' to "12.50" for storage, wherever the culture places the symbol and however
+                ' long it is.
+                drEmpPayrollTable(0).Item("EmpMedAmt") = txtMedAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             ' On failure the box shows zero currency, but the row keeps whatever value it held
@@ -34,10 +35,9 @@ Partial Public Class frmEmpPayroll
     Private Sub txtMedPerc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMedPerc.TextChanged
         Try
             If fb_hasChngdEvent = False Then
-                ' Setting Text here raises TextChanged again when the new text differs. The repeat
-                ' stops once the value no longer changes.
-                txtMedPerc.Text = iiif(txtMedPerc.Text)
-                drEmpPayrollTable(0).Item("EmpMedPerc") = txtMedPerc.Text
+                ' The numeric value is written to the row without rewriting the box, so a decimal
+                ' point can be typed.
+                drEmpPayrollTable(0).Item("EmpMedPerc") = CStr(iiif(txtMedPerc.Text))
             End If
         Catch Ex As Exception
             ' The integer 0 converts implicitly to the text "0". The row is not updated on this
@@ -50,9 +50,9 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount: format, then
-                ' drop the leading symbol before storing.
+                ' drop the currency symbol before storing.
                 txtCafAmt.Text = Format(iiif(txtCafAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpCafeteriaAmt") = txtCafAmt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpCafeteriaAmt") = txtCafAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             txtCafAmt.Text = Format(0, "C")
@@ -63,8 +63,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same per-keystroke pattern as the medical percentage.
-                txtCafPerc.Text = iiif(txtCafPerc.Text)
-                drEmpPayrollTable(0).Item("EmpCafeteriaPerc") = txtCafPerc.Text
+                drEmpPayrollTable(0).Item("EmpCafeteriaPerc") = CStr(iiif(txtCafPerc.Text))
             End If
         Catch Ex As Exception
             txtCafPerc.Text = 0
@@ -76,7 +75,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtDentAmt.Text = Format(iiif(txtDentAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpDentAmt") = txtDentAmt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpDentAmt") = txtDentAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             txtDentAmt.Text = Format(0, "C")
@@ -87,8 +86,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same per-keystroke pattern as the medical percentage.
-                txtDentPerc.Text = iiif(txtDentPerc.Text)
-                drEmpPayrollTable(0).Item("EmpDentPerc") = txtDentPerc.Text
+                drEmpPayrollTable(0).Item("EmpDentPerc") = CStr(iiif(txtDentPerc.Text))
             End If
         Catch Ex As Exception
             txtDentPerc.Text = 0
@@ -99,8 +97,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same per-keystroke pattern as the medical percentage.
-                txtMisc1Perc.Text = iiif(txtMisc1Perc.Text)
-                drEmpPayrollTable(0).Item("EmpOtherDeduct1Perc") = txtMisc1Perc.Text
+                drEmpPayrollTable(0).Item("EmpOtherDeduct1Perc") = CStr(iiif(txtMisc1Perc.Text))
             End If
         Catch Ex As Exception
             txtMisc1Perc.Text = 0
@@ -112,7 +109,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtMisc1Amt.Text = Format(iiif(txtMisc1Amt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpOtherDeduct1Amt") = txtMisc1Amt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpOtherDeduct1Amt") = txtMisc1Amt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             txtMisc1Amt.Text = Format(0, "C")
@@ -123,8 +120,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same per-keystroke pattern as the medical percentage.
-                txtVisPerc.Text = iiif(txtVisPerc.Text)
-                drEmpPayrollTable(0).Item("EmpVisPerc") = txtVisPerc.Text
+                drEmpPayrollTable(0).Item("EmpVisPerc") = CStr(iiif(txtVisPerc.Text))
             End If
         Catch Ex As Exception
             txtVisPerc.Text = 0
@@ -136,7 +132,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtVisAmt.Text = Format(iiif(txtVisAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpVisAmt") = txtVisAmt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpVisAmt") = txtVisAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             txtVisAmt.Text = Format(0, "C")
@@ -147,8 +143,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 ' This follows the same per-keystroke pattern as the medical percentage.
-                txtMisc2Perc.Text = iiif(txtMisc2Perc.Text)
-                drEmpPayrollTable(0).Item("EmpOtherDeduct2Perc") = txtMisc2Perc.Text
+                drEmpPayrollTable(0).Item("EmpOtherDeduct2Perc") = CStr(iiif(txtMisc2Perc.Text))
             End If
         Catch Ex As Exception
             txtMisc2Perc.Text = 0
@@ -160,7 +155,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtMisc2Amt.Text = Format(iiif(txtMisc2Amt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpOtherDeduct2Amt") = txtMisc2Amt.Text.Substring(1)
+                drEmpPayrollTable(0).Item("EmpOtherDeduct2Amt") = txtMisc2Amt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
             End If
         Catch Ex As Exception
             txtMisc2Amt.Text = Format(0, "C")
