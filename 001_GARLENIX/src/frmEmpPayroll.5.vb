@@ -110,8 +110,8 @@ Partial Public Class frmEmpPayroll
     ''' the row. Without that, the last edit would be missed by HasChanges.
     ''' </summary>
     Private Sub frmEmpPayroll_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        Dim lint_Choice As Integer = 7
         Try
-            Dim lint_Choice As Integer = 7
             Me.txtEmpID.Focus()
             ' The current edit is ended before and after flushing the active control's own
             ' binding, so a pending value from either one reaches the DataSet.
@@ -135,9 +135,10 @@ Partial Public Class frmEmpPayroll
                 End If
             End If
         Catch ex As Exception
-            ' An error here is shown, but the close still goes ahead unless Cancel was chosen
-            ' first.
+            ' An error here is shown; when it came from the save, the close is cancelled so the
+            ' edits stay pending.
             MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If lint_Choice = 6 Then e.Cancel = True
 
         End Try
     End Sub
