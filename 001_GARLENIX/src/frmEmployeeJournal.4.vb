@@ -137,7 +137,7 @@ Partial Public Class frmEmployeeJournal
                     e.Cancel = True
                     Exit Sub
                 ElseIf DR = Windows.Forms.DialogResult.Yes Then
-                    cmdupdate_Click()
+                    If cmdupdate_Click() <> 0 Then e.Cancel = True
                 End If
 
             End If
@@ -177,7 +177,7 @@ Partial Public Class frmEmployeeJournal
             ' pass the filter, there is no row to select, and the Catch below shows the error.
             Me.grdEmp.DisplayLayout.Bands(0).ColumnFilters("Status").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Equals, "Active")
             grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
-            grdEmp.ActiveRow.Selected = True
+            If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -252,8 +252,8 @@ Partial Public Class frmEmployeeJournal
             fb_CancelCrcyMgr = False
         End If
         Try
-            ' Added rows take precedence. When a save holds both new and modified rows, only the
-            ' new ones are sent here, and the modified ones wait for a later save.
+            ' Added rows are sent first. When a save holds both new and modified rows, the
+            ' modified ones are sent right after the new ones.
             If ds_EmpJournal.HasChanges(DataRowState.Added) Then
                 Dim crow As DataRow
                 Dim sEmpID As String
@@ -277,7 +277,8 @@ Partial Public Class frmEmployeeJournal
                 ' equal-to conditions for different employees would otherwise hide every row.
                 grdEmpJournals.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").ClearFilterConditions()
                 grdEmpJournals.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").FilterConditions.Add(FilterComparisionOperator.Equals, sEmpID)
-            ElseIf ds_EmpJournal.HasChanges(DataRowState.Modified) Then
+            End If
+            If ds_EmpJournal.HasChanges(DataRowState.Modified) Then
                 da_EmpJournal.Update(ds_EmpJournal.Tables("EmpJournal").Select(Nothing, Nothing, DataViewRowState.ModifiedCurrent))
             End If
             'Enable DIsable toolbar Buttons
@@ -285,6 +286,7 @@ Partial Public Class frmEmployeeJournal
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            cmdupdate_Click = 1
         End Try
         Call setValueForSelectedGrid()
         If Not CurrentRow Is Nothing Then
