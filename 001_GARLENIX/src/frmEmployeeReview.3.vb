@@ -94,7 +94,7 @@ Partial Public Class frmEmployeeReview
         'activates the first record, aligns grid position and faccilitates clicking other tool bar buttons on opening the form
 
         grdEmployee.ActiveRow = grdEmployee.Rows.GetRowAtVisibleIndex(0)
-        grdEmployee.ActiveRow.Selected = True
+        If Not grdEmployee.ActiveRow Is Nothing Then grdEmployee.ActiveRow.Selected = True
     End Sub
 
     Private Sub fp_GetReg()
