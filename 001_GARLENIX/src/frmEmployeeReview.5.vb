@@ -91,10 +91,11 @@ Partial Public Class frmEmployeeReview
     Private Sub grdEmpReview_AfterRowInsert(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles grdEmpReview.AfterRowInsert
         Try
             ' When a new review header is still pending, it is saved before the first detail row
-            ' so the row can take that review's ReviewID. The save clears fbAddNewEmpReview, which
-            ' is cleared here again in case the save failed.
+            ' so the row can take that review's ReviewID. The save clears fbAddNewEmpReview only
+            ' when the adapter update succeeds, so a set flag afterwards means the save failed.
             If fbAddNewEmpReview And dsEmpRev.HasChanges Then
                 fp_SaveEmpReview()
+                If fbAddNewEmpReview Then Exit Sub
                 grdEmpReview.ActiveRow.Cells("ReviewID").Value = fguid_EmpReviewID
                 grdEmpReview.ActiveRow.Cells("ReviewDetailID").Value = Guid.NewGuid
                 fbAddNewEmpReview = False
@@ -118,7 +119,7 @@ Partial Public Class frmEmployeeReview
             ' The grader defaults to the reviewer typed or picked in cmbReviewerID.
             grdEmpReview.ActiveRow.Cells("GradedBy").Value = cmbReviewerID.Text
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -187,14 +188,15 @@ Partial Public Class frmEmployeeReview
                 drEmpReview("ReviewerID") = cmbReviewerID.ActiveRow.Cells("EmployeeId").Value
                 drEmpReview("ReviewType") = cmbReviewType.ActiveRow.Cells("ReviewType").Value
                 drEmpReview("NextReview") = If(dtNextReviewDate.Value, DBNull.Value)
-                drEmpReview("ReviewDate") = dtReviewDate.Value
+                drEmpReview("ReviewDate") = If(dtReviewDate.Value, DBNull.Value)
                 drEmpReview("Location") = sLocation
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
-        ' This runs even when the fill above threw, for example when no reviewer or review type
-        ' row is active. In that case the row is added with those fields unset.
+        ' This runs only when the fill above succeeded, so the row is not added with those
+        ' fields unset.
         Try
             dsEmpRev.Tables("EmpReview").Rows.Add(drEmpReview)
             ' Only rows in the Added state are sent to the adapter, so pending edits or deletes
@@ -209,7 +211,7 @@ Partial Public Class frmEmployeeReview
             grdEmployee.ActiveRow = grdEmployee.Rows(iActiveRowIndex)
             grdEmployee.ActiveRow.Selected = True
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
