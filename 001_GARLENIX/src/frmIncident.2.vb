@@ -76,7 +76,7 @@ Partial Public Class frmIncident
             ' no visible rows the next line throws and the message box shows.
             grdEmplyee.DisplayLayout.Bands(0).ColumnFilters("Status").FilterConditions.Add(FilterComparisionOperator.Equals, "Active")
             grdEmplyee.ActiveRow = grdEmplyee.Rows.GetRowAtVisibleIndex(0)
-            grdEmplyee.ActiveRow.Selected = True
+            If Not grdEmplyee.ActiveRow Is Nothing Then grdEmplyee.ActiveRow.Selected = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -394,7 +394,7 @@ Partial Public Class frmIncident
             ' The new row takes the column defaults set in fp_FillDataSet: type 0 and both flags
             ' 0.
             empIncCrcyMannager.AddNew()
-            Cursor.Current = Cursors.WaitCursor
+            Cursor.Current = Cursors.Default
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -448,12 +448,12 @@ Partial Public Class frmIncident
 
                     Return 1
                 End If
-                ' Every save with pending changes stamps the row at the current position with a
-                ' fresh IncidentID, the active employee's EmployeeID and a UTC LastUpdate.
-                ' BeginEdit and EndEdit make the three assignments one row edit.
+                ' Every save with pending changes stamps the row at the current position with the
+                ' active employee's EmployeeID and a UTC LastUpdate, and a new row also with a
+                ' fresh IncidentID. BeginEdit and EndEdit make the assignments one row edit.
                 i = dsEmpInc.Tables("EmpIncidents").Rows(empIncCrcyMannager.Position)
                 i.BeginEdit()
-                i("IncidentID") = System.Guid.NewGuid
+                If i.RowState = DataRowState.Added Then i("IncidentID") = System.Guid.NewGuid
                 i("EmployeeID") = grdEmplyee.ActiveRow.Cells("EmployeeID").Value
                 i("LastUpdate") = TimeZone.CurrentTimeZone.ToUniversalTime(Now)
                 i.EndEdit()
@@ -461,10 +461,10 @@ Partial Public Class frmIncident
                 empIncCrcyMannager.CancelCurrentEdit()
             End If
             fp_EnableDisableToolBar("E")
-            ' Each branch passes only rows in that state, so Update runs the insert or the update
-            ' command for them.
+            ' The first branch passes the added and the edited rows, the second only edited rows,
+            ' so Update runs the insert or the update command for each.
             If dsEmpInc.HasChanges(DataRowState.Added) = True Then
-                da_EmpInc.Update(dsEmpInc.Tables("EmpIncidents").Select(Nothing, Nothing, DataViewRowState.Added))
+                da_EmpInc.Update(dsEmpInc.Tables("EmpIncidents").Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent))
                 gp_ShowConfirmMessage("Update Successful", True)
                 dsEmpInc.AcceptChanges()
             ElseIf dsEmpInc.HasChanges(DataRowState.Modified) = True Then
