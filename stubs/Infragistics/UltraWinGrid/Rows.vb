@@ -254,8 +254,9 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
     End Class
 
-    ' Rows handed to BeforeRowsDeleted (the code reads e.Rows.Item(0)).
+    ' Rows handed to BeforeRowsDeleted (the code reads e.Rows.Item(0) and loops over e.Rows).
     Public Class RowsArrayProxy
+        Implements IEnumerable
         Private ReadOnly _r As UltraGridRow()
         Friend Sub New(r As UltraGridRow())
             _r = r
@@ -265,6 +266,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _r(index)
             End Get
         End Property
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return _r.GetEnumerator()
+        End Function
     End Class
 
     Public Class GridEventManager
