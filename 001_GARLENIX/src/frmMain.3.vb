@@ -429,8 +429,10 @@ Partial Public Class frmMain
                 ' A failed logon leaves the menu handler. A valid one simply falls out of the
                 ' Select.
                 If frmPass.IsValidLogon = False Then
+                    frmPass.Dispose()
                     Exit Sub
                 End If
+                frmPass.Dispose()
 
             Case "kGetUpdates"
                 ' The tool is disabled for the duration of the update call, so a second click
