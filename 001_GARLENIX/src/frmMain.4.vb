@@ -82,7 +82,7 @@ EntryPoint:
         Dim Response As System.Windows.Forms.DialogResult
         Response = PrtDialog.ShowDialog()
         If Response = Windows.Forms.DialogResult.OK Then
-            If VelroVioPrinter.PrinterSettings.IsValid Then
+            If PrtDialog.Document.PrinterSettings.IsValid Then
                 VelroVioPrinter = PrtDialog.Document
                 ' Set only after OK with valid printer settings.
                 gb_UserPrinter = True
