@@ -53,8 +53,8 @@ Public Class frmNewPath
     End Sub
 
     Private Sub fp_setText(ByVal nLabelTag As Integer)
+        Dim myReader As OleDbDataReader = Nothing
         Try
-            Dim myReader As OleDbDataReader
             Dim sSQL As String
             Dim myCommand As OleDbCommand
             myConn = BQHRConnectionObject.BQHRConnection
@@ -76,6 +76,9 @@ Public Class frmNewPath
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            myConn.Close()
         End Try
     End Sub
     Private Sub BtnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSearch.Click
@@ -130,6 +133,7 @@ Public Class frmNewPath
             fp_openFile(TxtFilePath.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            bSaveChanges = True
         End Try
     End Sub
 
