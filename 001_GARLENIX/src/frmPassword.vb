@@ -145,7 +145,7 @@ Friend Class frmPassword
 
     Public Function gf_validateLogin(ByVal pUserID As String, ByVal pPass As String) As Boolean
 
-        On Error Resume Next
+        On Error GoTo ErrHandler
         Dim sSQL As String
         Dim sPass As String
         Dim sDBUserID As String
@@ -179,6 +179,9 @@ Friend Class frmPassword
             End If
         End If
 
+        Exit Function
+ErrHandler:
+        gf_validateLogin = False
     End Function
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
