@@ -124,8 +124,8 @@ Public Class frmPrefrences
     Private dt_pref As New DataTable
     Dim da_prefrences As System.Data.OleDb.OleDbDataAdapter
     Private Sub fp_dataset()
-        ' Any failure here is swallowed. That leaves dt_pref empty or partly filled and
-        ' da_prefrences possibly unset, and fp_save then fails silently as well.
+        ' Any failure here is reported. That leaves dt_pref empty or partly filled and
+        ' da_prefrences possibly unset, and fp_save then fails as well.
         Try
             myConn = BQHRConnectionObject.BQHRConnection
             da_prefrences = New OleDb.OleDbDataAdapter("SELECT * FROM Prefrences", myConn)
@@ -136,6 +136,7 @@ Public Class frmPrefrences
             Dim custCB As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(da_prefrences)
             da_prefrences.Fill(dt_pref)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub fp_FormLoad()
@@ -316,14 +317,17 @@ Public Class frmPrefrences
 
 
             gridSample.DisplayLayout.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+            gridSample.DisplayLayout.Appearance.FontData.Italic = Infragistics.Win.DefaultableBoolean.False
 
         ElseIf lblFontStyle.Text = "Italic" Then
 
 
             gridSample.DisplayLayout.Appearance.FontData.Italic = Infragistics.Win.DefaultableBoolean.True
+            gridSample.DisplayLayout.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.False
 
         Else
-            gridSample.DisplayLayout.Appearance.FontData.Reset()
+            gridSample.DisplayLayout.Appearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.False
+            gridSample.DisplayLayout.Appearance.FontData.Italic = Infragistics.Win.DefaultableBoolean.False
 
         End If
     End Sub
@@ -503,12 +507,16 @@ Public Class frmPrefrences
                 Me.Close()
 
             ' Memory is reset to defaults and every stored row is rewritten: 14×7 = 98 grid rows,
-            ' 12×7 = 84 dropdown rows, and up to 9 option rows. Then everything is saved.
+            ' 12×7 = 84 dropdown rows, up to 9 option rows, and the theme row. Then everything is
+            ' saved.
             Case "kRestore"
                 fp_SetVars()
                 fp_RestoreArrGridSave()
                 fp_RestoreArrComboSave()
                 fp_RestoreSaveOptions()
+                sParamName = "OPTstheme"
+                Value = OPTstheme
+                fp_DatasetUpdation()
                 fp_save()
                 fp_setlables()
                 fp_ApplyPref()
@@ -741,12 +749,15 @@ Public Class frmPrefrences
         End If
     End Function
     ''' <summary>
-    ''' Errors are swallowed, and kSave has already cleared bSaveChanges before this runs.
+    ''' Errors are reported and mark the changes as unsaved again, since kSave has already cleared
+    ''' bSaveChanges before this runs.
     ''' </summary>
     Private Sub fp_save()
         Try
             da_prefrences.Update(dt_pref)
         Catch ex As Exception
+            MsgBox(ex.Message)
+            bSaveChanges = True
         End Try
     End Sub
     Private Sub fp_RestoreArrGridSave()
