@@ -78,8 +78,8 @@ Partial Public Class frmPrintForms
 
 		Dim ex As Exception
 
-		' One Try covers every step, so an exception in any step skips every step after it, with
-		' no message.
+		' One Try covers every step, so an exception in any step skips every step after it, and
+		' its message is shown.
 		Try
 
 			myConn = BQHRConnectionObject.BQHRConnection
@@ -97,7 +97,7 @@ Partial Public Class frmPrintForms
 			fp_AssignValuesTermination()
 
 		Catch ex
-
+			MessageBox.Show(ex.Message)
 
 		End Try
 
@@ -133,7 +133,7 @@ Partial Public Class frmPrintForms
 	End Sub
 
 	Private Sub fp_GetReg()
-		' myReg must exist before Closed runs, because the close handler uses it without a check.
+		' The close handler saves through myReg only when this has created it.
 		myReg = New clsBQHRRegistry(Me)
 		Call myReg.GetReg()
 		Call myReg.GetTBPosition(TB)
@@ -141,13 +141,15 @@ Partial Public Class frmPrintForms
 
 	Private Sub frmPrintForms_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
 		' Registry and toolbar position are saved on close and then released.
-		Call myReg.SetReg()
-		Call myReg.SaveTBPosition(TB)
-		myReg = Nothing
+		If myReg IsNot Nothing Then
+			Call myReg.SetReg()
+			Call myReg.SaveTBPosition(TB)
+			myReg = Nothing
+		End If
 	End Sub
 
 	Private Sub fp_assignValuesRec()
-		Dim dr As OleDbDataReader
+		Dim dr As OleDbDataReader = Nothing
 
 		Try
 			' Rows map to labels in FormID order, so row n goes to label n. Extra rows beyond 16
@@ -210,12 +212,14 @@ Partial Public Class frmPrintForms
 
 		Catch ex As Exception
 			MessageBox.Show(ex.Message)
+		Finally
+			If dr IsNot Nothing Then dr.Close()
 		End Try
 
 	End Sub
 
 	Private Sub fp_AssignValuesHiring()
-		Dim dr As OleDbDataReader
+		Dim dr As OleDbDataReader = Nothing
 		Try
 			' The Hiring category fills exactly 4 labels in FormID order. If the category has
 			' fewer rows, the labels after the failure keep their previous text.
@@ -237,10 +241,12 @@ Partial Public Class frmPrintForms
 			dr.Close()
 		Catch ex As Exception
 
+		Finally
+			If dr IsNot Nothing Then dr.Close()
 		End Try
 	End Sub
 	Private Sub fp_AssignValuesPay()
-		Dim dr As OleDbDataReader
+		Dim dr As OleDbDataReader = Nothing
 		Try
 			' The Payroll withholding category fills 28 labels, numbered 0 to 27.
 			sSQl = "SELECT FormName,FilePath FROM forms WHERE CategoryID=3 ORDER BY FormID"
@@ -333,10 +339,12 @@ Partial Public Class frmPrintForms
 			dr.Close()
 		Catch ex As Exception
 
+		Finally
+			If dr IsNot Nothing Then dr.Close()
 		End Try
 	End Sub
 	Private Sub fp_AssignValuesEmpRel()
-		Dim dr As OleDbDataReader
+		Dim dr As OleDbDataReader = Nothing
 		Try
 			' The Employee relations category fills 17 labels, numbered 0 to 16.
 			sSQl = "SELECT FormName,FilePath FROM forms WHERE CategoryID=4 ORDER BY FormID"
@@ -396,11 +404,13 @@ Partial Public Class frmPrintForms
 			dr.Close()
 		Catch ex As Exception
 
+		Finally
+			If dr IsNot Nothing Then dr.Close()
 		End Try
 	End Sub
 
 	Private Sub fp_AssignValuesTermination()
-		Dim dr As OleDbDataReader
+		Dim dr As OleDbDataReader = Nothing
 		Try
 			' Without ORDER BY, which form lands on which label depends on the order the provider
 			' returns.
@@ -419,6 +429,8 @@ Partial Public Class frmPrintForms
 			dr.Close()
 		Catch ex As Exception
 
+		Finally
+			If dr IsNot Nothing Then dr.Close()
 		End Try
 	End Sub
 
