@@ -70,8 +70,8 @@ Public Class frmReview
         Try
             If sAction = "D" Then
                 TB.Tools("kDelete").SharedProps.Enabled = False
-                ' fb_cancel is set only when the form opens on an empty list and is never reset,
-                ' so from then on this path never enables Cancel.
+                ' fb_cancel is set only when the form opens on an empty list and is cleared by "E",
+                ' so this path leaves Cancel disabled until that first row is saved.
                 If Not fb_cancel Then
                     TB.Tools("kCancel").SharedProps.Enabled = True
                     fb_cancel = False
@@ -83,6 +83,7 @@ Public Class frmReview
                 TB.Tools("kClose").SharedProps.Enabled = True
                 TB.Tools("kDelete").SharedProps.Enabled = True
                 TB.Tools("kCancel").SharedProps.Enabled = False
+                fb_cancel = False
                 TB.Tools("kNew").SharedProps.Enabled = True
                 grdReviewSecList.Enabled = True
             End If
@@ -139,13 +140,16 @@ Public Class frmReview
             End If
             fp_filldataset()
         Catch dberr As OleDb.OleDbException
-            ' Only this error code gets the related-details message and a refill; other OleDb
-            ' errors show nothing and leave the grid as it was.
+            ' Only this error code gets the related-details message; other OleDb errors show
+            ' their own message. Both refill the grid.
             If dberr.ErrorCode = -2147467259 Then
                 Dim strDBError As String
                 strDBError = "This record cannot be deleted as it has some related Review details."
 
                 MessageBox.Show(strDBError, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fp_filldataset()
+            Else
+                MessageBox.Show(dberr.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 fp_filldataset()
             End If
         Finally
@@ -265,12 +269,12 @@ Public Class frmReview
 
             End If
 
-            ' Only one kind of change is sent per save: added rows win, and modified rows are sent
-            ' only when no added row exists.
+            ' Added rows are sent first, then modified rows.
             If ds_ReviewSecList.HasChanges(DataRowState.Added) Then
                 da_ReviewSectionList.Update(ds_ReviewSecList.Tables("ReviewSectionList").Select(Nothing, Nothing, DataViewRowState.Added))
                 gp_ShowConfirmMessage("Update Successful", True)
-            ElseIf ds_ReviewSecList.HasChanges(DataRowState.Modified) Then
+            End If
+            If ds_ReviewSecList.HasChanges(DataRowState.Modified) Then
                 da_ReviewSectionList.Update(ds_ReviewSecList.Tables("ReviewSectionList").Select(Nothing, Nothing, DataViewRowState.ModifiedCurrent))
                 gp_ShowConfirmMessage("Update Successful", True)
             End If
@@ -287,6 +291,8 @@ Public Class frmReview
                 MessageBox.Show("Cannot Enter a Duplicate Section name", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtSecName.Focus()
                 fp_EnableDisableToolBar("D")
+            Else
+                MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Finally
 
