@@ -262,7 +262,7 @@ Partial Public Class frmRptFilter
 
 
         Catch MyError As System.Exception
-
+            System.Windows.Forms.MessageBox.Show(MyError.Message, "VelroVio", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
         Finally
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             strRecordSelection = ""
