@@ -110,14 +110,14 @@ Partial Public Class frmRptFilter
                 Call gp_SetColorScheme(sender, False, True, True, True, 10, 0)
             Case INITIALIZELAYOUT.REVIEW
             Case INITIALIZELAYOUT.BENEFIT
-                U2 = cmb1a.DisplayLayout.Bands(0)
+                U2 = cmb1b.DisplayLayout.Bands(0)
                 U2.Columns("BenefitName").Header.Caption = "Benefit Name"
                 U2.Columns("BenefitName").Header.VisiblePosition = 0
                 U2.Columns("BenefitName").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Left
                 U2 = Nothing
                 Call gp_SetColorScheme(sender, True, True, True, True, 10, 0)
             Case INITIALIZELAYOUT.SECTION
-                U3 = cmb1a.DisplayLayout.Bands(0)
+                U3 = cmb1b.DisplayLayout.Bands(0)
                 U3.Columns("SectionName").Header.Caption = "Section Name"
                 U3.Columns("SectionName").Header.VisiblePosition = 0
                 U3.Columns("SectionName").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Left
@@ -255,10 +255,10 @@ Partial Public Class frmRptFilter
                 Call gp_SetColorScheme(sender, False, True, True, True, 10, 0)
             Case INITIALIZELAYOUT.BENEFIT
             Case INITIALIZELAYOUT.REVIEW
-                U2 = cmb2a.DisplayLayout.Bands(0)
+                U2 = cmb2b.DisplayLayout.Bands(0)
                 U2.Columns("ReviewType").Header.Caption = "Review Type"
                 U2.Columns("ReviewType").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Left
-                U2.Columns(0).Width = cmb3a.Width
+                U2.Columns(0).Width = cmb2b.Width
                 U2 = Nothing
                 Call gp_SetColorScheme(sender, False, True, True, True, 10, 0)
             Case INITIALIZELAYOUT.SECTION
