@@ -125,8 +125,8 @@ Public Class frmAssignBenefits
             If cmbEmp.Text.Trim = "" Then
                 cmbEmp.SelectedRow = Me.cmbEmp.Rows(0)
             End If
-            Me.grdAssignBenefits.Rows(0).Selected = True
-            Me.grdAssignBenefits.ActiveRow = Me.grdAssignBenefits.Rows(0)
+            Me.grdAssignBenefits.ActiveRow = Me.grdAssignBenefits.Rows.GetRowAtVisibleIndex(0)
+            Me.grdAssignBenefits.ActiveRow.Selected = True
 
 
         Catch ex As Exception
@@ -224,9 +224,11 @@ Public Class frmAssignBenefits
             Call fp_EnableDisableToolBar("E")
         Catch ex As Exception
             ' The primary key set in fp_FillData raises this when one employee gets the same
-            ' benefit twice. Every other error is dropped silently.
+            ' benefit twice. Every other error is shown with its own message.
             If ex.GetType().FullName = "System.Data.ConstraintException" Then
                 MessageBox.Show("Cannot Enter a Duplicate Benefit", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                MessageBox.Show(ex.Message)
             End If
         End Try
 
@@ -529,8 +531,10 @@ Public Class frmAssignBenefits
             empid = x
             Me.grdAssignBenefits.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").ClearFilterConditions()
             Me.grdAssignBenefits.DisplayLayout.Bands(0).ColumnFilters("EmployeeID").FilterConditions.Add(FilterComparisionOperator.Equals, x)
-            If Me.grdAssignBenefits.Rows.Count > 1 Then
-                Me.grdAssignBenefits.Rows(0).Selected = True
+            Dim firstRow As UltraGridRow = Me.grdAssignBenefits.Rows.GetRowAtVisibleIndex(0)
+            If Not firstRow Is Nothing Then
+                firstRow.Selected = True
+                Me.grdAssignBenefits.ActiveRow = firstRow
             End If
             Me.grdAssignBenefits.DisplayLayout.Bands(0).Columns("EmployeeID").DefaultCellValue = Me.cmbEmp.ActiveRow.Cells("EmployeeID").Value
             Me.grdAssignBenefits.DisplayLayout.Bands(0).Columns("LastUpdate").DefaultCellValue = Now()
@@ -765,7 +769,7 @@ Public Class frmAssignBenefits
     ''' Two independent blocks run on every click, whatever option button is checked. The first
     ''' copies the cmbEmp employee's benefits to the employee picked in cmbcopytospecificemployee.
     ''' The second copies them to everyone whose EmpTitle equals txtTitle. A failure in either block
-    ''' is swallowed, and the other block still runs.
+    ''' is reported, and the other block still runs.
     ''' </summary>
     Private Sub CopytoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopytoButton.Click
         Dim SingleEmpID As String
@@ -774,8 +778,8 @@ Public Class frmAssignBenefits
         Dim j, k, l As Integer
         Dim drNewSingleEmp, drNewToAssignEmp As DataRow
         Try
-            ' If no employee is picked in the copy combo, ActiveRow is Nothing and this throws, so
-            ' the whole first block is skipped.
+            ' With no employee picked in the copy combo the first block is skipped.
+            If Me.cmbcopytospecificemployee.ActiveRow Is Nothing Then Exit Try
             SingleEmpID = Me.cmbcopytospecificemployee.ActiveRow.Cells("EmployeeID").Value
             Dim EmpIDOFCopiedTO As String
             ' Despite its name, EmpIDOFCopiedTO is the source employee, the one selected in
@@ -801,6 +805,7 @@ Public Class frmAssignBenefits
             ds_AssignBenefits.Tables("AssignBenefits").Clear()
             da_AssignBenefits.Fill(ds_AssignBenefits, "AssignBenefits")
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         Try
             Dim selected_title As String
@@ -830,6 +835,7 @@ Public Class frmAssignBenefits
             ds_AssignBenefits.Tables("AssignBenefits").Clear()
             da_AssignBenefits.Fill(ds_AssignBenefits, "AssignBenefits")
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -884,6 +890,7 @@ Public Class frmAssignBenefits
     ''' open.
     ''' </summary>
     Private Sub frmAssignBenefits_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        fb_dataerror = False
         If Not Me.grdAssignBenefits.ActiveCell Is Nothing Then
             Me.grdAssignBenefits.PerformAction(UltraGridAction.ExitEditMode)
             ' this performs an update on the current cell by it changing the current cell
