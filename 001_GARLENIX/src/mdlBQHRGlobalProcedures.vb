@@ -20,7 +20,7 @@ Module mdlBQHRGlobalProcedures
     Friend gs_BQDataProvider As String
     Friend gs_BQServerName As String
     Friend gd_DateAsOFF As Date
-    Public Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Long) As Long
+    Public Declare Function CopyFile Lib "kernel32" Alias "CopyFileA" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
     Public gs_AutoUpdateFolder As String = ""
 
 #End Region
@@ -339,7 +339,7 @@ Retry:
 
         pVersionInfo = UpdateString.Split(Chr(13))
 
-        If UBound(pVersionInfo) > 0 Then
+        If pVersionInfo IsNot Nothing AndAlso UBound(pVersionInfo) >= 23 Then
             lWebVersionMajor = pVersionInfo(1)
             lWebVersionMinor = pVersionInfo(3)
             lWebVersionBuild = pVersionInfo(5)
@@ -352,6 +352,11 @@ Retry:
             lWebOtherNote = pVersionInfo(19)
             lWebMinorDoNote = pVersionInfo(21)
             lWebMajorDoNote = pVersionInfo(23)
+        Else
+            If Not MessageOnly Then
+                MsgBox("Unable to check for updates at this time.", vbExclamation, "Message")
+            End If
+            Exit Sub
         End If
 
 
@@ -359,7 +364,7 @@ Retry:
         lVersionMinor = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly().Location).FileMinorPart
         lVersionBuild = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly().Location).FileBuildPart
 
-        If CInt(lWebVersionMajor) >= CInt(lVersionMajor) And CInt(lWebVersionMinor) >= CInt(lVersionMinor) And CInt(lWebVersionBuild) > CInt(lVersionBuild) Then
+        If CInt(lWebVersionMajor) > CInt(lVersionMajor) OrElse (CInt(lWebVersionMajor) = CInt(lVersionMajor) AndAlso (CInt(lWebVersionMinor) > CInt(lVersionMinor) OrElse (CInt(lWebVersionMinor) = CInt(lVersionMinor) AndAlso CInt(lWebVersionBuild) > CInt(lVersionBuild)))) Then
             'if we turn on the FlagVersion, it means don't give any update any way
 
             If lWebVersionFlag <> "1" Then
@@ -422,6 +427,8 @@ Retry:
         End If
     End Sub
     Public Function gf_GetWebDoc(ByVal URL As String, Optional ByVal UseProxy As Boolean = False, Optional ByVal ProxyAddress As String = "", Optional ByVal ProxyPort As Integer = 0, Optional ByVal UserName As String = "", Optional ByVal PassWord As String = "", Optional ByVal Domain As String = "", Optional ByVal ShowProgress As Boolean = False, Optional ByVal pTimeOut As Int16 = 2000) As String
+        Dim FileStream As System.IO.FileStream = Nothing
+        Dim MyStream As System.IO.Stream = Nothing
         Try
             ' dim variables
             Dim buffer(999) As Byte
@@ -454,8 +461,8 @@ Retry:
             If ShowProgress = True Then
                 clsReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX\", "RunUpdate", "0")
                 ' create a fileStream and Stream, show a progress bar
-                Dim FileStream As New System.IO.FileStream(AppPath & "\HRUpdate.exe", System.IO.FileMode.Create)
-                Dim MyStream As System.IO.Stream = Response.GetResponseStream()
+                FileStream = New System.IO.FileStream(AppPath & "\HRUpdate.exe", System.IO.FileMode.Create)
+                MyStream = Response.GetResponseStream()
 
                 Dim objfrm As New msgForm
 
@@ -465,7 +472,9 @@ Retry:
                 objfrm.pbconv.Visible = False
                 objfrm.Text2.Text = "Downloading Update:"
                 objfrm.Show()
-                objfrm.pbProg.Maximum = Response.ContentLength
+                If Response.ContentLength > 0 Then
+                    objfrm.pbProg.Maximum = Response.ContentLength
+                End If
                 gb_CancelPressed = False
                 Do
                     numBytesRead = MyStream.Read(buffer, 0, 1000)
@@ -500,7 +509,7 @@ jmp:
                 Returnstring = "Done"
             Else
                 ' read our response
-                Dim MyStreamReader As New System.IO.StreamReader(Response.GetResponseStream(), System.Text.Encoding.UTF7)
+                Dim MyStreamReader As New System.IO.StreamReader(Response.GetResponseStream(), System.Text.Encoding.UTF8)
 
                 ' set our return string
                 Returnstring = MyStreamReader.ReadToEnd()
@@ -512,7 +521,8 @@ jmp:
             ' set the return value
             Return Returnstring
         Catch ex As Exception
-
+            If MyStream IsNot Nothing Then MyStream.Close()
+            If FileStream IsNot Nothing Then FileStream.Close()
         End Try
     End Function
 #End Region
