@@ -297,7 +297,7 @@ Module mdlCrystal
 		Dim lsubiJobNumber As Short
 		Dim li_result As Short
 		Dim li_FileNameLen As Short
-		Dim li_SelectionFormula As Short
+		Dim li_SelectionFormula As Integer
 		Dim li_TabLoc As Short
 		Dim li_SectionCount As Short
 		Dim li_SectionNumber As Short
