@@ -528,6 +528,7 @@ Module mdlGeneralFunctions
                 Case 4
                     SearchField = SearchField4
             End Select
+            If SearchField = "" Then Continue For
 
             For I = 0 To gridName.Rows.Count - 1
                 RowX = gridName.Rows(I)
@@ -706,7 +707,7 @@ Module mdlGeneralFunctions
 			For ctr = 0 To pGrid.DisplayLayout.Bands(0).Summaries.Count - 1
                 If Not CurrencyCols Is Nothing Then
                     If CurrencyCols.Length >= 0 Then
-                        If Array.BinarySearch(CurrencyCols, Cols(ctr)) < 0 Then
+                        If Array.BinarySearch(CurrencyCols, pGrid.DisplayLayout.Bands(0).Summaries(ctr).SourceColumn.Key) < 0 Then
                             ' "{0:0.00}" shows 1234.5 as 1234.50; "{0:c}" uses the current
                             ' culture's currency format.
                             pGrid.DisplayLayout.Bands(0).Summaries(ctr).DisplayFormat = "{0:0.00}"
@@ -789,7 +790,6 @@ Module mdlGeneralFunctions
             e.Handled = True
             objGrid.PerformAction(UltraGridAction.ExitEditMode, False, False)
             objGrid.PerformAction(UltraGridAction.NextCellByTab, False, False)
-            objGrid.PerformAction(UltraGridAction.PrevCell, False, False)
         ElseIf e.KeyCode = Keys.Up Then
             e.Handled = True
             objGrid.PerformAction(UltraGridAction.ExitEditMode, False, False)
@@ -906,6 +906,7 @@ Module mdlGeneralFunctions
             Return filename
 
         Catch ex As Exception
+            grd.EventManager.AllEventsEnabled = True
             Return String.Empty
 
         Finally
@@ -1041,14 +1042,14 @@ Module mdlGeneralFunctions
 
                     Case False
                         If (Not (txtMemo.SelectionFont Is Nothing) AndAlso txtMemo.SelectionFont.Bold) Then
-                            fntStyle -= FontStyle.Bold
+                            fntStyle = fntStyle And Not FontStyle.Bold
                             refresh_necessary = True
                         End If
                     ' bValue is True, so this is the checked case.
                     Case bValue
                         If Not (txtMemo.SelectionFont Is Nothing) Then
                             If Not txtMemo.SelectionFont.Bold Then
-                                fntStyle += FontStyle.Bold
+                                fntStyle = fntStyle Or FontStyle.Bold
                                 refresh_necessary = True
                             End If
                         Else

@@ -571,6 +571,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property DisplayFormat As String
         Friend Property Type As SummaryType
         Friend Property Column As UltraGridColumn
+        Public ReadOnly Property SourceColumn As UltraGridColumn
+            Get
+                Return Column
+            End Get
+        End Property
     End Class
 
     Public Class SummarySettingsCollection
