@@ -13,7 +13,7 @@ Module mdlMain
     ''' session; PrevInstance relies on that.
     ''' </summary>
     Public Const SM_REMOTESESSION As Long = &H1000
-    Public Declare Function GetSystemMetrics Lib "User32" (ByVal metric As Integer) As Long
+    Public Declare Function GetSystemMetrics Lib "User32" (ByVal metric As Integer) As Integer
     Public AppPath As String 'stores the application path -- added for update checker
     Public fSplash As frmSplash ' splash screen variable to handle splashscreen
     Public fPass As frmPassword ' Password screen variable
@@ -45,8 +45,7 @@ Module mdlMain
     Public Declare Function SHBrowseForFolder Lib "shell32" (ByRef lpbi As BrowseInfo) As Integer
     Public Declare Function SHGetPathFromIDList Lib "shell32" (ByVal pidList As Integer, ByVal lpBuffer As String) As Integer
     ''' <summary>
-    ''' lstrcat returns the address of its first argument after appending; fnBrowseForFolder uses
-    ''' that return value.
+    ''' lstrcat returns the address of its first argument after appending.
     ''' </summary>
     Public Declare Function lstrcat Lib "kernel32" Alias "lstrcatA" (ByVal lpString1 As String, ByVal lpString2 As String) As Integer
 
@@ -320,7 +319,7 @@ Module mdlMain
             Application.Exit()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
         End Try
@@ -340,13 +339,15 @@ Module mdlMain
         Dim sPath As String
 
         BrowseInfo1.hWndOwner = hWndOwner
-        ' Appending an empty string leaves the prompt text unchanged. The return value, the
-        ' address of the result, goes into lpszTitle.
-        BrowseInfo1.lpszTitle = lstrcat(sPrompt, "")
+        ' The prompt is copied into unmanaged memory that stays valid until the dialog closes;
+        ' its address goes into lpszTitle.
+        Dim pTitle As IntPtr = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(sPrompt)
+        BrowseInfo1.lpszTitle = pTitle.ToInt32()
         BrowseInfo1.ulFlags = BIF_RETURNONLYFSDIRS
 
         ' This blocks until the dialog closes. A zero result means no item list was returned.
         lpIDList = SHBrowseForFolder(BrowseInfo1)
+        System.Runtime.InteropServices.Marshal.FreeHGlobal(pTitle)
         ' 512 characters leaves room beyond MAX_PATH (260) for the path and its terminating null.
         sPath = Space$(512)
 
@@ -363,6 +364,8 @@ Module mdlMain
                 sPath = ""
             End If
 
+        Else
+            sPath = ""
         End If
 
         fnBrowseForFolder = sPath
