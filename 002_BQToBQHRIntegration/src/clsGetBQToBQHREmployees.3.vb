@@ -89,14 +89,17 @@ Partial Public Class clsGetBQToBQHREmployees
             Dim l_TotalRecords As String
             Dim TerminatedEmployeeRow As DataRow
             Dim i As Integer
+            Dim l_Progress As Double
             l_TotalRecords = dsBQtoBQHR.Tables("BQEmployee").Rows.Count()
 
             ' Share of the bar for one employee, e.g. 400 rows gives 0.25 per row. With no rows
             ' the loop body never runs.
             local_ProgressIncrement = 100 / dsBQtoBQHR.Tables("BQEmployee").Rows.Count()
             frmBQToBQHR.DefInstance.Show()
+            l_Progress = frmBQToBQHR.DefInstance.prgEmpStatus.Value
             frmBQToBQHR.DefInstance.lblTransferStatus.Text = "Transferring Employee(s) from VelroVio "
             For i = 0 To dsBQtoBQHR.Tables("BQEmployee").Rows.Count - 1
+                Dim l_OverwriteConfirmed As Boolean = True
                 ' i is zero-based, so the label reads "0/N" for the first employee and "N-1/N" for
                 ' the last.
                 frmBQToBQHR.DefInstance.lblTransferStatus.Text = i.ToString & "/" & l_TotalRecords
@@ -142,7 +145,7 @@ Partial Public Class clsGetBQToBQHREmployees
                     EmployeeRow("Status") = dsBQtoBQHR.Tables("BQEmployee").Rows(i)("Status")
                     ' The terminated list is filled before Rows.Add, so a terminated employee is
                     ' listed even when it is already present and the add throws.
-                    If EmployeeRow("Status") = "Terminated" Then
+                    If (EmployeeRow("Status") & "") = "Terminated" Then
                         TerminatedEmployeeRow = TerminatedEmpList.NewRow()
                         TerminatedEmployeeRow.Item(0) = EmployeeRow("EmployeeID")
                         TerminatedEmpList.Rows.Add(TerminatedEmployeeRow)
@@ -151,28 +154,33 @@ Partial Public Class clsGetBQToBQHREmployees
                     ' EmpMemo is stored as RTF in the source; loading it into a RichTextBox and
                     ' taking Text keeps plain text only. Appending "" turns DBNull into an empty
                     ' string.
-                    Dim m_RichTextBox As New RichTextBox
-                    m_RichTextBox.Rtf = dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmpMemo") & ""
-                    EmployeeRow("EmpMemo") = m_RichTextBox.Text
+                    Using m_RichTextBox As New RichTextBox
+                        m_RichTextBox.Rtf = dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmpMemo") & ""
+                        EmployeeRow("EmpMemo") = m_RichTextBox.Text
+                    End Using
                     dsBQtoBQHR.Tables("BQHREmployee").Rows.Add(EmployeeRow)
                 Catch oEX As Exception
                     ' Only a duplicate EmployeeID prompts the user. Any other error skips this
-                    ' employee's main row without a message.
+                    ' employee's main row and is shown to the user.
                     If oEX.GetType.FullName = "System.Data.ConstraintException" Then
                         Dim l_Str As String
                         l_Str = "Employee " & """" & dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmployeeID") & """" & " is already present in VelroVio HR," & vbCrLf & "Do you want to transfer its details again?" & vbCrLf
                         l_Str = l_Str & " " & "It will overwrite all its previous details."
                         Dim result As DialogResult = MessageBox.Show(l_Str, "VelroVio HR", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+                        l_OverwriteConfirmed = (result = DialogResult.Yes)
                         If result = DialogResult.Yes Then
                             ' The source row index is passed so the update can copy every field
                             ' from the same BQEmployee row.
                             fp_UpdateEmployeeTableAlreadyPresentData(dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmployeeID"), i)
                         End If
+                    Else
+                        MessageBox.Show(oEX.Message)
                     End If
                 End Try
 
 
-                ' Payroll runs whatever the answer to the overwrite prompt was.
+                ' Payroll runs whatever the answer to the overwrite prompt was, but existing
+                ' payroll is only overwritten if the user agreed.
                 Try
                     PayrollRow = dsBQtoBQHR.Tables("BQHREmpPayroll").NewRow()
                     PayrollRow("EmployeeID") = dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmployeeID")
@@ -235,8 +243,8 @@ Partial Public Class clsGetBQToBQHREmployees
                     PayrollRow("LastUpdated") = Now
                     dsBQtoBQHR.Tables("BQHREmpPayroll").Rows.Add(PayrollRow)
                 Catch oEX As Exception
-                    If oEX.GetType.FullName = "System.Data.ConstraintException" Then
-                        ' Existing payroll is overwritten without asking.
+                    If oEX.GetType.FullName = "System.Data.ConstraintException" AndAlso l_OverwriteConfirmed Then
+                        ' Existing payroll is overwritten unless the user declined above.
                         fp_UpdateEmployeePayrollTableAlreadyPresentData(dsBQtoBQHR.Tables("BQEmployee").Rows(i)("EmployeeID"), i)
                     End If
                 End Try
@@ -297,7 +305,7 @@ Partial Public Class clsGetBQToBQHREmployees
                                 sqlTemp.CommandText = lsql
                                 Dim l_GUID As Object
                                 l_GUID = sqlTemp.ExecuteScalar()
-                                If Not l_GUID Is DBNull.Value Then
+                                If Not l_GUID Is DBNull.Value AndAlso l_OverwriteConfirmed Then
                                     fp_UpdateEmployeeContactTableAlreadyPresentData(l_GUID.ToString, i)
                                 End If
 
@@ -313,7 +321,8 @@ Partial Public Class clsGetBQToBQHREmployees
                     Try
                         ' Errors from setting Value are ignored, such as a value past the bar's
                         ' maximum.
-                        frmBQToBQHR.DefInstance.prgEmpStatus.Value = frmBQToBQHR.DefInstance.prgEmpStatus.Value + local_ProgressIncrement
+                        l_Progress = l_Progress + local_ProgressIncrement
+                        frmBQToBQHR.DefInstance.prgEmpStatus.Value = CInt(l_Progress)
                     Catch Ex As Exception
                     End Try
                     ' Lets the progress form repaint while the loop keeps the UI thread busy.
@@ -328,18 +337,21 @@ Partial Public Class clsGetBQToBQHREmployees
                     ' Discarding the failed pending rows stops them from being retried with every
                     ' later employee.
                     dsBQtoBQHR.Tables("BQHREmployee").RejectChanges()
+                    MessageBox.Show(oEX.Message)
                 End Try
                 Try
                     daBQHREmpContact.Update(dsBQtoBQHR, "BQHREmpContact")
                     dsBQtoBQHR.Tables("BQHREmpContact").AcceptChanges()
                 Catch oEX As Exception
                     dsBQtoBQHR.Tables("BQHREmpContact").RejectChanges()
+                    MessageBox.Show(oEX.Message)
                 End Try
                 Try
                     daBQHREmpPayroll.Update(dsBQtoBQHR, "BQHREmpPayroll")
                     dsBQtoBQHR.Tables("BQHREmpPayroll").AcceptChanges()
                 Catch oEX As Exception
                     dsBQtoBQHR.Tables("BQHREmpPayroll").RejectChanges()
+                    MessageBox.Show(oEX.Message)
                 End Try
             Next
         Catch eR As Exception
