@@ -73,7 +73,7 @@ Partial Public Class clsGetBQToBQHREmployees
                 ' The check reads the Status just copied from the source, so it sees the incoming
                 ' value, not the old HR value. TerminatedEmpList must already exist with a
                 ' TerminatedEmp column, or NewRow fails.
-                If drUpdateEmp(0).Item("Status") = "Terminated" Then
+                If drUpdateEmp(0).Item("Status").ToString() = "Terminated" Then
                     Dim term As DataRow = TerminatedEmpList.NewRow
                     term.Item("TerminatedEmp") = drUpdateEmp(0).Item("EmployeeID")
                     ' Rows are only appended here and never removed, so one employee can be queued
