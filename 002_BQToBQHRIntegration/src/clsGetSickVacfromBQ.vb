@@ -252,15 +252,15 @@ Public Class clsGetSickVacfromBQ
 	'
 	'////////////////////////////////////////////////////////////////////////////////////////////////
 	Private Sub fp_fillDataset()
-		' The three fills run in this order because each table is needed later. A failure only
-		' shows a message, and construction goes on with whatever was filled.
+		' The three fills run in this order because each table is needed later. A failure is
+		' thrown on, so construction stops and the caller shows its message.
 		Try
 			daBQEmp.SelectCommand = selBQEmp
 			daBQEmp.Fill(dsBQtoBQHRVacSick, "BQEmployee")
 			daBQHREmp.Fill(dsBQtoBQHRVacSick, "BQHREmployee")
 			daBQHREmpBenefit.Fill(dsBQtoBQHRVacSick, "BQHREmpBenefit")
 		Catch ex As Exception
-			MessageBox.Show(ex.Message)
+			Throw
 		End Try
 	End Sub
 
@@ -414,7 +414,7 @@ Public Class clsGetSickVacfromBQ
 				Exit For
 			End If
 			'Get time entries ejust a day before and a day and after just to make sure
-			sSQL = ("EmployeeID='" & sEmployeeID(cn) & "'" & " AND TEDate > '" & startDate.AddDays(-1) & "' AND TEDate < '" & endDate.AddDays(1) & "'")
+			sSQL = ("EmployeeID='" & sEmployeeID(cn).Replace("'", "''") & "'" & " AND TEDate > '" & startDate.AddDays(-1) & "' AND TEDate < '" & endDate.AddDays(1) & "'")
 
 			drBQTime = dsBQtoBQHRVacSick.Tables("BQTimeEntry").Select(sSQL)
 
@@ -451,7 +451,7 @@ Public Class clsGetSickVacfromBQ
 						dsBQtoBQHRVacSick.Tables("BQHREmpBenefit").Rows.Add(dr)
 					Catch ex1 As Exception
 						' Only a duplicate key is handled here. Any other exception skips this
-						' time entry without a message.
+						' time entry and shows its message.
 						If ex1.GetType.FullName = "System.Data.ConstraintException" Then
 							dr = Nothing
 							' This finds the row already in the HR table with the same key and
@@ -473,6 +473,8 @@ Public Class clsGetSickVacfromBQ
 							End If
 							dr.Item("LastUpdated") = Now
 							dr.EndEdit()
+						Else
+							MessageBox.Show(ex1.Message)
 						End If
 					End Try
 				Next
@@ -489,7 +491,7 @@ Public Class clsGetSickVacfromBQ
 		' HR database since the fill updates nothing.
 		daBQHREmpBenefit.Update(dsBQtoBQHRVacSick, "BQHREmpBenefit")
 
-		If cn > 0 And blnConstraintFlag = True Then
+		If blnConstraintFlag = False Then
 		ElseIf blnConstraintFlag = True Then
 			strErrorMessage = "No VAC or SICK hours Transferred for this employee." & ControlChars.CrLf
 			strErrorMessage += " Please check whether the Employee(s) exist in VelroVio or any VAC or SICK entry exist  "
@@ -507,7 +509,7 @@ Public Class clsGetSickVacfromBQ
 	'
 	'////////////////////////////////////////////////////////////////////////////////////////////////
 	Private Function fp_chkIDExists(ByVal sEMPID As String) As Boolean
-		If dsBQtoBQHRVacSick.Tables("BQEmployee").Select("EmployeeID='" & sEMPID & "'").Length > 0 Then
+		If dsBQtoBQHRVacSick.Tables("BQEmployee").Select("EmployeeID='" & sEMPID.Replace("'", "''") & "'").Length > 0 Then
 			Me.strEmpIDSINGLE = sEMPID
 			bEmpExits = EmployeeIDExist.YES
 			Return True
