@@ -313,7 +313,7 @@ Partial Public Class frmEmpBenefitUsage
 
         ' EmployeeID is quoted as text in the filter expression, while BenefitTypeID is compared
         ' unquoted as a number.
-        Dim rowBenefitUsage() As DataRow = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetSickBenefitTypeID(sEmpID))
+        Dim rowBenefitUsage() As DataRow = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetSickBenefitTypeID(sEmpID))
         Dim i As Integer
         Dim dTotalHrsUsed As Double = 0
         For i = 0 To rowBenefitUsage.Length - 1
@@ -323,7 +323,7 @@ Partial Public Class frmEmpBenefitUsage
     End Function
     Private Function fp_VacUsed(ByVal sEmpID As String) As Double
 
-        Dim rowBenefitUsage() As DataRow = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetVacBenefitTypeID(sEmpID))
+        Dim rowBenefitUsage() As DataRow = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetVacBenefitTypeID(sEmpID))
         Dim i As Integer
         Dim dTotalHrsUsed As Double = 0
         For i = 0 To rowBenefitUsage.Length - 1
@@ -367,7 +367,7 @@ Partial Public Class frmEmpBenefitUsage
     ''' go negative. For example, accrued rows of 24 and 16 with 28 used give 12.
     ''' </summary>
     Private Function fp_SickAvailable(ByVal sEmpID As String, ByVal dblSickUsed As Double) As Double
-        Dim rowVac() As DataRow = dsEmpBenfitAccrued.Tables("MyEmpBenfits").Select("EmployeeID='" & sEmpID & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetSickBenefitTypeID(sEmpID))
+        Dim rowVac() As DataRow = dsEmpBenfitAccrued.Tables("MyEmpBenfits").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetSickBenefitTypeID(sEmpID))
         Dim i As Integer
         Dim dblHrsAccrued As Double = 0
         For i = 0 To rowVac.Length - 1
@@ -376,7 +376,7 @@ Partial Public Class frmEmpBenefitUsage
         Return dblHrsAccrued - dblSickUsed
     End Function
     Private Function fp_VacAvailable(ByVal sEmpID As String, ByVal dblVacUsed As Double) As Double
-        Dim rowVac() As DataRow = dsEmpBenfitAccrued.Tables("MyEmpBenfits").Select("EmployeeID='" & sEmpID & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetVacBenefitTypeID(sEmpID))
+        Dim rowVac() As DataRow = dsEmpBenfitAccrued.Tables("MyEmpBenfits").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "' AND BenefitTypeID=" & dsEmpBenfitAccrued.GetVacBenefitTypeID(sEmpID))
         Dim i As Integer
         Dim dblHrsAccrued As Double = 0
         For i = 0 To rowVac.Length - 1

@@ -48,7 +48,7 @@ Partial Public Class frmEmpBenefitUsage
 
             'see if empexists
             'if it does then don't enable new button
-            Row = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID & "'")
+            Row = ds_BenefitUsage.Tables("BenefitUsage").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             ' With no usage rows, a new record is started. The flag lets leaving this employee
             ' cancel that record if nothing was entered.

@@ -246,7 +246,7 @@ Partial Public Class frmEmpPayroll
             ' Finally, so an exception cannot leave it set.
             fb_hasChngdEvent = True
             'get the payroll record for EmpID
-            drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+            drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
             ' With no payroll row for this employee, a row holding only EmployeeID is inserted,
             ' then the table is refilled and searched again so that row 0 exists below.
             If drEmpPayrollTable Is Nothing Or drEmpPayrollTable.Length < 1 Then
@@ -264,7 +264,7 @@ Partial Public Class frmEmpPayroll
                 dComm.ExecuteNonQuery()
 
                 daPayroll.Fill(dsPayroll, "EmpPayroll")
-                drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+                drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             End If
             ' If the second search still finds no row, this index throws and the outer Catch shows

@@ -353,7 +353,7 @@ Partial Public Class frmEmployeeReview
         Dim myset() As DataRow
         Try
             '--- get the reviews of the selected employee
-            myset = dsEmpRev.Tables("EmpReview").Select("EmployeeID='" & sEmpID & "'")
+            myset = dsEmpRev.Tables("EmpReview").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             ' An employee with no reviews goes straight into a new review.
             If myset.Length < 1 Then

@@ -69,7 +69,7 @@ Public Class frmAssignBenefits
             Dim j As Integer
             Dim sEmpID As String = CStr(Me.cmbEmp.ActiveRow.Cells("EmployeeID").Value)
             Dim fil_string As String
-            fil_string = "EmployeeID='" & sEmpID & "' "
+            fil_string = "EmployeeID='" & sEmpID.Replace("'", "''") & "' "
             Dim Musterroll_row As DataRow()
             Musterroll_row = ds_AssignBenefits.Tables("AssignBenefits").Select(fil_string)
             cmbBenefitName.DisplayLayout.Bands(0).ColumnFilters("BenefitTypeID").FilterConditions.Clear()
@@ -567,7 +567,7 @@ Public Class frmAssignBenefits
             Dim j As Integer
 
             Dim fil_string As String
-            fil_string = "EmployeeID='" & empid & "'"
+            fil_string = "EmployeeID='" & empid.Replace("'", "''") & "'"
             dt2_row = ds_AssignBenefits.Tables("AssignBenefits").Select(fil_string)
 
             For j = 0 To dt2_row.Length - 1
@@ -785,7 +785,7 @@ Public Class frmAssignBenefits
             ' Despite its name, EmpIDOFCopiedTO is the source employee, the one selected in
             ' cmbEmp.
             EmpIDOFCopiedTO = CStr(Me.cmbEmp.ActiveRow.Cells("EmployeeID").Value)
-            dtSelectedEmpBenefit = ds_AssignBenefits.Tables("AssignBenefits").Select("EmployeeID='" & EmpIDOFCopiedTO & "'")
+            dtSelectedEmpBenefit = ds_AssignBenefits.Tables("AssignBenefits").Select("EmployeeID='" & EmpIDOFCopiedTO.Replace("'", "''") & "'")
             For j = 0 To dtSelectedEmpBenefit.Length - 1
                 drNewSingleEmp = ds_AssignBenefits.Tables("AssignBenefits").NewRow
                 drNewSingleEmp.Item("EmployeeID") = SingleEmpID
@@ -818,7 +818,7 @@ Public Class frmAssignBenefits
             ' title is an empty string. The source employee matches too if they share the title,
             ' and then the key constraint rejects their own rows.
             dtEmpToAssign = dtEmp.Select("EmpTitle='" & selected_title & "'")
-            dtEmpToBeAssigned = ds_AssignBenefits.Tables("AssignBenefits").Select("EmployeeID='" & ToAssignID & "'")
+            dtEmpToBeAssigned = ds_AssignBenefits.Tables("AssignBenefits").Select("EmployeeID='" & ToAssignID.Replace("'", "''") & "'")
             ' This adds one row per matching employee per source benefit. For example, 3 benefits
             ' and 4 employees with the title give 12 new rows.
             For k = 0 To dtEmpToAssign.Length - 1
@@ -873,7 +873,7 @@ Public Class frmAssignBenefits
             Dim j As Integer
 
             Dim fil_string As String
-            fil_string = "EmployeeID='" & empid & "'"
+            fil_string = "EmployeeID='" & empid.Replace("'", "''") & "'"
             dt2_row = ds_AssignBenefits.Tables("AssignBenefits").Select(fil_string)
 
             For j = 0 To dt2_row.Length - 1

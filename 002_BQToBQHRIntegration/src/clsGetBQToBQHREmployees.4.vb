@@ -18,9 +18,9 @@ Partial Public Class clsGetBQToBQHREmployees
         Dim drUpdateEmp() As DataRow
         Dim iEmpLCV As Integer
         iEmpLCV = BQEmpLCV
-        ' sEmpID sits inside single quotes in the filter, so any apostrophe in it must already be
-        ' doubled (as gf_CleanString does), or the filter expression fails to parse.
-        drUpdateEmp = dsBQtoBQHR.Tables("BQHREmployee").Select("EmployeeID='" & sEmpID & "'")
+        ' sEmpID sits inside single quotes in the filter, so any apostrophe in it is doubled there,
+        ' or the filter expression fails to parse.
+        drUpdateEmp = dsBQtoBQHR.Tables("BQHREmployee").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
         Try
             'Empty Catch should be handled for better coding
             'Added the message box
@@ -107,7 +107,7 @@ Partial Public Class clsGetBQToBQHREmployees
 
             Dim drUpdateEmpPayroll() As DataRow
             iEmpLCV = BQEmpLCV
-            drUpdateEmpPayroll = dsBQtoBQHR.Tables("BQHREmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+            drUpdateEmpPayroll = dsBQtoBQHR.Tables("BQHREmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             If drUpdateEmpPayroll.Length > 0 Then
                 drUpdateEmpPayroll(0).BeginEdit()
