@@ -795,6 +795,7 @@ Public Class frmCompany
             img1 = System.Drawing.Image.FromFile(bmpPath)
             height1 = img1.Height
             width1 = img1.Width
+            img1.Dispose()
             ' Logos larger than 125 pixels on either side are refused: 200 x 100 fails on width,
             ' 125 x 125 passes.
             If height1 > 125 Or width1 > 125 Then
@@ -815,7 +816,7 @@ Public Class frmCompany
 
             logopic.Image = System.Drawing.Image.FromFile(bmpPath)
             logopic.Image.Save(ms, logopic.Image.RawFormat)
-            Dim byteImage() As Byte = ms.GetBuffer()
+            Dim byteImage() As Byte = ms.ToArray()
             ms.Close()
 
             Dim dRow As DataRow
