@@ -116,6 +116,39 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub ReviewSectionEditIsSavedWithANewSection()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO ReviewSectionList (SectionName) VALUES ('Attendance')", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmReview.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Type(f.txtSecDesc, "Comes on time")
+        Click(f.TB, "kNew")
+        Type(f.txtSecName, "Teamwork")
+        Click(f.TB, "kSave")
+        f.Dispose()
+        Assert.Equal("Attendance,Teamwork", Names("SELECT SectionName FROM ReviewSectionList ORDER BY SectionName"))
+        Assert.Equal("Comes on time", Scalar("SELECT SectionDetailedDesc FROM ReviewSectionList WHERE SectionName = 'Attendance'"))
+    End Sub
+
+    <Fact>
+    Public Sub RestoreDefaultsStoresTheBlueTheme()
+        NewDatafile()
+        Dim f As New frmPrefrences
+        f.Show()
+        f.cmbTheme.Text = "Black"
+        Using New DialogAnswers("OK")
+            Click(f.TB, "kSave")
+        End Using
+        Assert.Equal("Black", f.gp_GlobalprefOptionsTab("OPTstheme"))
+        Using New DialogAnswers("OK")
+            Click(f.TB, "kRestore")
+        End Using
+        f.Dispose()
+        Assert.Equal("Blue", f.gp_GlobalprefOptionsTab("OPTstheme"))
+    End Sub
+
+    <Fact>
     Public Sub BenefitsAreAddedAndDeleted()
         NewDatafile()
         Dim f = frmBenifitList.DefInstance
@@ -172,6 +205,63 @@ Public Class CompanyTests
         Assert.Equal("Open", Names("SELECT StatusName FROM JournalStatusList"))
         ' The first status, typed into the row the empty screen starts with, is active too.
         Assert.Equal("0", Scalar("SELECT IsInActive FROM JournalStatusList").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub BenefitEditedAndABenefitNamedWithALeadingSpaceAreSavedTogether()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO BenefitList (BenefitName, PeriodUnits, Period1) VALUES ('Jury Duty', 0, 0)", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmBenifitList.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        Type(f.txtperiod1, "5")
+        Click(f.TB, "kNew")
+        Type(f.txtbenefitname, " Bereavement")
+        Click(f.TB, "kSave")
+        f.Dispose()
+        Assert.Equal(" Bereavement,Jury Duty", Names("SELECT BenefitName FROM BenefitList ORDER BY BenefitName"))
+        Assert.Equal("5", Scalar("SELECT Period1 FROM BenefitList WHERE BenefitName = 'Jury Duty'").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub JournalStatusRenamedBeforeSavingANewOneIsKeptAndTheNewOneStamped()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO JournalStatusList (StatusName, IsInActive) VALUES ('Open', 0), ('Pending', 0)", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmJournalStatus.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        ' A status typed into the add row, then another one renamed, then one Save.
+        Using answers As New DialogAnswers()
+            f.grdJournalStatus.DisplayLayout.Bands(0).AddNew()
+            Enter(f.grdJournalStatus, "StatusName", "Closed")
+            SelectRow(f.grdJournalStatus, "StatusName", "Pending")
+            Enter(f.grdJournalStatus, "StatusName", "Waiting")
+            Click(f.TB, "kSave")
+            Assert.Empty(answers.Shown)
+        End Using
+        f.Dispose()
+        Assert.Equal("Closed,Open,Waiting", Names("SELECT StatusName FROM JournalStatusList ORDER BY StatusName"))
+        Assert.IsType(Of Date)(Scalar("SELECT LastUpdated FROM JournalStatusList WHERE StatusName = 'Closed'"))
+    End Sub
+
+    <Fact>
+    Public Sub OpenStatusIsKeptWhenSelectedForDeletionAfterAnother()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO JournalStatusList (StatusName, IsInActive) VALUES ('Closed', 0), ('Open', 0)", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmJournalStatus.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        ' Both statuses are selected, "Open" last, and deleted.
+        f.grdJournalStatus.Selected.Rows.Clear()
+        For i As Integer = 0 To f.grdJournalStatus.Rows.Count - 1
+            f.grdJournalStatus.Rows(i).Selected = True
+        Next
+        Using answers As New DialogAnswers("Yes", "OK")
+            Click(f.TB, "kDelete")
+            Assert.Contains(answers.Shown, Function(s) s.Contains("Status name :Open is required."))
+        End Using
+        f.Dispose()
+        Assert.Equal("Closed,Open", Names("SELECT StatusName FROM JournalStatusList ORDER BY StatusName"))
     End Sub
 
     <Fact>

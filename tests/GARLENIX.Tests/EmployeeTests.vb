@@ -173,6 +173,55 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
+    Public Sub PictureRemovedBeforeANewEmployeeIsSavedWithIt()
+        NewDatafileWithE1()
+        Sql("UPDATE Emp SET EmpPicture = X'0102'")
+        Dim f = OpenEmp()
+        ClickControl(f.lblRemovePic)
+        Tool(f, "kNew")
+        Type(f, f.txtEmpID, "E2", f.txtFName, "Bo", f.txtLName, "Ray")
+        Tool(f, "kSave")
+        Assert.Equal("2", gf_ExecuteQueryScalar("SELECT COUNT(*) FROM Emp"))
+        Assert.Equal("0", gf_ExecuteQueryScalar("SELECT COUNT(*) FROM Emp WHERE EmpPicture IS NOT NULL"))
+    End Sub
+
+    <Fact>
+    Public Sub PayrollPensionPercentKeepsTheDecimalPointTyped()
+        Dim emps = NewDatafileWithE1()
+        Dim f As frmEmpPayroll = frmEmpPayroll.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.setEmpTable = emps
+        f.Show()
+        f.txtPenPerc.Text = ""
+        For Each ch As Char In "5.5"
+            f.txtPenPerc.AppendText(ch)
+        Next
+        Tool(f, "kSave")
+        Assert.Equal(5.5, CDbl(gf_ExecuteQueryScalar("SELECT EmpPensionPerc FROM EmpPayroll WHERE EmployeeID = 'E1'")))
+    End Sub
+
+    <Fact>
+    Public Sub ContactsSaveOnTheBlankContactKeepsTheOtherEmployeesContact()
+        NewDatafileWithE1()
+        Sql("INSERT INTO Emp (EmployeeID, EmpFName, EmpLName, Status, BQUser) VALUES ('E2', 'Bo', 'Ray', 'Active', 0)")
+        Dim cmd As New OleDb.OleDbCommand("INSERT INTO EmpContacts (ContactID, EmployeeID, ContactName, isEmergencyContact) VALUES (?, 'E2', 'Dad', 0)", BQHRConnectionObject.BQHRConnection)
+        cmd.Parameters.AddWithValue("?", Guid.NewGuid()) : cmd.ExecuteNonQuery()
+        Dim emps As New DataTable
+        Call New OleDb.OleDbDataAdapter("SELECT * FROM Emp ORDER BY EmployeeID", BQHRConnectionObject.BQHRConnection).Fill(emps)
+        Dim f As frmEmpContacts = frmEmpContacts.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.setEmpTable = emps
+        f.Show()
+        Using New DialogAnswers()
+            ' E1 has no contact, so the screen has started a blank one; Save on it saves nothing.
+            Tool(f, "kSave")
+            Type(f, f.txtContactName, "Mum")
+            Tool(f, "kSave")
+        End Using
+        Assert.Equal("E1:Mum,E2:Dad", gf_ExecuteQueryScalar("SELECT GROUP_CONCAT(EmployeeID || ':' || ContactName) FROM (SELECT * FROM EmpContacts ORDER BY EmployeeID)"))
+    End Sub
+
+    <Fact>
     Public Sub TerminatedStatusOpensTerminationWhichSavesTheRecord()
         NewDatafileWithE1()
         Dim f = OpenEmp()

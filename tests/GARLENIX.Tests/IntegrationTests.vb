@@ -93,6 +93,33 @@ Public Class IntegrationTests
     End Sub
 
     <Fact>
+    Public Sub AnEmployeeWithoutStatusIsTransferredAndNoKeepsTheExistingPayroll()
+        Using bq As OleDbConnection = HrAndSister()
+            Exec(bq, "INSERT INTO Employee (EmployeeID, EmpFName, Status, EPSalary, StandardHours, EmpMemo) VALUES ('E400', 'Dee', NULL, 1, 40, '')")
+            Exec(BQHRConnectionObject.BQHRConnection, "INSERT INTO EmpPayroll (EmployeeID, EPSalary) VALUES ('E100', 1000)")
+            Using answers As New DialogAnswers("No")
+                Dim import As New clsGetBQToBQHREmployees(BQHRConnectionObject.BQHRConnection, bq)
+            End Using
+            Assert.Equal("Dee", Scalar("SELECT EmpFName FROM Emp WHERE EmployeeID = 'E400'"))
+            Assert.Equal(1000D, CDec(Scalar("SELECT EPSalary FROM EmpPayroll WHERE EmployeeID = 'E100'")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnIdWithAnApostropheGetsItsHours()
+        Using bq As OleDbConnection = HrAndSister()
+            Exec(BQHRConnectionObject.BQHRConnection, "INSERT INTO Emp (EmployeeID, Status, BQUser) VALUES ('O''NEIL', 'Active', 0)")
+            Exec(bq, "INSERT INTO Employee (EmployeeID, EmpFName, Status, EPSalary, StandardHours, EmpMemo) VALUES ('O''NEIL', 'Oz', 'Active', 1, 40, '')")
+            Exec(bq, "INSERT INTO TimeEntry (TEID, EmployeeID, ActivityID, TEDate, aHours, TEDescription, TEPosted) VALUES (?, ?, ?, ?, ?, ?, ?)", Guid.NewGuid(), "O'NEIL", "GEN:VAC", #3/5/2008#, 8.0, "ski", -1)
+            Pick(#3/1/2008#, #3/31/2008#, frmGetFromBQ.DefInstance.optBoth)
+            Using answers As New DialogAnswers("OK")
+                Dim import As New clsGetSickVacfromBQ(BQHRConnectionObject.BQHRConnection, bq, "O'NEIL")
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM EmpBenefitUsage WHERE EmployeeID = 'O''NEIL'")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PostedHoursOfTheChosenEmployeeBecomeDaysOfUsage()
         Using bq As OleDbConnection = HrAndSister()
             ' The range holds both its end days.

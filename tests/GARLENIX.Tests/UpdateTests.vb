@@ -61,4 +61,14 @@ Public Class UpdateTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NewerMajorVersionIsOffered()
+        IO.File.WriteAllText(IO.Path.Combine(folder, "HRUpdates2008.txt"), String.Join(vbCrLf, {"Major", "3", "Minor", "0", "Build", "0",
+            "Link", "http://updates.example/UserService/HRUpdate.exe", "NoUpdate", "0", "Must", "0", "Full", "", "Version", "", "Log", "", "Other", "Fixes", "Minor", "", "Major", ""}))
+        gp_GetUpdates(True)
+        Dim notice As frmUpdate = Application.OpenForms.OfType(Of frmUpdate)().Single()
+        Assert.Contains("Upgrade Version available = 3.0.0", notice.txtMessage.Text)
+        notice.Close()
+    End Sub
+
 End Class

@@ -61,4 +61,29 @@ Public Class UpgradeTests
         Assert.Null(Registry.CurrentUser.OpenSubKey("Software\BRINOMEX\GARLENIX"))
     End Sub
 
+    <Fact>
+    Public Sub AFailedUpgradeLeavesTheOldDatafileAtItsPath()
+        Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Dim path As String = IO.Path.Combine(dir, "hr2007.mdb")
+        Dim creator As New clsBQHRCreateNewAccessDB(path)
+        creator.CreateAccessDB()
+        Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path & ";Jet OLEDB:Database Password=admin")
+            cn.Open()
+            Call New OleDbCommand("INSERT INTO Emp (EmployeeID, EmpLName, BQUser) VALUES ('O1', 'Oldie', 0)", cn).ExecuteNonQuery()
+            ' The user had given the datafile a password of their own.
+            Call New OleDbCommand("UPDATE MSysPassword SET Pwd = 's3cret'", cn).ExecuteNonQuery()
+        End Using
+        RegisterOld(path)
+        Dim result As clsUpgradeDataFile.ImportErrors
+        Using answers As New DialogAnswers("Yes")
+            result = New clsUpgradeDataFile(2008, "2.00").UpgradeToNewDataFile()
+        End Using
+        Assert.Equal(clsUpgradeDataFile.ImportErrors.InvalidDataFilePassword, result)
+        Assert.Empty(IO.Directory.GetFiles(dir, "hr2007.mdb_*_BackUp_By_BQHR2008.mdb"))
+        Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path & ";Jet OLEDB:Database Password=s3cret")
+            cn.Open()
+            Assert.Equal("Oldie", New OleDbCommand("SELECT EmpLName FROM Emp WHERE EmployeeID = 'O1'", cn).ExecuteScalar())
+        End Using
+    End Sub
+
 End Class
