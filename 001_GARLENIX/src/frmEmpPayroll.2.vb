@@ -44,10 +44,9 @@ Partial Public Class frmEmpPayroll
             ' Only employees whose Status equals "Active" stay visible, so visible index 0 below
             ' is the first active row, not the first row of dtEmp.
             grdEmp.DisplayLayout.Bands(0).ColumnFilters.Item("Status").FilterConditions.Add(FilterComparisionOperator.Equals, "Active")
-            ' GetRowAtVisibleIndex returns Nothing when the filter leaves no visible rows; the
-            ' next line then throws and the Catch shows the message.
+            ' GetRowAtVisibleIndex returns Nothing when the filter leaves no visible rows.
             grdEmp.ActiveRow = grdEmp.Rows.GetRowAtVisibleIndex(0)
-            grdEmp.ActiveRow.Selected = True
+            If Not grdEmp.ActiveRow Is Nothing Then grdEmp.ActiveRow.Selected = True
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
@@ -247,7 +246,7 @@ Partial Public Class frmEmpPayroll
             ' Finally, so an exception cannot leave it set.
             fb_hasChngdEvent = True
             'get the payroll record for EmpID
-            drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+            drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
             ' With no payroll row for this employee, a row holding only EmployeeID is inserted,
             ' then the table is refilled and searched again so that row 0 exists below.
             If drEmpPayrollTable Is Nothing Or drEmpPayrollTable.Length < 1 Then
@@ -265,7 +264,7 @@ Partial Public Class frmEmpPayroll
                 dComm.ExecuteNonQuery()
 
                 daPayroll.Fill(dsPayroll, "EmpPayroll")
-                drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+                drEmpPayrollTable = dsPayroll.Tables("EmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             End If
             ' If the second search still finds no row, this index throws and the outer Catch shows
@@ -321,7 +320,7 @@ Partial Public Class frmEmpPayroll
 
             End Try
             Try
-                chkAutoOT.Checked = CType(drEmpPayrollTable(0)("AutoOTCheck"), Integer)
+                chkAutoOT.Checked = CType(iiif(drEmpPayrollTable(0)("AutoOTCheck")), Integer)
                 ' A nonzero Integer converts to True and zero to False.
                 chkDeferred.Checked = CType(iiif(drEmpPayrollTable(0)("EPDeferred")), Integer)
                 chkFUTA.Checked = CType(iiif(drEmpPayrollTable(0)("EPFuta")), Integer)

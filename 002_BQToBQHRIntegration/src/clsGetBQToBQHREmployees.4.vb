@@ -18,9 +18,9 @@ Partial Public Class clsGetBQToBQHREmployees
         Dim drUpdateEmp() As DataRow
         Dim iEmpLCV As Integer
         iEmpLCV = BQEmpLCV
-        ' sEmpID sits inside single quotes in the filter, so any apostrophe in it must already be
-        ' doubled (as gf_CleanString does), or the filter expression fails to parse.
-        drUpdateEmp = dsBQtoBQHR.Tables("BQHREmployee").Select("EmployeeID='" & sEmpID & "'")
+        ' sEmpID sits inside single quotes in the filter, so any apostrophe in it is doubled there,
+        ' or the filter expression fails to parse.
+        drUpdateEmp = dsBQtoBQHR.Tables("BQHREmployee").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
         Try
             'Empty Catch should be handled for better coding
             'Added the message box
@@ -73,7 +73,7 @@ Partial Public Class clsGetBQToBQHREmployees
                 ' The check reads the Status just copied from the source, so it sees the incoming
                 ' value, not the old HR value. TerminatedEmpList must already exist with a
                 ' TerminatedEmp column, or NewRow fails.
-                If drUpdateEmp(0).Item("Status") = "Terminated" Then
+                If drUpdateEmp(0).Item("Status").ToString() = "Terminated" Then
                     Dim term As DataRow = TerminatedEmpList.NewRow
                     term.Item("TerminatedEmp") = drUpdateEmp(0).Item("EmployeeID")
                     ' Rows are only appended here and never removed, so one employee can be queued
@@ -107,7 +107,7 @@ Partial Public Class clsGetBQToBQHREmployees
 
             Dim drUpdateEmpPayroll() As DataRow
             iEmpLCV = BQEmpLCV
-            drUpdateEmpPayroll = dsBQtoBQHR.Tables("BQHREmpPayroll").Select("EmployeeID='" & sEmpID & "'")
+            drUpdateEmpPayroll = dsBQtoBQHR.Tables("BQHREmpPayroll").Select("EmployeeID='" & sEmpID.Replace("'", "''") & "'")
 
             If drUpdateEmpPayroll.Length > 0 Then
                 drUpdateEmpPayroll(0).BeginEdit()
