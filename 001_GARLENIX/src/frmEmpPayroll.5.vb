@@ -110,7 +110,7 @@ Partial Public Class frmEmpPayroll
     ''' the row. Without that, the last edit would be missed by HasChanges.
     ''' </summary>
     Private Sub frmEmpPayroll_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Dim lint_Choice As Integer = 7
+        Dim lint_Choice As Integer = DialogResult.No
         Try
             Me.txtEmpID.Focus()
             ' The current edit is ended before and after flushing the active control's own
@@ -124,12 +124,12 @@ Partial Public Class frmEmpPayroll
             ' without asking.
             If Me.dsPayroll.HasChanges(DataRowState.Modified Or DataRowState.Added) Then
                 lint_Choice = MessageBox.Show("Do you want to save the changes ?", "VelroVio HR", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-                ' 6 is the Yes result and 2 is Cancel. Any other answer, including the starting
-                ' value 7 (No), closes without saving.
-                If lint_Choice = 6 Then
+                ' Any answer other than Yes or Cancel, including the starting No, closes without
+                ' saving.
+                If lint_Choice = DialogResult.Yes Then
                     ' Only rows in the ModifiedCurrent state are handed to the adapter.
                     Me.daPayroll.Update(Me.dsPayroll.Tables("EmpPayroll").Select(Nothing, Nothing, DataViewRowState.ModifiedCurrent))
-                ElseIf lint_Choice = 2 Then
+                ElseIf lint_Choice = DialogResult.Cancel Then
                     ' Cancelling the close keeps the form open with the edits still pending.
                     e.Cancel = True
                 End If
@@ -138,7 +138,7 @@ Partial Public Class frmEmpPayroll
             ' An error here is shown; when it came from the save, the close is cancelled so the
             ' edits stay pending.
             MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            If lint_Choice = 6 Then e.Cancel = True
+            If lint_Choice = DialogResult.Yes Then e.Cancel = True
 
         End Try
     End Sub
