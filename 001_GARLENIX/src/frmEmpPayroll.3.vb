@@ -417,6 +417,13 @@ Partial Public Class frmEmpPayroll
             Return CStr(ob)
         End Try
     End Function
+    ''' <summary>
+    ''' The amount text without the current culture's currency symbol, wherever the culture places it
+    ''' and however long it is, e.g. "$1,234.50" gives "1,234.50".
+    ''' </summary>
+    Private Function fp_WithoutCurrencySymbol(ByVal sAmount As String) As String
+        Return sAmount.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+    End Function
 
 #End Region
 
@@ -479,7 +486,7 @@ Partial Public Class frmEmpPayroll
                 ' US-dollar culture. The current culture's currency symbol is then removed, so
                 ' "1,234.50" is stored, wherever the culture places the symbol.
                 mskSalary.Text = Format(iiif(mskSalary.Text), "C")
-                drEmpPayrollTable(0).Item("EPSalary") = mskSalary.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EPSalary") = fp_WithoutCurrencySymbol(mskSalary.Text)
             End If
         Catch ex As Exception
             ' A conversion error resets the box to zero currency without writing to the row.
@@ -577,7 +584,7 @@ Partial Public Class frmEmpPayroll
                     ' Same currency round trip as the salary box; the row gets the value without
                     ' its currency symbol.
                     txtFedWithholding.Text = Format(iiif(txtFedWithholding.Text), "C")
-                    drEmpPayrollTable(0).Item("EPFedExtra") = txtFedWithholding.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                    drEmpPayrollTable(0).Item("EPFedExtra") = fp_WithoutCurrencySymbol(txtFedWithholding.Text)
                 End If
             End If
         Catch ex As Exception
@@ -603,7 +610,7 @@ Partial Public Class frmEmpPayroll
         Try
             If fb_hasChngdEvent = False Then
                 txtStateExtraWithholding.Text = Format(iiif(txtStateExtraWithholding.Text), "C")
-                drEmpPayrollTable(0).Item("EPStateExtra") = txtStateExtraWithholding.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EPStateExtra") = fp_WithoutCurrencySymbol(txtStateExtraWithholding.Text)
             End If
         Catch ex As Exception
         End Try
@@ -680,7 +687,7 @@ Partial Public Class frmEmpPayroll
                 ' Same currency round trip as the salary box; errors reset the box to zero
                 ' currency.
                 txtPenAmt.Text = Format(iiif(txtPenAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpPensionAmt") = txtPenAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpPensionAmt") = fp_WithoutCurrencySymbol(txtPenAmt.Text)
             End If
         Catch ex As Exception
             txtPenAmt.Text = Format(0, "C")
@@ -706,7 +713,7 @@ Partial Public Class frmEmpPayroll
                 ' Same currency round trip as the salary box; errors reset the box to zero
                 ' currency.
                 txtDefPymtAmt.Text = Format(iiif(txtDefPymtAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpDefPymt") = txtDefPymtAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpDefPymt") = fp_WithoutCurrencySymbol(txtDefPymtAmt.Text)
             End If
         Catch ex As Exception
             txtDefPymtAmt.Text = Format(0, "C")

@@ -1,6 +1,5 @@
 #Region "Imports"
 Imports System.Data.OleDb
-Imports System.Globalization
 Imports GARLENIX.General_Procedures
 #End Region
 
@@ -19,7 +18,7 @@ Partial Public Class frmEmpPayroll
                 ' The current culture's currency symbol is removed, taking the "$12.50" example
                 ' to "12.50" for storage, wherever the culture places the symbol and however
                 ' long it is.
-                drEmpPayrollTable(0).Item("EmpMedAmt") = txtMedAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpMedAmt") = fp_WithoutCurrencySymbol(txtMedAmt.Text)
             End If
         Catch Ex As Exception
             ' On failure the box shows zero currency, but the row keeps whatever value it held
@@ -52,7 +51,7 @@ Partial Public Class frmEmpPayroll
                 ' This follows the same currency round trip as the medical amount: format, then
                 ' drop the currency symbol before storing.
                 txtCafAmt.Text = Format(iiif(txtCafAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpCafeteriaAmt") = txtCafAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpCafeteriaAmt") = fp_WithoutCurrencySymbol(txtCafAmt.Text)
             End If
         Catch Ex As Exception
             txtCafAmt.Text = Format(0, "C")
@@ -75,7 +74,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtDentAmt.Text = Format(iiif(txtDentAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpDentAmt") = txtDentAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpDentAmt") = fp_WithoutCurrencySymbol(txtDentAmt.Text)
             End If
         Catch Ex As Exception
             txtDentAmt.Text = Format(0, "C")
@@ -109,7 +108,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtMisc1Amt.Text = Format(iiif(txtMisc1Amt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpOtherDeduct1Amt") = txtMisc1Amt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpOtherDeduct1Amt") = fp_WithoutCurrencySymbol(txtMisc1Amt.Text)
             End If
         Catch Ex As Exception
             txtMisc1Amt.Text = Format(0, "C")
@@ -132,7 +131,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtVisAmt.Text = Format(iiif(txtVisAmt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpVisAmt") = txtVisAmt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpVisAmt") = fp_WithoutCurrencySymbol(txtVisAmt.Text)
             End If
         Catch Ex As Exception
             txtVisAmt.Text = Format(0, "C")
@@ -155,7 +154,7 @@ Partial Public Class frmEmpPayroll
             If fb_hasChngdEvent = False Then
                 ' This follows the same currency round trip as the medical amount.
                 txtMisc2Amt.Text = Format(iiif(txtMisc2Amt.Text), "C")
-                drEmpPayrollTable(0).Item("EmpOtherDeduct2Amt") = txtMisc2Amt.Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Trim()
+                drEmpPayrollTable(0).Item("EmpOtherDeduct2Amt") = fp_WithoutCurrencySymbol(txtMisc2Amt.Text)
             End If
         Catch Ex As Exception
             txtMisc2Amt.Text = Format(0, "C")
