@@ -377,9 +377,7 @@ Partial Public Class frmEmp
             If dsEmp.HasChanges(DataRowState.Added) Then
 
                 BQHRUserSetPwd(dsEmp.Tables("Employee").GetChanges(DataRowState.Added))
-                If Not dsEmp.Tables("Employee").GetChanges(DataRowState.Modified) Is Nothing Then
-                    BQHRUserSetPwd(dsEmp.Tables("Employee").GetChanges(DataRowState.Modified))
-                End If
+                BQHRUserSetPwd(dsEmp.Tables("Employee").GetChanges(DataRowState.Modified))
                 daEmp.Update(dsEmp.Tables("Employee"))
                 daEmpDocuments.Update(dsEmp.Tables("EmpDocuments"))
                 gp_ShowConfirmMessage("Update Successful", True)
