@@ -249,8 +249,8 @@ Public Class frmSSDB
 
 #Region "Form Events"
     ''' <summary>
-    ''' When fromOpen is False, Load sets bCreateSQL, so closing the form creates the database,
-    ''' whichever button closed it.
+    ''' When fromOpen is False, Load sets bCreateSQL, so closing the form after OK creates the
+    ''' database.
     ''' </summary>
     Private Sub frmSSDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -331,8 +331,8 @@ Public Class frmSSDB
         Dim sServerList As String
         Dim index As Integer
 
-        ' add the selected database output to the registry
-        If fromOpen Then
+        ' add the selected database output to the registry, once OK has closed the dialog
+        If fromOpen And _success Then
             MyReg = New clsBQHRRegistry
             MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "DataSource", cmbServerName.Text)
             MyReg.gp_WritetoReg("Software\BRINOMEX\GARLENIX", "DataProvider", "SQL")
@@ -367,9 +367,10 @@ Public Class frmSSDB
 
         If Not fromOpen Then
 
-            If bCreateSQL Then
+            If bCreateSQL And _success Then
                 ' A database is created only when the dialog was not opened to pick an existing
-                ' one. A return value of -1 from CreateSQLDB marks the result unsuccessful.
+                ' one, and OK closed it. A return value of -1 from CreateSQLDB marks the result
+                ' unsuccessful.
                 Dim makeDb As New clsBQHRCreateNewSQLDB(cmbServerName.Text, txtUserID.Text, txtPassword.Text, cmbDatabaseName.Text, chkUseWinAuth.Checked)
                 If makeDb.CreateSQLDB() = -1 Then
                     _success = False

@@ -137,6 +137,16 @@ Public Class StartTests
         takeOK()
         Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
         Assert.Equal({"VelroVio HR: VelroVio HR " & catalog & " already exists. Please provide another Database Name"}, shown)
+        ' Closed without OK, the dialog makes no catalog.
+        Dim other As String = "HR" & Guid.NewGuid().ToString("N")
+        dialog.gf_SaveRegSetting("DatabaseName", other, "")
+        WizardTests.WhenShown(Sub(f As frmSSDB) f.Close())
+        Call New clsBQHRCreateNewDB("SQL").CreateBQHRDB()
+        Assert.False(IO.File.Exists(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SQLOLEDB", "HRSRV", other & ".mdf")))
+        ' Nor, opened to pick a catalog, does it name one for the next start.
+        WizardTests.WhenShown(Sub(f As frmSSDB) f.Close())
+        Call New clsBQHRCreateNewDB("SQL").OpenBQHRDB()
+        Assert.Null(Reg("InitialCatalog"))
     End Sub
 
     <Fact>
