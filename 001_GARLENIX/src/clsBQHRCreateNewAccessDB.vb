@@ -239,6 +239,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -271,6 +272,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Emp(ByVal cmd As OleDb.OleDbCommand)
@@ -320,6 +322,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpBenefits(ByVal cmd As OleDb.OleDbCommand)
@@ -338,6 +341,7 @@ Public Class clsBQHRCreateNewAccessDB
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpBenefitUsage(ByVal cmd As OleDb.OleDbCommand)
@@ -361,6 +365,7 @@ Public Class clsBQHRCreateNewAccessDB
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpContacts(ByVal cmd As OleDb.OleDbCommand)
@@ -389,6 +394,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpGroup(ByVal cmd As OleDb.OleDbCommand)
@@ -403,6 +409,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpGroupDetail(ByVal cmd As OleDb.OleDbCommand)
@@ -418,6 +425,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpIncidents(ByVal cmd As OleDb.OleDbCommand)
@@ -444,6 +452,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpPayroll(ByVal cmd As OleDb.OleDbCommand)
@@ -505,6 +514,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpReview(ByVal cmd As OleDb.OleDbCommand)
@@ -524,6 +534,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpReviewDetails(ByVal cmd As OleDb.OleDbCommand)
@@ -543,6 +554,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpSalaryHistory(ByVal cmd As OleDb.OleDbCommand)
@@ -566,6 +578,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Journal(ByVal cmd As OleDb.OleDbCommand)
@@ -587,6 +600,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub JournalEntryTypes(ByVal cmd As OleDb.OleDbCommand)
@@ -602,6 +616,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub JournalStatusList(ByVal cmd As OleDb.OleDbCommand)
@@ -617,6 +632,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ReviewSectionList(ByVal cmd As OleDb.OleDbCommand)
@@ -632,6 +648,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub UserTable(ByVal cmd As OleDb.OleDbCommand)
@@ -688,6 +705,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -707,6 +725,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub BQHRSettings(ByVal cmd As OleDb.OleDbCommand)
@@ -719,6 +738,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.CommandText = strSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpTermination(ByVal cmd As OleDb.OleDbCommand)
@@ -742,6 +762,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpDocuments(ByVal cmd As OleDb.OleDbCommand)
@@ -759,6 +780,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Forms(ByVal cmd As OleDb.OleDbCommand)
@@ -775,6 +797,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Prefrences(ByVal cmd As OleDb.OleDbCommand)
@@ -789,6 +812,7 @@ Public Class clsBQHRCreateNewAccessDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -75,11 +75,11 @@ Public Class clsBQHRCreateNewSQLDB
                 Exit Function
             End Try
 
-            ' gf_CreateNewFile returns -1 when the name is already taken and 0 once every table
-            ' step has run. In VB -1 converts to True, so this branch handles only the duplicate
-            ' case.
+            ' gf_CreateNewFile returns -1 when the server is older than version 7 (it has then
+            ' closed SObj) or the name is already taken, and 0 once every table step has run. In VB
+            ' -1 converts to True, so this branch handles only these two cases.
             If gf_CreateNewFile(_sDataFile, "Data1", "Log1", SObj, "PRIMARY") Then
-                SObj.Close()
+                If Not SObj Is Nothing Then SObj.Close()
                 SObj = Nothing
                 frmPrgBar.DefInstance.Close()
                 CreateSQLDB = -1
@@ -147,6 +147,8 @@ Public Class clsBQHRCreateNewSQLDB
             SObj.Close()
             SObj = Nothing
             MsgBox("You need SQL version 7.0 or better")
+            gf_CreateNewFile = -1
+            Exit Function
         End If
         ' Databases is indexed from 1. The name check ignores case, so "Payroll" and "PAYROLL"
         ' count as the same database and the second is refused.
@@ -297,8 +299,8 @@ Public Class clsBQHRCreateNewSQLDB
         frmPrgBar.DefInstance.lblCaption.Text = "Adding Table: Company"
         frmPrgBar.DefInstance.prgBar.Value = 30
         System.Windows.Forms.Application.DoEvents()
-        ' Tables are created in this fixed order, one step each. Most steps swallow their own
-        ' errors, so a table that failed leaves no trace here and the function still returns 0.
+        ' Tables are created in this fixed order, one step each. Each step but UserTable shows its
+        ' own errors in a message box, and the function still returns 0.
         Company(cmdExec)
         frmPrgBar.DefInstance.lblCaption.Text = "Adding Table: Benefit List"
         frmPrgBar.DefInstance.prgBar.Value = 32
@@ -453,6 +455,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -492,6 +495,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -547,6 +551,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -569,6 +574,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -596,6 +602,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -626,6 +633,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpGroup(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -643,6 +651,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpGroupDetail(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -660,6 +669,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpIncidents(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -688,6 +698,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -755,6 +766,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpReview(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -777,6 +789,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -802,6 +815,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -828,6 +842,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Journal(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -851,6 +866,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -872,6 +888,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub JournalStatusList(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -889,6 +906,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ReviewSectionList(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -906,6 +924,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -935,7 +954,7 @@ Public Class clsBQHRCreateNewSQLDB
         End Try
     End Sub
     ''' <summary>
-    ''' Unlike the other table steps, a failure here is shown in a message box. The run still
+    ''' As in the other table steps, a failure here is shown in a message box. The run still
     ''' continues afterwards.
     ''' </summary>
     Private Sub BQHRSecurityTable(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -979,6 +998,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -1004,6 +1024,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -1024,6 +1045,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -1051,6 +1073,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub EmpDocuments(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -1069,6 +1092,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Forms(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -1086,6 +1110,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Prefrences(ByVal cmd As System.Data.OleDb.OleDbCommand)
@@ -1101,6 +1126,7 @@ Public Class clsBQHRCreateNewSQLDB
             cmd.CommandText = sSQL
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub gp_CreateRelationships(ByVal cmm As System.Data.OleDb.OleDbCommand)
