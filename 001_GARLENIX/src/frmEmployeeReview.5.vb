@@ -377,8 +377,8 @@ Partial Public Class frmEmployeeReview
     End Sub
 
     Private Sub grdEmpReview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdEmpReview.KeyDown
-        ' The Delete key is routed to cmdDeleteGrid.
-        If e.KeyData = Keys.Delete Then
+        ' The Delete key is routed to cmdDeleteGrid, except in a cell being edited.
+        If e.KeyData = Keys.Delete And Not (grdEmpReview.CurrentState And Infragistics.Win.UltraWinGrid.UltraGridState.InEdit) = Infragistics.Win.UltraWinGrid.UltraGridState.InEdit Then
             Call cmdDeleteGrid()
             Exit Sub
         End If

@@ -333,6 +333,8 @@ Public Class frmJournalEntryTypes
                 MessageBox.Show("Duplicate entries cannot be created", "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 JournalentrytypesCrcyMgr.CancelCurrentEdit()
 
+            Else
+                MessageBox.Show(ex.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             ' Leaves the toolbar in add mode so Cancel stays available to drop the rejected row.
             fp_EnableDisableToolBar("D")
@@ -578,8 +580,8 @@ Sub grdjrnlentrytype_KeyDown(ByVal sender As Object, ByVal e As System.Windows.F
     gp_GridNavigation(sender, e)
 
     ' The Delete key is routed to cmdDelete_Click because the layout turns off the grid's own row
-    ' deletion.
-    If e.KeyValue = 46 Then 'DELETE
+    ' deletion. In a cell being edited it erases text.
+    If e.KeyValue = 46 And Not (grdjrnlentrytype.CurrentState And Infragistics.Win.UltraWinGrid.UltraGridState.InEdit) = Infragistics.Win.UltraWinGrid.UltraGridState.InEdit Then 'DELETE
         cmdDelete_Click()
     Else
         e.Handled = False

@@ -938,8 +938,8 @@ Public Class frmAssignBenefits
     Private Sub grdAssignBenefits_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdAssignBenefits.KeyDown
 
         ' Only a bare Delete key matches, because any modifier changes KeyData. It goes through
-        ' the same confirmation as the toolbar.
-        If CInt(e.KeyData) = Keys.Delete Then
+        ' the same confirmation as the toolbar, except in a cell being edited.
+        If CInt(e.KeyData) = Keys.Delete And Not (grdAssignBenefits.CurrentState And UltraGridState.InEdit) = UltraGridState.InEdit Then
             Call cmdDelete_Click()
         End If
     End Sub

@@ -297,12 +297,39 @@ Public Class CompanyTests
         End Using
         Enter(f.grdjrnlentrytype, "EntryName", "Warning")
         Click(f.TB, "kSave")
+        ' The Delete key in a cell being edited erases text, not the selected row.
+        SelectRow(f.grdjrnlentrytype, "EntryName", "Praise")
+        f.grdjrnlentrytype.ActiveCell = f.grdjrnlentrytype.ActiveRow.Cells("EntryName")
+        f.grdjrnlentrytype.PerformAction(UltraGridAction.EnterEditMode)
+        Using answers As New DialogAnswers("Yes")
+            f.grdjrnlentrytype_KeyDown(f.grdjrnlentrytype, New KeyEventArgs(Keys.Delete))
+            Assert.Empty(answers.Shown)
+        End Using
+        f.grdjrnlentrytype.PerformAction(UltraGridAction.ExitEditMode)
         SelectRow(f.grdjrnlentrytype, "EntryName", "Warning")
         Using New DialogAnswers("Yes")
             Click(f.TB, "kDelete")
         End Using
         f.Dispose()
         Assert.Equal("Praise", Names("SELECT EntryName FROM JournalEntryTypes"))
+    End Sub
+
+    <Fact>
+    Public Sub JournalEntryTypeSaveThatFailsSaysSo()
+        NewDatafile()
+        gf_ExecuteQuery("INSERT INTO JournalEntryTypes (EntryName) VALUES ('Praise')", BQHRConnectionObject.BQHRConnection)
+        Dim f = frmJournalEntryTypes.DefInstance
+        f.setConnection = BQHRConnectionObject.BQHRConnection
+        f.Show()
+        ' Another user deletes the entry while it is renamed here.
+        gf_ExecuteQuery("DELETE FROM JournalEntryTypes", BQHRConnectionObject.BQHRConnection)
+        SelectRow(f.grdjrnlentrytype, "EntryName", "Praise")
+        Enter(f.grdjrnlentrytype, "EntryName", "Praised")
+        Using answers As New DialogAnswers()
+            Click(f.TB, "kSave")
+            Assert.Contains(answers.Shown, Function(s) s.Contains("Concurrency violation"))
+        End Using
+        f.Dispose()
     End Sub
 
     <Fact>
