@@ -384,8 +384,8 @@ Partial Public Class frmEmployeeReview
             End If
 
         Catch DBEx As OleDb.OleDbException
-            ' Only this error code produces a message. Other OLE DB errors are dropped here, and
-            ' exceptions of other types still propagate after Finally runs.
+            ' This error code gets its own message, other OLE DB errors their own text. Exceptions
+            ' of other types still propagate after Finally runs.
             If DBEx.ErrorCode = -2147467259 Then
                 Dim sMessage As String
                 sMessage = "Invalid entry, please select the data from the list."
@@ -393,6 +393,8 @@ Partial Public Class frmEmployeeReview
 
                 MessageBox.Show(sMessage, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+            Else
+                MessageBox.Show(DBEx.Message, "VelroVio HR", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Finally
