@@ -51,8 +51,8 @@ Module mdlGeneralFunctions
 
         cboPassed.Rows.ColumnFilters.ClearAllFilters()
         ' strToMatch is used as a Like pattern, so the caller supplies any wildcards. The filter
-        ' only locates the first match and is cleared again below. When nothing matches, the
-        ' filter stays applied and no row is fixed.
+        ' only locates the first match and is cleared again below, whether or not a row matches.
+        ' When nothing matches, no row is fixed.
         cboPassed.Rows.ColumnFilters(intColIndex).FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Like, strToMatch)
 
         'see if the filter exists
@@ -65,6 +65,8 @@ Module mdlGeneralFunctions
 
 			'set the first row of the drop down combobox as sticky
             cboPassed.Rows(intFirstRowIndex).Fixed = True
+		Else
+			cboPassed.Rows.ColumnFilters.ClearAllFilters()
 		End If
 	End Sub
 
