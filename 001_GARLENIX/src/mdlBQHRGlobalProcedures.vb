@@ -239,7 +239,6 @@ Module mdlBQHRGlobalProcedures
         If pString.Trim = "" Then
             Return lRecAffect
         End If
-        On Error Resume Next
 
         pCmd = New OleDbCommand
         With pCmd
